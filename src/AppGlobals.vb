@@ -1,0 +1,66 @@
+Module AppGlobals
+    Public IsVerbose As Boolean = False
+    Public CurrentIndex As Integer
+    Public CurrentFileName As String
+    ''' <summary>
+    ''' Each dialog is created once when the module loads and reused, so settings left on one carry
+    ''' over to its next use.
+    ''' </summary>
+    Public OpenDialog As New OpenFileDialog
+    Public FolderDialog As New FolderBrowserDialog
+    Public SaveDialog As New SaveFileDialog
+    Public StatusText As String
+    Public SourceBitmap As Bitmap
+    Public TargetBitmap As Bitmap
+    Public ConvertedBitmap As Bitmap
+    Public PreviewBitmap As Bitmap
+    Public SourceGraphics As Graphics
+    Public TargetGraphics As Graphics
+    Public BufferBitmap As Bitmap
+    Public OverlayBitmap As Bitmap
+    Public MaskBitmap As Bitmap
+    Public TileBitmap As Bitmap
+    Public ScaledBitmap As Bitmap
+    Public ThumbnailBitmap As Bitmap
+    Public HighlightBitmap As Bitmap
+    Public ScaledGraphics As Graphics
+    Public ThumbnailGraphics As Graphics
+    Public RecentFiles As String()
+    Public ColumnNames As String()
+    Public RowLabels As String()
+    Public FilterNames As String()
+    Public ExportNames As String()
+    ''' <summary>
+    ''' These hold the library's shared brush instances, so callers must not dispose them; assign a
+    ''' different brush instead.
+    ''' </summary>
+    Public RedBrush As Brush = Brushes.Red
+    Public LightGreenBrush As Brush = Brushes.LightGreen
+    Public LightGrayBrush As Brush = Brushes.LightGray
+    Public DeepPinkBrush As Brush = Brushes.DeepPink
+    Public BlueBrush As Brush = Brushes.Blue
+    Public IsConverting As Boolean
+    Public GrayBrush As Brush = Brushes.Gray
+    Public IsCancelled As Boolean
+    Public MainWorker As Threading.Thread
+    Public ConvertWorker As Threading.Thread
+    Public LoadWorker As Threading.Thread
+    Public SaveWorker As Threading.Thread
+    Public RenderWorker As Threading.Thread
+    Public ScanWorker As Threading.Thread
+    Public ExportWorker As Threading.Thread
+    Public ImportWorker As Threading.Thread
+    Public ReadWorker As Threading.Thread
+    Public WriteWorker As Threading.Thread
+    Public CleanupWorker As Threading.Thread
+    Public MonitorWorker As Threading.Thread
+    Public OutputGraphics As Graphics
+    ''' <summary>
+    ''' Upper bound 255 gives 256 entries, indexes 0 to 255, so any Byte value can index it.
+    ''' </summary>
+    Public LookupTable(255) As String
+    Public ElapsedTimer As Stopwatch
+    Public LastError As String
+    Public IsDirty As Boolean = False
+    Public RetryCount As Integer = 0
+End Module

@@ -1,0 +1,216 @@
+Imports System.Threading
+
+Partial Public Class MapConvForm
+    Inherits System.Windows.Forms.Form
+
+#Region "ThreadsLoading"
+    Public Sub ThreadLoad1Start()
+        GetToolStripLabel1.Text = "loading " & "shadowmap.bmp"
+        ' Errors are logged rather than rethrown, so the increment below still runs when the load
+        ' fails.
+        Try : LoadShadowMap() : Catch ex As Exception : AddErrorLog("error while loading loading shadowmap : " & ex.Message) : End Try
+        AppGlobals.CurrentIndex += 1
+    End Sub
+
+    Public Sub ThreadLoad2Start()
+        GetToolStripLabel1.Text = "loading " & "tile infos"
+        Try : LoadTile() : Catch ex As Exception : AddErrorLog("error while loading loading tile : " & ex.Message) : End Try
+        AppGlobals.CurrentIndex += 1
+    End Sub
+
+    Public Sub ThreadLoad3Start()
+        GetToolStripLabel1.Text = "loading " & "attr.dat"
+        Try : LoadAttr() : Catch ex As Exception : AddErrorLog("error while loading loading attr.dat : " & ex.Message) : End Try
+        AppGlobals.CurrentIndex += 1
+    End Sub
+
+    ''' <summary>
+    ''' Height and objects have separate Try blocks, so a height failure does not skip loading
+    ''' objects.
+    ''' </summary>
+    Public Sub ThreadLoad4Start()
+        GetToolStripLabel1.Text = "loading " & "ahdr.dat(height), resource and object"
+        Try : LoadHeight() : Catch ex As Exception : AddErrorLog("error while loading loading a(h)dr.dat : " & ex.Message) : End Try
+        Try : LoadObjects() : Catch ex As Exception : AddErrorLog("error while loading loading huge dat : " & ex.Message) : End Try
+        AppGlobals.CurrentIndex += 1
+    End Sub
+
+    Public Sub ThreadLoad5Start()
+        GetToolStripLabel1.Text = "loading " & "shadowmapDDS.bmp"
+        Try : LoadShadowMapDDS() : Catch ex As Exception : AddErrorLog("error while loading loading shadowmapDDS : " & ex.Message) : End Try
+        GetToolStripLabel1.Text = "loading " & "minimapmask.tga"
+        Try : LoadMinimap() : Catch ex As Exception : AddErrorLog("error while loading loading minimap : " & ex.Message) : End Try
+        AppGlobals.CurrentIndex += 1
+    End Sub
+
+    Public Sub ThreadLoad6Start()
+        GetToolStripLabel1.Text = "loading " & "water.dat"
+        Try : LoadAttr() : Catch ex As Exception : AddErrorLog("error while loading loading attr.dat : " & ex.Message) : End Try
+        Try : LoadWater() : Catch ex As Exception : AddErrorLog("error while loading loading water.dat : " & ex.Message) : End Try
+        AppGlobals.CurrentIndex += 1
+    End Sub
+
+    ''' <summary>
+    ''' Any exception from these Abort calls is swallowed, and it also skips every Abort call after
+    ''' the one that threw.
+    ''' </summary>
+    Public Sub ThreadsLoadingEnd()
+        Try
+            AppGlobals.MainWorker.Abort()
+            AppGlobals.ConvertWorker.Abort()
+            AppGlobals.LoadWorker.Abort()
+            AppGlobals.SaveWorker.Abort()
+            AppGlobals.RenderWorker.Abort()
+            AppGlobals.ScanWorker.Abort()
+        Catch
+        End Try
+        AppGlobals.ElapsedTimer.Stop()
+        ' A tick is 100 ns, so dividing by 10,000,000 gives seconds, and "/" keeps the fraction:
+        ' 25,000,000 ticks shows as 2.5.
+        GetToolStripLabel1.Text = $"Loading finished : {AppGlobals.ElapsedTimer.Elapsed.Ticks / 10000000}"
+        GetToolStripLabel2.Text = "Idle"
+        ' Reporting the maximum leaves the bar full however far the per-tile progress got.
+        GetBackgroundWorker1.ReportProgress(ProgressBar.Maximum)
+        If AppGlobals.OverlayBitmap IsNot Nothing Then
+            FormatComboBox.SelectedIndex = 4
+            MapPictureBox.Image = GetImage(AppGlobals.OverlayBitmap, True)
+            MapPictureBox.Size = New Size(AppGlobals.OverlayBitmap.Width, AppGlobals.OverlayBitmap.Height)
+        End If
+        ' Restores the verbose flag that the load handler clears before starting the workers.
+        AppGlobals.IsVerbose = True
+        Enabled = True
+        ' Reset so the next load or save counts its finished workers from zero.
+        AppGlobals.CurrentIndex = 0
+    End Sub
+#End Region
+
+#Region "ThreadsSaving"
+    Public Sub ThreadSave1Start()
+        GetToolStripLabel1.Text = "saving " & "shadowmap.bmp"
+        Try : SaveShadowMap() : Catch ex As Exception : AddErrorLog("error while saving shadowmapDDS : " & ex.Message) : End Try
+        AppGlobals.CurrentIndex += 1
+    End Sub
+
+    Public Sub ThreadSave2Start()
+        GetToolStripLabel1.Text = "saving " & "tile infos"
+        Try : SaveTile() : Catch ex As Exception : AddErrorLog("error while saving tile : " & ex.Message) : End Try
+        AppGlobals.CurrentIndex += 1
+    End Sub
+
+    Public Sub ThreadSave3Start()
+        GetToolStripLabel1.Text = "saving " & "attr.dat"
+        Try : SaveAttr() : Catch ex As Exception : AddErrorLog("error while saving attr : " & ex.Message) : End Try
+        AppGlobals.CurrentIndex += 1
+    End Sub
+
+    Public Sub ThreadSave4Start()
+        GetToolStripLabel1.Text = "saving " & "ahdr.dat(height), resource and object"
+        Try : SaveHeight() : Catch ex As Exception : AddErrorLog("error while saving height : " & ex.Message) : End Try
+        AppGlobals.CurrentIndex += 1
+    End Sub
+
+    Public Sub ThreadSave5Start()
+        GetToolStripLabel1.Text = "saving " & "shadowmapDDS.bmp"
+        Try : SaveShadowMapDDS() : Catch ex As Exception : AddErrorLog("error while saving shadowmapDDS : " & ex.Message) : End Try
+        GetToolStripLabel1.Text = "saving " & "minimapmask.tga"
+        Try : SaveMinimap() : Catch ex As Exception : AddErrorLog("error while saving minimap : " & ex.Message) : End Try
+        AppGlobals.CurrentIndex += 1
+    End Sub
+
+    Public Sub ThreadSave6Start()
+        GetToolStripLabel1.Text = "saving " & "water.dat"
+        Try : SaveWater() : Catch ex As Exception : AddErrorLog("error while saving water : " & ex.Message) : End Try
+        Try : SaveObjects() : Catch ex As Exception : AddErrorLog("error while saving huge dat : " & ex.Message) : End Try
+        AppGlobals.CurrentIndex += 1
+    End Sub
+
+    Public Sub ThreadsSavingEnd()
+        AppGlobals.ElapsedTimer.Stop()
+        ' Same tick-to-seconds conversion as for loading: 10,000,000 ticks is one second.
+        GetToolStripLabel1.Text = $"Saving finished : {AppGlobals.ElapsedTimer.Elapsed.Ticks / 10000000}"
+        GetToolStripLabel2.Text = "Idle"
+        GetBackgroundWorker1.ReportProgress(ProgressBar.Maximum)
+        AppGlobals.CurrentIndex = 0
+        Enabled = True
+        Try
+            AppGlobals.ExportWorker.Abort()
+            AppGlobals.ImportWorker.Abort()
+            AppGlobals.ReadWorker.Abort()
+            AppGlobals.WriteWorker.Abort()
+            AppGlobals.CleanupWorker.Abort()
+            AppGlobals.MonitorWorker.Abort()
+        Catch
+        End Try
+    End Sub
+#End Region
+
+    Public Sub LoadMapToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If AppGlobals.FolderDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            MainTabs.SelectedIndex = 0
+            AppGlobals.CurrentFileName = AppGlobals.FolderDialog.SelectedPath
+            ' A folder is accepted if it has either a "dat" subfolder or an ahdr.dat file;
+            ' otherwise nothing is loaded.
+            If IO.Directory.Exists(AppGlobals.CurrentFileName & "\dat") Or IO.File.Exists(AppGlobals.CurrentFileName & "\ahdr.dat") Then
+                AppGlobals.LastError = ""
+                AppGlobals.ElapsedTimer = Stopwatch.StartNew
+                GetTimer1.Start()
+                Enabled = False
+                ' The last path segment becomes the target name: "C:\maps\island" gives "island".
+                Dim path() As String = AppGlobals.CurrentFileName.Split("\"c)
+                TargetTextBox.Text = path(path.Length - 1)
+                AppGlobals.IsVerbose = False
+
+                GetToolStripLabel1.Text = "Loading..."
+                ' This runs before the progress maximum below is computed from MapSizeX and
+                ' MapSizeY.
+                Try : LoadMapSettings() : Catch ex As Exception : AddErrorLog("error while saving huge dat : " & ex.Message) : End Try
+
+                ' Seven progress units per map tile: a 4 by 3 map gives a maximum of 84.
+                ' Non-numeric size text throws here, outside any Try.
+                ProgressBar.Maximum = (Convert.ToInt32(MapSizeX.Text) * Convert.ToInt32(MapSizeY.Text)) * 7
+                ProgressBar.Value = 0
+
+                ' Background threads do not keep the process alive once the form closes. All six
+                ' loaders start at once and run concurrently.
+                AppGlobals.MainWorker = New Thread(AddressOf ThreadLoad1Start) : AppGlobals.MainWorker.IsBackground = True : AppGlobals.MainWorker.Start()
+                AppGlobals.ConvertWorker = New Thread(AddressOf ThreadLoad2Start) : AppGlobals.ConvertWorker.IsBackground = True : AppGlobals.ConvertWorker.Start()
+                AppGlobals.LoadWorker = New Thread(AddressOf ThreadLoad3Start) : AppGlobals.LoadWorker.IsBackground = True : AppGlobals.LoadWorker.Start()
+                AppGlobals.SaveWorker = New Thread(AddressOf ThreadLoad4Start) : AppGlobals.SaveWorker.IsBackground = True : AppGlobals.SaveWorker.Start()
+                AppGlobals.RenderWorker = New Thread(AddressOf ThreadLoad5Start) : AppGlobals.RenderWorker.IsBackground = True : AppGlobals.RenderWorker.Start()
+                AppGlobals.ScanWorker = New Thread(AddressOf ThreadLoad6Start) : AppGlobals.ScanWorker.IsBackground = True : AppGlobals.ScanWorker.Start()
+            Else
+                MsgBox("selected file or folder isn't vaild AoK map file, or the choosed option is not choosed right", MsgBoxStyle.Information)
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Rebuilds the object grid from one obj file per map tile, with rows cleared first so a reload
+    ''' replaces rather than appends.
+    ''' </summary>
+    Public Sub LoadObjects()
+        GetGrid6.Rows.Clear()
+        Dim objindex As Integer = 0
+        ' Runs MapSizeY times: a size of "3" gives ty = 0, 1, 2.
+        For ty As Integer = 0 To CDbl(MapSizeY.Text) - 1
+            For tx As Integer = 0 To CDbl(MapSizeX.Text) - 1
+                Dim ObjectsFile() As String = IO.File.ReadAllLines(AppGlobals.CurrentFileName & "\obj" & GetFolder(tx, ty) & ".dat")
+                For ind As Integer = 0 To ObjectsFile.Length - 1
+                    ' Each object takes five lines: this marker, then four lines read at offsets 1
+                    ' to 4. A marker within the last four lines reads past the array, which throws
+                    ' and ends the whole method.
+                    If ObjectsFile(ind).StartsWith("landscape_object") Then
+                        ' The first following line splits on spaces into three values, the third
+                        ' line splits on "#".
+                        Dim Line1() As String = ObjectsFile(ind + 1).Replace("landscape_pos", String.Empty).Split(" "c)
+                        Dim Line2() As String = ObjectsFile(ind + 3).Replace("landscape_pos", String.Empty).Split("#"c)
+                        GetGrid6.Rows.Add(Line1(0), Line1(1), Line1(2), ObjectsFile(ind + 2).Replace("landscape_pos", String.Empty), Line2(0), Line2(1), Line2(2), ObjectsFile(ind + 4).Replace("landscape_pos", String.Empty), objindex)
+                    End If
+                Next
+                ' Counts tiles, not objects: every object from the same file gets the same index.
+                ' Tiles are numbered row by row, so a 4 by 3 map gives 0 to 11.
+                objindex += 1
+            Next
+        Next
+    End Sub
+End Class

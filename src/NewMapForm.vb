@@ -1,0 +1,106 @@
+Public Class NewMapForm
+
+
+    Private Sub NewMapForm_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' This runs on every close, including Me.Close after generating, so the main window is
+        ' always re-enabled.
+        My.Forms.MapConvForm.Enabled = True
+    End Sub
+
+    Private Sub NewMapForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        Me.Icon = Resources2.GetAppIcon()
+        ' The main window stays disabled while this dialog is open.
+        My.Forms.MapConvForm.Enabled = False
+    End Sub
+
+    Private Sub GenerateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GenerateButton.Click
+        ' Text compared with a number is converted to Double, so non-numeric text throws here. Or
+        ' evaluates both sides.
+        If (MapSizeX.Text > 16 Or MapSizeY.Text > 16) Then
+            MsgBox("Windows cant handle more then 512 Textures at once!" & vbNewLine & _
+                   "Map Editing can crash.", MsgBoxStyle.Information)
+        Else
+            Dim TBXMap As MapConvForm = My.Forms.MapConvForm
+            ' Spaces in the map name become underscores.
+            TBXMap.TargetTextBox.Text = MapNameBox.Text.Replace(" "c, "_"c)
+            TBXMap.MapSizeX.Text = Me.MapSizeX.Text
+            TBXMap.MapSizeY.Text = Me.MapSizeY.Text
+            TBXMap.NameTextBox.Text = Me.CellScaleBox.Text
+            TBXMap.OffsetTextBox.Text = Me.HeightScaleBox.Text
+            TBXMap.ScaleTextBox.Text = Me.ViewRadiusBox.Text
+            TBXMap.ZTextBox.Text = Me.BasePositionXBox.Text
+            TBXMap.SourceTextBox.Text = Me.BasePositionYBox.Text
+            TBXMap.YTextBox.Text = Me.TextureSetBox.Text
+            TBXMap.XTextBox.Text = Me.EnvironmentBox.Text
+            TBXMap = Nothing
+
+            ' The outer Bitmap gives a non-indexed copy of the 8bpp image, because
+            ' Graphics.FromImage throws on indexed formats. For size 2, this is 128*2+3 = 259
+            ' pixels a side.
+            AppGlobals.SourceBitmap = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text) + 3, CDbl(128 * MapSizeY.Text) + 3, Imaging.PixelFormat.Format8bppIndexed))
+            AppGlobals.TargetBitmap = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text) + 3, CDbl(128 * MapSizeY.Text) + 3, Imaging.PixelFormat.Format8bppIndexed))
+            ' A size of 0 passes the check above but fails here, since a Bitmap needs a width and
+            ' height of at least 1.
+            AppGlobals.HighlightBitmap = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text), CDbl(128 * MapSizeY.Text), Imaging.PixelFormat.Format8bppIndexed))
+            AppGlobals.ConvertedBitmap = New System.Drawing.Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+            AppGlobals.MaskBitmap = New System.Drawing.Bitmap(New System.Drawing.Bitmap(CDbl(258 * MapSizeX.Text), CDbl(258 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+            AppGlobals.OverlayBitmap = (CreateMinimap())
+            AppGlobals.ScaledBitmap = (CreateShadowmapCH1())
+            AppGlobals.ThumbnailBitmap = (CreateShadowmapCH2())
+            ' CreateShadowmapCH1 also sets ScaledBitmap, so after this line ScaledBitmap and
+            ' TileBitmap refer to the same new bitmap.
+            AppGlobals.TileBitmap = (CreateShadowmapCH1())
+            Dim TBXMainForm As MapConvForm = My.Forms.MapConvForm
+            TBXMainForm.MapPictureBox.Image = TBXMainForm.GetImage(AppGlobals.OverlayBitmap, True)
+            ' The preview is the image size times Skala, e.g. 2 tiles give 512 pixels times Skala.
+            TBXMainForm.MapPictureBox.Size = New System.Drawing.Size(TBXMainForm.MapPictureBox.Image.Width * TBXMainForm.Skala, TBXMainForm.MapPictureBox.Image.Height * TBXMainForm.Skala)
+            TBXMainForm.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
+            TBXMainForm.MaximizeBox = True
+            TBXMainForm = Nothing
+            AppGlobals.IsVerbose = True
+
+            Me.Close()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Draws one thumbnail per map cell at 256-pixel steps, sets OverlayBitmap itself and returns
+    ''' it.
+    ''' </summary>
+    Function CreateMinimap()
+        AppGlobals.OverlayBitmap = New Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+        Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.OverlayBitmap)
+        For j As Integer = 0 To (MapSizeY.Text - 1)
+            For i As Integer = 0 To (MapSizeX.Text - 1)
+                grfx.DrawImage(Resources2.GetThumbnailBitmap(), New Point(i * 256, j * 256))
+            Next
+        Next
+        grfx.Dispose()
+        Return AppGlobals.OverlayBitmap
+    End Function
+
+    Function CreateShadowmapCH1()
+        AppGlobals.ScaledBitmap = New Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+        Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.ScaledBitmap)
+        For j As Integer = 0 To (MapSizeY.Text - 1)
+            For i As Integer = 0 To (MapSizeX.Text - 1)
+                grfx.DrawImage(Resources2.GetBackgroundBitmap(), New Point(i * 256, j * 256))
+            Next
+        Next
+        grfx.Dispose()
+        Return AppGlobals.ScaledBitmap
+    End Function
+
+    Function CreateShadowmapCH2()
+        AppGlobals.ThumbnailBitmap = New Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+        Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.ThumbnailBitmap)
+        For j As Integer = 0 To (MapSizeY.Text - 1)
+            For i As Integer = 0 To (MapSizeX.Text - 1)
+                grfx.DrawImage(Resources2.GetOverlayBitmap(), New Point(i * 256, j * 256))
+            Next
+        Next
+        grfx.Dispose()
+        Return AppGlobals.ThumbnailBitmap
+    End Function
+
+End Class
