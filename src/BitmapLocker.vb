@@ -27,4 +27,43 @@ Partial Public NotInheritable Class BitmapLocker
         m_Height = p_Bitmap.Height
     End Sub
 
+    Public ReadOnly Property Bitmap As Bitmap
+        Get
+            Return _Bitmap
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Locks the whole bitmap as 32-bit ARGB and copies its bytes into m_bits.
+    ''' </summary>
+    Public Sub LockBits()
+        m_bmData = _Bitmap.LockBits(New Rectangle(0, 0, m_Width, m_Height), System.Drawing.Imaging.ImageLockMode.ReadWrite, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
+        m_intPtr = m_bmData.Scan0
+        m_bits = New Byte(m_bmData.Stride * m_Height - 1) {}
+        System.Runtime.InteropServices.Marshal.Copy(m_intPtr, m_bits, 0, m_bits.Length)
+        isLocked = True
+    End Sub
+
+    Public Function getColor(ByVal x As Integer, ByVal y As Integer) As Color
+        Dim i As Integer = y * m_bmData.Stride + x * 4
+        Return Color.FromArgb(m_bits(i + 3), m_bits(i + 2), m_bits(i + 1), m_bits(i))
+    End Function
+
+    Public Sub SetPixel(ByVal x As Integer, ByVal y As Integer, ByVal c As Color)
+        Dim i As Integer = y * m_bmData.Stride + x * 4
+        m_bits(i) = c.B
+        m_bits(i + 1) = c.G
+        m_bits(i + 2) = c.R
+        m_bits(i + 3) = c.A
+    End Sub
+
+    ''' <summary>
+    ''' Copies m_bits back into the bitmap when writeBack is True, then unlocks it.
+    ''' </summary>
+    Public Sub UnlockBits(ByVal writeBack As Boolean)
+        If writeBack Then System.Runtime.InteropServices.Marshal.Copy(m_bits, 0, m_intPtr, m_bits.Length)
+        _Bitmap.UnlockBits(m_bmData)
+        isLocked = False
+    End Sub
+
 End Class

@@ -3,7 +3,7 @@ Partial Class MapConvForm
 
     Friend WithEvents MainMenu As System.Windows.Forms.MenuStrip
     Friend WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents LoadMapToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveMapMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExportMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem

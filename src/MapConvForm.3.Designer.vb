@@ -28,7 +28,7 @@ Partial Class MapConvForm
     Friend WithEvents GetDataGridView4 As System.Windows.Forms.DataGridView
     Friend WithEvents GetTabPage52 As System.Windows.Forms.TabPage
     Friend WithEvents GetDataGridView5 As System.Windows.Forms.DataGridView
-    Friend WithEvents GetToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GetToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GetToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GetToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
@@ -38,7 +38,7 @@ Partial Class MapConvForm
     Friend WithEvents GetToolStripMenuItem13 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GetToolStripMenuItem14 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GetToolStripMenuItem15 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents GetToolStripMenuItem16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem16 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GetToolStripMenuItem17 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GetButton2 As System.Windows.Forms.Button
     Friend WithEvents GetTabPage6 As System.Windows.Forms.TabPage
@@ -49,11 +49,11 @@ Partial Class MapConvForm
     Friend WithEvents GetRadioButton3 As System.Windows.Forms.RadioButton
     Friend WithEvents GetRadioButton4 As System.Windows.Forms.RadioButton
     Friend WithEvents GetLabel3 As System.Windows.Forms.Label
-    Friend WithEvents GetButton3 As System.Windows.Forms.Button
+    Friend WithEvents SetButton3 As System.Windows.Forms.Button
     Friend WithEvents GetButton4 As System.Windows.Forms.Button
     Friend WithEvents GetPanel1 As System.Windows.Forms.Panel
     Friend WithEvents GetPictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents GetTrackBar1 As System.Windows.Forms.TrackBar
+    Friend WithEvents SetTrackBar1 As System.Windows.Forms.TrackBar
     Friend WithEvents GetButton5 As System.Windows.Forms.Button
     Friend WithEvents GetButton6 As System.Windows.Forms.Button
     Friend WithEvents GetTimer1 As System.Windows.Forms.Timer
@@ -65,4 +65,83 @@ Partial Class MapConvForm
     Friend WithEvents GetButton7 As System.Windows.Forms.Button
     Friend WithEvents GetButton8 As System.Windows.Forms.Button
     Friend WithEvents GetToolStripMenuItem20 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GetColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GridColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SetColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SetColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SetColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GridColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn22 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn23 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn24 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn25 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn27 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SetColumn28 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn29 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn30 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn31 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn32 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn33 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn34 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn35 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn36 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn37 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SetColumn38 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn39 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn41 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn42 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn43 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn44 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn45 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn46 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn47 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn48 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn49 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn50 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn51 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn52 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SetColumn53 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn54 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn55 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn56 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn57 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn58 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn59 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn60 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GridColumn61 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn62 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn63 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn64 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn65 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn66 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn67 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GridColumn68 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn69 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn70 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn71 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn72 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GridColumn73 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents GetGrid6 As System.Windows.Forms.DataGridView
+    Friend WithEvents GetMenuItem18 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GetMenuItem19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GetMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GetPicture3 As System.Windows.Forms.PictureBox
+    Friend WithEvents GetTabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents MainMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    ' The mouse handlers keep the cursor's map position here; the form creates them and does not show them.
+    Friend WithEvents TextBoxPosX As New System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPosY As New System.Windows.Forms.TextBox
 End Class

@@ -18,8 +18,8 @@ Partial Public Class MapConvForm
         For y1 As Integer = 0 To MapSizeY.Text - 1
             For x1 As Integer = 0 To MapSizeX.Text - 1
                 size = 0
-                heightstream.ResetPosition()
-                mapstream2.ResetPosition()
+                heightstream.LockBits()
+                mapstream2.LockBits()
 
                 ' Each area reads 131 pixels while its origin moves by 128, so neighbouring areas
                 ' share a 3-pixel border. The source bitmaps must be at least 128 * count + 3
@@ -35,8 +35,8 @@ Partial Public Class MapConvForm
                         size += 2
                     Next
                 Next
-                heightstream.Dispose(True)
-                mapstream2.Dispose(True)
+                heightstream.UnlockBits(True)
+                mapstream2.UnlockBits(True)
 
                 System.IO.Directory.CreateDirectory(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1))
                 System.IO.File.WriteAllBytes(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1) & Map_File_Height, height_map_16)
@@ -58,7 +58,7 @@ Partial Public Class MapConvForm
         For y1 As Integer = 0 To MapSizeY.Text - 1
             For x1 As Integer = 0 To MapSizeX.Text - 1
                 size = 0
-                mapstream2.ResetPosition()
+                mapstream2.LockBits()
 
                 'waterinfo size
                 water_map(0) = Convert.ToInt32("6B", 16)
@@ -83,7 +83,7 @@ Partial Public Class MapConvForm
                         size = size + 1
                     Next
                 Next
-                mapstream2.Dispose(True)
+                mapstream2.UnlockBits(True)
 
                 System.IO.Directory.CreateDirectory(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1))
                 System.IO.File.WriteAllBytes(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1) & Map_File_Water, water_map)
@@ -103,7 +103,7 @@ Partial Public Class MapConvForm
         For y1 As Integer = 0 To MapSizeY.Text - 1
             For x1 As Integer = 0 To MapSizeX.Text - 1
                 size = 0
-                mapstream.ResetPosition()
+                mapstream.LockBits()
                 'attr size
                 atr_map(0) = Convert.ToInt32("97", 16)
                 atr_map(1) = Convert.ToInt32("FF", 16)
@@ -120,7 +120,7 @@ Partial Public Class MapConvForm
                     Next
                 Next
 
-                mapstream.Dispose(True)
+                mapstream.UnlockBits(True)
 
 
                 System.IO.Directory.CreateDirectory(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1))
@@ -141,7 +141,7 @@ Partial Public Class MapConvForm
         For y1 As Integer = 0 To MapSizeY.Text - 1
             For x1 As Integer = 0 To MapSizeX.Text - 1
                 size = 0
-                mapstream.ResetPosition()
+                mapstream.LockBits()
 
                 For blocky = 0 To 257
                     For blockx = 0 To 257
@@ -170,7 +170,7 @@ Partial Public Class MapConvForm
                     Next
                 Next
 
-                mapstream.Dispose(True)
+                mapstream.UnlockBits(True)
 
                 System.IO.Directory.CreateDirectory(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1))
                 System.IO.File.WriteAllBytes(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1) & Map_File_Tile, tile_map)
@@ -220,8 +220,8 @@ Partial Public Class MapConvForm
         For y1 As Integer = 0 To MapSizeY.Text - 1
             For x1 As Integer = 0 To MapSizeX.Text - 1
                 size = 0
-                mapstream.ResetPosition()
-                mapstream2.ResetPosition()
+                mapstream.LockBits()
+                mapstream2.LockBits()
 
                 For blocky = 0 To 255
                     For blockx = 0 To 255
@@ -233,8 +233,8 @@ Partial Public Class MapConvForm
                     Next
                 Next
 
-                mapstream.Dispose(True)
-                mapstream2.Dispose(True)
+                mapstream.UnlockBits(True)
+                mapstream2.UnlockBits(True)
 
                 System.IO.Directory.CreateDirectory(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1))
                 System.IO.File.WriteAllBytes(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1) & Map_File_ShadowMap, sm_map)

@@ -231,8 +231,8 @@ Partial Public Class MapConvForm
             ' The cursor ellipse covers minus to plus Iteration by minus to plus Limit at the
             ' current zoom, which is the area a scattered add can reach. Example: Iteration 5 at
             ' zoom 3 gives 30 px.
-            Dim cursorWidth As Integer = IterationUpDown.Value * ZoomTrackBar.Value * 2
-            Dim cursorHeight As Integer = LimitUpDown.Value * ZoomTrackBar.Value * 2
+            Dim cursorWidth As Integer = IterationUpDown.Value * SetTrackBar1.Value * 2
+            Dim cursorHeight As Integer = LimitUpDown.Value * SetTrackBar1.Value * 2
             ' The extra 2 px keep the outline inside the bitmap, and a zero range still gives a
             ' valid 2x2 image.
             Dim cursorImage = New Bitmap(cursorWidth + 2, cursorHeight + 2)

@@ -248,8 +248,8 @@ Partial Public Class MapConvForm
                     Else
                         Dim n As Integer
                         Dim Value As Integer
-                        ImageHigh1.LockImage()
-                        ImageHigh2.LockImage()
+                        ImageHigh1.LockBits()
+                        ImageHigh2.LockBits()
                         ' The bitmaps passed in are written in place rather than replaced. That is
                         ' why the raw import handlers do not assign a result back.
                         For y As Integer = 0 To Image1.Height - 1
@@ -261,8 +261,8 @@ Partial Public Class MapConvForm
                                 n = n + 2
                             Next
                         Next
-                        ImageHigh1.UnlockImage(True)
-                        ImageHigh2.UnlockImage(True)
+                        ImageHigh1.UnlockBits(True)
+                        ImageHigh2.UnlockBits(True)
                     End If
                 End If
             Catch ex As Exception : AddErrorLog(ex.Message) : End Try
@@ -276,13 +276,13 @@ Partial Public Class MapConvForm
         Try
             Dim ImageMap As New BitmapLocker(ImageAttribute)
             Dim Value As Integer
-            ImageMap.LockImage()
+            ImageMap.LockBits()
             If Whata Then
                 For Y As Integer = 0 To ImageAttribute.Height - 1
                     For X As Integer = 0 To ImageAttribute.Width - 1
                         ' Only the red channel is read. Codes 0..5 get a display colour and every
                         ' other value becomes black.
-                        Select Case ImageMap.GetPixel(X, Y).R
+                        Select Case ImageMap.getColor(X, Y).R
                             Case 0
                                 ImageMap.SetPixel(X, Y, Color.Green)
                             Case 1
@@ -306,7 +306,7 @@ Partial Public Class MapConvForm
                 ' side.
                 For Y As Integer = 0 To MapSizeY.Text * 255
                     For X As Integer = 0 To MapSizeX.Text * 255
-                        Value = ImageMap.GetPixel(X, Y).ToArgb
+                        Value = ImageMap.getColor(X, Y).ToArgb
                         ' Only exact ARGB matches map back to 0..5, and anything else becomes 6.
                         ' Color.Green is (0,128,0), not pure green. The colours written by the
                         ' True branch therefore round-trip, but antialiased or re-saved edges do
@@ -330,7 +330,7 @@ Partial Public Class MapConvForm
                     Next
                 Next
             End If
-            ImageMap.UnlockImage(True)
+            ImageMap.UnlockBits(True)
         Catch ex As Exception : AddErrorLog(ex.Message) : End Try
         Return ImageAttribute
     End Function
@@ -356,17 +356,17 @@ Partial Public Class MapConvForm
                         ' large as Image1.
                         Dim ImageHigh2 As New BitmapLocker(Image2)
                         Dim Height As Integer
-                        ImageHigh1.LockImage()
-                        ImageHigh2.LockImage()
+                        ImageHigh1.LockBits()
+                        ImageHigh2.LockBits()
                         For Y As Integer = 0 To Image1.Height - 1
                             For X As Integer = 0 To Image1.Width - 1
-                                Buffer(Height) = ImageHigh1.GetPixel(X, Y).R
-                                Buffer(Height + 1) = ImageHigh2.GetPixel(X, Y).R
+                                Buffer(Height) = ImageHigh1.getColor(X, Y).R
+                                Buffer(Height + 1) = ImageHigh2.getColor(X, Y).R
                                 Height += 2
                             Next
                         Next
-                        ImageHigh1.UnlockImage(True)
-                        ImageHigh2.UnlockImage(True)
+                        ImageHigh1.UnlockBits(True)
+                        ImageHigh2.UnlockBits(True)
                         IO.File.WriteAllBytes(AppGlobals.SaveDialog.FileName, Buffer)
                     Else
                         If ImageName = "attribute.png" Then

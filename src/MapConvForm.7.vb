@@ -107,7 +107,7 @@ Partial Public Class MapConvForm
                 ElapsedTimer.Stop()
                 ' TimeSpan ticks are 100 ns, so dividing by 10,000,000 gives seconds; for example,
                 ' 25,000,000 ticks shows 2.5 s.
-                GetToolStripLabel1.Text = String.Format(langstr(10) & " {0}s!", (ElapsedTimer.Elapsed.Ticks / 10000000))
+                GetToolStripLabel1.Text = String.Format(SharedState.GetText(10) & " {0}s!", (ElapsedTimer.Elapsed.Ticks / 10000000))
             Catch ex As Exception
                 AddErrorLog(ex.Message)
             End Try
@@ -144,10 +144,10 @@ Partial Public Class MapConvForm
                     End Try
                 Else
                     System.IO.Directory.CreateDirectory(MainPath & "\tools\ValsaRen\")
-                    MsgBox(langstr(2), MsgBoxStyle.Information)
+                    MsgBox(SharedState.GetText(2), MsgBoxStyle.Information)
                 End If
             Else
-                MsgBox(langstr(3), MsgBoxStyle.Information)
+                MsgBox(SharedState.GetText(3), MsgBoxStyle.Information)
             End If
         End If
     End Sub
@@ -291,7 +291,7 @@ Partial Public Class MapConvForm
                 Me.Enabled = True
 
                 ElapsedTimer.Stop()
-                GetToolStripLabel1.Text = String.Format(langstr(4) & " {0}s!", ElapsedTimer.Elapsed.Ticks / 10000000)
+                GetToolStripLabel1.Text = String.Format(SharedState.GetText(4) & " {0}s!", ElapsedTimer.Elapsed.Ticks / 10000000)
                 GetToolStripLabel2.Text = "0% completed"
                 ProgressBar.Value = ProgressBar.Maximum
                 CurrentIndex = 0
@@ -384,7 +384,7 @@ Partial Public Class MapConvForm
     End Sub
 
     Private Sub OpenSubForm(ByVal sender As Object, ByVal e As System.EventArgs)
-        HelpForm.Show()
+        NewMapForm.Show()
     End Sub
 
     Private Sub CreateEmptyMap(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -431,7 +431,7 @@ Partial Public Class MapConvForm
                     AddErrorLog(ex.Message)
                 End Try
             Else
-                MsgBox(langstr(1), MsgBoxStyle.Information)
+                MsgBox(SharedState.GetText(1), MsgBoxStyle.Information)
             End If
         End If
     End Sub

@@ -9,28 +9,28 @@ Partial Public Class MapConvForm
 #Region "Błąd logi"
     Sub AddErrorLog(Log As String)
         _logBuilder.Append(StringDecryptor.DecryptString(-596712210) & TimeOfDay.TimeOfDay.ToString & StringDecryptor.DecryptString(-596712202) & Log).AppendLine()
-        StartForm.ErorrsListBox.Text = _logBuilder.ToString()
+        ERROR_LOG.RichTextBox1.Text = _logBuilder.ToString()
         If ErrorLogToolStripMenuItem.Visible = False Then ErrorLogToolStripMenuItem.Visible = True
         ' The whole buffer is rewritten each time, so the file always holds every entry logged
         ' since the form started.
         File.WriteAllText(StringDecryptor.DecryptString(-596711595), _logBuilder.ToString())
     End Sub
     Private Sub ShowErrorLog(sender As Object, e As EventArgs)
-        StartForm.ErorrsListBox.Text = File.ReadAllText(StringDecryptor.DecryptString(-596711595))
-        StartForm.Show()
+        ERROR_LOG.RichTextBox1.Text = File.ReadAllText(StringDecryptor.DecryptString(-596711595))
+        ERROR_LOG.Show()
     End Sub
 #End Region
 
 #Region "Help online"
     Private Sub StartWorker(sender As Object, e As EventArgs)
-        GetWorker20.WorkerReportsProgress = True
-        GetWorker20.RunWorkerAsync()
+        BackgroundWorker2.WorkerReportsProgress = True
+        BackgroundWorker2.RunWorkerAsync()
     End Sub
     Private Sub OpenLink(sender As Object, e As EventArgs)
         Process.Start(StringDecryptor.DecryptString(-596712364))
     End Sub
     Private Sub CheckVersion(ByVal sender As Object, ByVal e As DoWorkEventArgs)
-        GetToolStripLabel1.Text = SharedState.cs(11)
+        GetToolStripLabel1.Text = SharedState.GetText(11)
         Dim LatestVer As String
         Dim Client As New WebClient()
         ' Set before the Try so the Finally block always has a value to compare, even when
@@ -43,11 +43,11 @@ Partial Public Class MapConvForm
             ' If the download throws, LatestVer is still empty here, so this text comparison falls
             ' through to the else branch.
             If LatestVer > Me.ProductVersion Then
-                GetToolStripLabel1.Text = SharedState.cs(12)
-                MsgBox(SharedState.cs(13), MsgBoxStyle.Information)
+                GetToolStripLabel1.Text = SharedState.GetText(12)
+                MsgBox(SharedState.GetText(13), MsgBoxStyle.Information)
             Else
-                GetToolStripLabel1.Text = SharedState.cs(14)
-                MsgBox(SharedState.cs(15), MsgBoxStyle.Information)
+                GetToolStripLabel1.Text = SharedState.GetText(14)
+                MsgBox(SharedState.GetText(15), MsgBoxStyle.Information)
             End If
         End Try
     End Sub
@@ -125,24 +125,24 @@ Partial Public Class MapConvForm
                     ' export.
                     Dim BmpOldImage As New Bitmap(MaskBitmap)
                     Dim CreateBmpColors As New BitmapLocker(BmpOldImage)
-                    CreateBmpColors.Read()
+                    CreateBmpColors.LockBits()
                     Dim BmpColor, iposx, iposy As Integer
                     For iposy = 0 To MaskBitmap.Height - 1
                         For iposx = 0 To MaskBitmap.Width - 1
                             ' Only the red channel is read. Codes 5 and 6 both export as one
                             ' colour and 8 and 9 as another, so that split is lost. Code 14 gets
                             ' its own colour, and every other code is left as it is.
-                            BmpColor = CreateBmpColors.GetPxCol(iposx, iposy).R
+                            BmpColor = CreateBmpColors.getColor(iposx, iposy).R
                             If BmpColor = 5 Or BmpColor = 6 Then
-                                CreateBmpColors.SetPxCol(iposx, iposy, Color.FromArgb(-10377962))
+                                CreateBmpColors.SetPixel(iposx, iposy, Color.FromArgb(-10377962))
                             ElseIf BmpColor = 8 Or BmpColor = 9 Then
-                                CreateBmpColors.SetPxCol(iposx, iposy, Color.FromArgb(-9807804))
+                                CreateBmpColors.SetPixel(iposx, iposy, Color.FromArgb(-9807804))
                             ElseIf BmpColor = 14 Then
-                                CreateBmpColors.SetPxCol(iposx, iposy, Color.FromArgb(-791191))
+                                CreateBmpColors.SetPixel(iposx, iposy, Color.FromArgb(-791191))
                             End If
                         Next
                     Next
-                    CreateBmpColors.Write(True)
+                    CreateBmpColors.UnlockBits(True)
                     BmpOldImage.Save(SaveDialog.FileName)
                 End If
             Catch ex As Exception
@@ -167,34 +167,34 @@ Partial Public Class MapConvForm
                         AddErrorLog(StringDecryptor.DecryptString(-596712401))
                     Else
                         Dim CreateBmpColors As New BitmapLocker(BmpNewImage)
-                        CreateBmpColors.Read()
+                        CreateBmpColors.LockBits()
                         Dim BmpColor, iposx, iposy As Integer
                         For iposy = 0 To MaskBitmap.Height - 1
                             For iposx = 0 To MaskBitmap.Width - 1
                                 ' Whole ARGB values are compared, alpha included, so only exact
                                 ' palette colours are converted back.
-                                BmpColor = CreateBmpColors.GetPxCol(iposx, iposy).ToArgb
+                                BmpColor = CreateBmpColors.getColor(iposx, iposy).ToArgb
                                 If BmpColor = -10377962 Then
                                     ' GetRandom(1, 3) returns 1 or 2, so each pixel of this colour
                                     ' becomes code 5 or 6 with about even odds. The 8/9 split
                                     ' below works the same way.
                                     If GetRandom(1, 3) = 1 Then
-                                        CreateBmpColors.SetPxCol(iposx, iposy, Color.FromArgb(5, 5, 5))
+                                        CreateBmpColors.SetPixel(iposx, iposy, Color.FromArgb(5, 5, 5))
                                     Else
-                                        CreateBmpColors.SetPxCol(iposx, iposy, Color.FromArgb(6, 6, 6))
+                                        CreateBmpColors.SetPixel(iposx, iposy, Color.FromArgb(6, 6, 6))
                                     End If
                                 ElseIf BmpColor = -9807804 Then
                                     If GetRandom(1, 3) = 1 Then
-                                        CreateBmpColors.SetPxCol(iposx, iposy, Color.FromArgb(8, 8, 8))
+                                        CreateBmpColors.SetPixel(iposx, iposy, Color.FromArgb(8, 8, 8))
                                     Else
-                                        CreateBmpColors.SetPxCol(iposx, iposy, Color.FromArgb(9, 9, 9))
+                                        CreateBmpColors.SetPixel(iposx, iposy, Color.FromArgb(9, 9, 9))
                                     End If
                                 ElseIf BmpColor = -791191 Then
-                                    CreateBmpColors.SetPxCol(iposx, iposy, Color.FromArgb(14, 14, 14))
+                                    CreateBmpColors.SetPixel(iposx, iposy, Color.FromArgb(14, 14, 14))
                                 End If
                             Next
                         Next
-                        CreateBmpColors.Write(True)
+                        CreateBmpColors.UnlockBits(True)
                         ' MaskBitmap is replaced only after every pixel has been converted.
                         MaskBitmap = New Bitmap(BmpNewImage)
                     End If
@@ -256,9 +256,9 @@ Partial Public Class MapConvForm
 #Region "Mapa skalowanie zdjecia i picture box"
     Private Sub OnScaleCheckChanged(sender As Object, e As EventArgs)
         If CheckBox2.Checked Then
-            SkalaMiniMap.Enabled = False
+            SetTrackBar1.Enabled = False
         Else
-            SkalaMiniMap.Enabled = True
+            SetTrackBar1.Enabled = True
         End If
         Pic1Size()
     End Sub
@@ -306,7 +306,7 @@ Partial Public Class MapConvForm
 #Region "Skala minimap"
 
     Function Skala()
-        Return SkalaMiniMap.Value / 2
+        Return SetTrackBar1.Value / 2
     End Function
 #End Region
 End Class

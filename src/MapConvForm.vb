@@ -265,10 +265,9 @@ Partial Public Class MapConvForm
 
 #Region "Function for errorlog"
     ''' <summary>
-    ''' Declared without an initializer, so it is Nothing until assigned. Code that appends to the
-    ''' log has to create it first, or it throws NullReferenceException.
+    ''' Created with the form, so FormLoaded and AddErrorLog can append to it at once.
     ''' </summary>
-    Private _logBuilder As StringBuilder
+    Private _logBuilder As New StringBuilder
 #End Region
 
 End Class
