@@ -144,14 +144,14 @@ Partial Public Class MapConvForm
     End Sub
 #End Region
 
-    Public Sub LoadMapToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub LoadMapToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         If AppGlobals.FolderDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             MainTabs.SelectedIndex = 0
             AppGlobals.CurrentFileName = AppGlobals.FolderDialog.SelectedPath
             ' A folder is accepted if it has either a "dat" subfolder or an ahdr.dat file;
             ' otherwise nothing is loaded.
             If IO.Directory.Exists(AppGlobals.CurrentFileName & "\dat") Or IO.File.Exists(AppGlobals.CurrentFileName & "\ahdr.dat") Then
-                AppGlobals.LastError = ""
+                AppGlobals.LastError = "loading"
                 AppGlobals.ElapsedTimer = Stopwatch.StartNew
                 GetTimer1.Start()
                 Enabled = False

@@ -450,7 +450,7 @@ Partial Public Class MapConvForm
 
     End Sub
 
-    Private Sub SaveButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveMapMenuItem.Click
 
         ' Nothing happens unless IsVerbose is set.
         If AppGlobals.IsVerbose Then

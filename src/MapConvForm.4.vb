@@ -351,20 +351,20 @@ Partial Public Class MapConvForm
 
 #Region " Events "
 
-    Private Sub OnWorkerCompleted(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnWorkerCompleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetTimer1.Tick
         ' Only index 6 finishes the run. LastError then picks whether loading or saving is wrapped
         ' up.
         If AppGlobals.CurrentIndex = 6 Then
             GetTimer1.Stop()
             If AppGlobals.LastError = "loading" Then
                 ThreadsLoadingEnd()
-            ElseIf AppGlobals.LastError = "saving" Then
+            ElseIf AppGlobals.LastError = StringDecryptor.DecryptString(-596710105) Then
                 ThreadsSavingEnd()
             End If
         End If
     End Sub
 
-    Private Sub OnWorkerProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs)
+    Private Sub OnWorkerProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles GetBackgroundWorker1.ProgressChanged
 
         ProgressBar.Value = e.ProgressPercentage
         ' Shows progress as a percentage of Maximum. For example, a value of 30 out of 120 gives
@@ -373,31 +373,31 @@ Partial Public Class MapConvForm
 
     End Sub
 
-    Private Sub OnGridSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnGridSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MapGrid.SelectionChanged
         SelectionChanged()
     End Sub
 
-    Private Sub OnLayerSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnLayerSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetDataGridView1.SelectionChanged
         SelectionChanged()
     End Sub
 
-    Private Sub OnOverlayChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnOverlayChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetDataGridView2.SelectionChanged
         SelectionChanged()
     End Sub
 
-    Private Sub OnFilterChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnFilterChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetDataGridView3.SelectionChanged
         SelectionChanged()
     End Sub
 
-    Private Sub OnSearchChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSearchChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetDataGridView4.SelectionChanged
         SelectionChanged()
     End Sub
 
-    Private Sub OnSelectionRefreshed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSelectionRefreshed(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetDataGridView5.SelectionChanged
         SelectionChanged()
     End Sub
 
-    Private Sub OnRegenGridsCleared(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnRegenGridsCleared(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetToolStripMenuItem4.Click, GetButton8.Click
 
         ' The grids are cleared and refilled only in verbose mode.
         If AppGlobals.IsVerbose = True Then
@@ -412,12 +412,12 @@ Partial Public Class MapConvForm
 
     End Sub
 
-    Private Sub OnRegenReloaded(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnRegenReloaded(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetTabControl1.SelectedIndexChanged
         LoadRegenMap()
         SelectionChanged()
     End Sub
 
-    Private Sub OnRegenReloadedWithSelection(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnRegenReloadedWithSelection(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetCheckBox1.CheckedChanged
         LoadRegenMap()
         SelectionChanged()
     End Sub
@@ -426,7 +426,7 @@ Partial Public Class MapConvForm
 
 #Region " Selection "
 
-    Private Sub OnDeleteRowsClicked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDeleteRowsClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetButton7.Click
 
         DeleteRows()
 
@@ -457,7 +457,7 @@ Partial Public Class MapConvForm
         SelectionChanged()
     End Sub
 
-    Public Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetButton2.Click
         My.Forms.DxtConverter1.Show()
     End Sub
 

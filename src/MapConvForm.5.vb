@@ -5,7 +5,7 @@ Partial Public Class MapConvForm
 
 
 #Region "Regen Procedures"
-    Sub AddRegen_Btn()
+    Sub AddRegen_Btn() Handles GetButton1.Click
         If AppGlobals.IsVerbose Then DodajKord()
     End Sub
 
@@ -177,7 +177,7 @@ Partial Public Class MapConvForm
 
 #Region "MapMouse"
 
-    Private Sub PaintBrushOnClick(ByVal e As Object, ByVal x As MouseEventArgs)
+    Private Sub PaintBrushOnClick(ByVal e As Object, ByVal x As MouseEventArgs) Handles MapPictureBox.MouseClick
         If AppGlobals.IsVerbose Then
             If MainTabs.SelectedIndex = 1 Then
                 DodajKord()
@@ -194,7 +194,7 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub UpdateCursorOnMove(ByVal e As Object, ByVal x As MouseEventArgs)
+    Private Sub UpdateCursorOnMove(ByVal e As Object, ByVal x As MouseEventArgs) Handles MapPictureBox.MouseMove
         If AppGlobals.IsVerbose Then
             ' Converts screen pixels to map units. Example: with Skala 2, mouse X 300 gives 150.
             ' The division is not integral, so the text can hold a fraction.
@@ -226,7 +226,7 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub UpdateCursorShape(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UpdateCursorShape(ByVal sender As Object, ByVal e As System.EventArgs) Handles MapPictureBox.MouseEnter
         If MainTabs.SelectedIndex = 1 Then
             ' The cursor ellipse covers minus to plus Iteration by minus to plus Limit at the
             ' current zoom, which is the area a scattered add can reach. Example: Iteration 5 at
@@ -253,32 +253,32 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub ResetCursor(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ResetCursor(ByVal sender As Object, ByVal e As System.EventArgs) Handles MapPictureBox.MouseLeave
         Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 
-    Private Sub BeginDrawing(ByVal e As Object, ByVal x As MouseEventArgs)
+    Private Sub BeginDrawing(ByVal e As Object, ByVal x As MouseEventArgs) Handles MapPictureBox.MouseDown
         AppGlobals.IsConverting = True
     End Sub
 
-    Private Sub EndDrawing(ByVal e As Object, ByVal x As MouseEventArgs)
+    Private Sub EndDrawing(ByVal e As Object, ByVal x As MouseEventArgs) Handles MapPictureBox.MouseUp
         AppGlobals.IsConverting = False
     End Sub
 
-    Private Sub UseGrayBrush(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UseGrayBrush(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetRadioButton4.Click
         AppGlobals.GrayBrush = Brushes.Gray
     End Sub
 
-    Private Sub UseGreenBrush(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UseGreenBrush(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetRadioButton3.Click
         ' Every paint call uses GrayBrush, so each colour choice is stored in that one field.
         AppGlobals.GrayBrush = Brushes.Green
     End Sub
 
-    Private Sub UseBlueBrush(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UseBlueBrush(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetRadioButton1.Click
         AppGlobals.GrayBrush = Brushes.Blue
     End Sub
 
-    Private Sub UseYellowBrush(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UseYellowBrush(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetRadioButton2.Click
         AppGlobals.GrayBrush = Brushes.Yellow
     End Sub
 
@@ -286,7 +286,7 @@ Partial Public Class MapConvForm
 
 #Region "Menu Func"
 
-    Private Sub LoadMapImage(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LoadMapImage(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetButton3.Click
         If AppGlobals.ConvertedBitmap Is Nothing Then Exit Sub
         Me.Enabled = False
         Try
@@ -304,7 +304,7 @@ Partial Public Class MapConvForm
         Me.Enabled = True
     End Sub
 
-    Private Sub SaveOverlayImage(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveOverlayImage(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetButton6.Click
         If AppGlobals.IsVerbose And Not GetPictureBox1.Image Is Nothing Then
             'File browser settings (png files only + optional filename)
             AppGlobals.SaveDialog.FileName = "AtributeImg" 'optional filename
@@ -319,7 +319,7 @@ Partial Public Class MapConvForm
     End Sub
 
     'open atribute image
-    Private Sub LoadOverlayImage(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LoadOverlayImage(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetButton5.Click
         If Not AppGlobals.IsVerbose Then Exit Sub
         'File browser settings (png files only + optional filename)
         AppGlobals.OpenDialog.FileName = "AtributeImg" 'optional filename
@@ -331,7 +331,7 @@ Partial Public Class MapConvForm
     End Sub
 
     'read atribute img
-    Private Sub CaptureMapColors(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CaptureMapColors(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetButton4.Click
         If Not GetPictureBox1.Image Is Nothing Then
             Me.Enabled = False
             ' The converted result is what LoadMapImage requires before it will load.
@@ -340,23 +340,23 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub LoadFirstMobFile(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LoadFirstMobFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetToolStripMenuItem7.Click
         LoadRegenFile("monster.txt", MapGrid)
     End Sub
 
-    Private Sub LoadSecondMobFile(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LoadSecondMobFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetToolStripMenuItem8.Click
         LoadRegenFile("metin.txt", GetDataGridView1)
     End Sub
 
-    Private Sub LoadThirdMobFile(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LoadThirdMobFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetToolStripMenuItem9.Click
         LoadRegenFile("stone.txt", GetDataGridView2)
     End Sub
 
-    Private Sub LoadFourthMobFile(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LoadFourthMobFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetToolStripMenuItem10.Click
         LoadRegenFile("boss.txt", GetDataGridView3)
     End Sub
 
-    Private Sub LoadTownFile(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LoadTownFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetToolStripMenuItem11.Click
         LoadRegenFileTown("city.txt")
     End Sub
 

@@ -26,7 +26,7 @@ Partial Public Class MapConvForm
             Next
         Catch ex As Exception : AddErrorLog(ex.Message) : End Try
     End Sub
-    Private Sub LoadFolderClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub LoadFolderClick(ByVal e As Object, ByVal x As EventArgs) Handles ToolStripMenuItem6.Click
         If AppGlobals.IsVerbose = True Then
             AppGlobals.FolderDialog.ShowNewFolderButton = False
             If AppGlobals.FolderDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -68,7 +68,7 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub SaveRegenGrid1Click(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub SaveRegenGrid1Click(ByVal e As Object, ByVal x As EventArgs) Handles GetToolStripMenuItem13.Click
         If AppGlobals.IsVerbose = True Then
             AppGlobals.SaveDialog.FileName = "regen.txt"
             AppGlobals.SaveDialog.InitialDirectory = 0
@@ -81,7 +81,7 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub SaveRegenGrid2Click(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub SaveRegenGrid2Click(ByVal e As Object, ByVal x As EventArgs) Handles GetToolStripMenuItem14.Click
         If AppGlobals.IsVerbose = True Then
             AppGlobals.SaveDialog.FileName = "mobregen_vehicle.txt"
             AppGlobals.SaveDialog.InitialDirectory = 0
@@ -93,7 +93,7 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub SaveRegenGrid3Click(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub SaveRegenGrid3Click(ByVal e As Object, ByVal x As EventArgs) Handles GetToolStripMenuItem15.Click
         If AppGlobals.IsVerbose = True Then
             AppGlobals.SaveDialog.FileName = "mobregen.txt"
             AppGlobals.SaveDialog.InitialDirectory = 0
@@ -105,7 +105,7 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub SaveRegenGrid4Click(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub SaveRegenGrid4Click(ByVal e As Object, ByVal x As EventArgs) Handles ToolStripMenuItem16.Click
         If AppGlobals.IsVerbose = True Then
             AppGlobals.SaveDialog.FileName = "mobregen_quest_vehicle.txt"
             AppGlobals.SaveDialog.InitialDirectory = 0
@@ -117,7 +117,7 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub SaveRegenGrid5Click(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub SaveRegenGrid5Click(ByVal e As Object, ByVal x As EventArgs) Handles GetToolStripMenuItem17.Click
         If AppGlobals.IsVerbose = True Then
             AppGlobals.SaveDialog.FileName = "mobregen_assign.txt"
             AppGlobals.SaveDialog.InitialDirectory = 0
@@ -135,56 +135,56 @@ Partial Public Class MapConvForm
     ''' The file name passed in is both the dialog's default name and, for "attribute.png", a switch
     ''' inside ExportImage.
     ''' </summary>
-    Private Sub ExportMapPngClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ExportMapPngClick(ByVal e As Object, ByVal x As EventArgs) Handles SettingsMenuItem.Click
         ExportImage("output.tga", AppGlobals.ConvertedBitmap)
     End Sub
-    Private Sub ExportMapRawClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ExportMapRawClick(ByVal e As Object, ByVal x As EventArgs) Handles FitMenuItem.Click
         ExportImage("Heightmap.raw", AppGlobals.SourceBitmap, AppGlobals.TargetBitmap)
     End Sub
-    Private Sub ExportLayer1PngClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ExportLayer1PngClick(ByVal e As Object, ByVal x As EventArgs) Handles MenuItem4.Click
         ExportImage("ShadowLayer.png", AppGlobals.HighlightBitmap)
     End Sub
-    Private Sub ExportLayer2PngClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ExportLayer2PngClick(ByVal e As Object, ByVal x As EventArgs) Handles RecentMenuItem.Click
         ExportImage("Attribute.png", AppGlobals.OverlayBitmap)
     End Sub
-    Private Sub ExportLayer3PngClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ExportLayer3PngClick(ByVal e As Object, ByVal x As EventArgs) Handles AboutMenuItem.Click
         ExportImage("MiniMap.png", AppGlobals.TileBitmap)
     End Sub
-    Private Sub ExportLayer4RawClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ExportLayer4RawClick(ByVal e As Object, ByVal x As EventArgs) Handles GetMenuItem2.Click
         ExportImage("Water.raw", AppGlobals.ScaledBitmap, AppGlobals.ThumbnailBitmap)
     End Sub
-    Private Sub ExportLayer5PngClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ExportLayer5PngClick(ByVal e As Object, ByVal x As EventArgs) Handles ZoomInMenuItem.Click
         ExportImage("ReflectionMap.png", AppGlobals.MaskBitmap)
     End Sub
-    Private Sub ExportLayer6PngClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ExportLayer6PngClick(ByVal e As Object, ByVal x As EventArgs) Handles ZoomOutMenuItem.Click
         ' PreviewBitmap is not used for this name. ExportImage exports ConvertedBitmap instead.
         ExportImage("attribute.png", AppGlobals.PreviewBitmap)
     End Sub
 
-    Private Sub ImportMapPngClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ImportMapPngClick(ByVal e As Object, ByVal x As EventArgs) Handles ReloadMenuItem.Click
         ' PNG imports return a new bitmap, so the global must be reassigned. Raw imports below
         ' write into the existing bitmaps instead.
         AppGlobals.ConvertedBitmap = ImportPngImage("output.tga", AppGlobals.ConvertedBitmap)
     End Sub
-    Private Sub ImportMapRawClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ImportMapRawClick(ByVal e As Object, ByVal x As EventArgs) Handles ToolsMenuItem2.Click
         ImportRawImage("Heightmap.raw", AppGlobals.SourceBitmap, AppGlobals.TargetBitmap)
     End Sub
-    Private Sub ImportLayer1PngClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ImportLayer1PngClick(ByVal e As Object, ByVal x As EventArgs) Handles CloseMenuItem.Click
         AppGlobals.HighlightBitmap = ImportPngImage("ShadowLayer.png", AppGlobals.HighlightBitmap)
     End Sub
-    Private Sub ImportLayer2PngClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ImportLayer2PngClick(ByVal e As Object, ByVal x As EventArgs) Handles OpenMenuItem.Click
         AppGlobals.OverlayBitmap = ImportPngImage("Attribute.png", AppGlobals.OverlayBitmap)
     End Sub
-    Private Sub ImportLayer3PngClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ImportLayer3PngClick(ByVal e As Object, ByVal x As EventArgs) Handles ToolsMenuItem6.Click
         AppGlobals.TileBitmap = ImportPngImage("MiniMap.png", AppGlobals.TileBitmap)
     End Sub
-    Private Sub ImportLayer4RawClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ImportLayer4RawClick(ByVal e As Object, ByVal x As EventArgs) Handles ToolsMenuItem7.Click
         ImportRawImage("Water.raw", AppGlobals.ScaledBitmap, AppGlobals.ThumbnailBitmap)
     End Sub
-    Private Sub ImportLayer5PngClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ImportLayer5PngClick(ByVal e As Object, ByVal x As EventArgs) Handles NewMenuItem.Click
         AppGlobals.MaskBitmap = ImportPngImage("ReflectionMap.png", AppGlobals.MaskBitmap)
     End Sub
-    Private Sub ImportColorMapClick(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ImportColorMapClick(ByVal e As Object, ByVal x As EventArgs) Handles PrintMenuItem.Click
         If AppGlobals.IsVerbose = True Then
             Try
                 Me.Enabled = False
@@ -456,20 +456,20 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub DrawCursorGrid2Click(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub DrawCursorGrid2Click(ByVal e As Object, ByVal x As EventArgs) Handles GetNumericUpDown2.ValueChanged
         ' The bitmap is 2 pixels larger than the brush so the 1-pixel circle drawn at offset 1 is
         ' not clipped. For example, size 5 with Skala 2 gives a 10-pixel circle in a 12x12 cursor.
         If MainTabs().SelectedIndex = 2 Then : Dim BrushSize As Integer = GetNumericUpDown2().Value * Skala() : Dim FilBrush As New Bitmap(BrushSize + 2, BrushSize + 2) : Dim GrafikBrush As Graphics : GrafikBrush = Graphics.FromImage(FilBrush)
             GrafikBrush.DrawEllipse(New Pen(Color.Red, 1), New Rectangle(1, 1, BrushSize, BrushSize)) : Me.Cursor = New Cursor(FilBrush.GetHicon)
         End If
     End Sub
-    Private Sub DrawCursorGrid5Click(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub DrawCursorGrid5Click(ByVal e As Object, ByVal x As EventArgs) Handles NumericUpDown10.ValueChanged
         If MainTabs().SelectedIndex = 5 Then : Dim BrushSize As Integer = NumericUpDown10().Value * Skala() : Dim FilBrush As New Bitmap(BrushSize + 2, BrushSize + 2) : Dim GrafikBrush As Graphics : GrafikBrush = Graphics.FromImage(FilBrush)
             GrafikBrush.DrawEllipse(New Pen(Color.Red, 1), New Rectangle(1, 1, BrushSize, BrushSize)) : Me.Cursor = New Cursor(FilBrush.GetHicon)
         End If
     End Sub
 
-    Private Sub ViewSelectionChanged(ByVal e As Object, ByVal x As EventArgs)
+    Private Sub ViewSelectionChanged(ByVal e As Object, ByVal x As EventArgs) Handles MainTabs.SelectedIndexChanged
         If AppGlobals.IsVerbose = True Then
             Select Case MainTabs().SelectedIndex
                 Case 0

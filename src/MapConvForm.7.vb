@@ -32,7 +32,7 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub ExportMapFiles(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ExportMapFiles(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpMenuItem.Click
         If IsVerbose Then
             Me.Enabled = False
             Try
@@ -128,7 +128,7 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub LaunchMapTool(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LaunchMapTool(ByVal sender As Object, ByVal e As System.EventArgs) Handles MainMenuItem5.Click
         If IsVerbose Then
             ' The tool is started only when the level's data folder and all six ShipProperty.ini
             ' files exist.
@@ -152,7 +152,7 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub OpenMapFile(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenMapFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExportMenuItem.Click
         MainTabs.SelectedIndex = 0
         Dim MapInfo() As String = New String(1) {}
 
@@ -171,8 +171,8 @@ Partial Public Class MapConvForm
                 ' writes (header, size, then fixed keys). A short or LF-only file throws on the
                 ' index access, and the catch logs it.
                 Dim Info As String() = InfoFile.Split(New String() {vbCrLf}, StringSplitOptions.None)
-                ' The header suffix names the level subfolder, so the product name must match the
-                ' one used at export.
+                ' The header suffix is the map's name, so the product name must match the one used
+                ' at export.
                 TargetTextBox.Text = Info(0).Replace("#mapinfo.ini generated with " & My.Application.Info.ProductName & " ", String.Empty)
                 ' For example, "map_size = 64x48" becomes {"64", "48"}.
                 MapInfo = Info(1).Replace("map_size = ", String.Empty).Split(CChar("x"))
@@ -191,7 +191,7 @@ Partial Public Class MapConvForm
 
 
                 'Now converting maps
-                Dim InfoPath As String = IO.Path.GetDirectoryName(OpenDialog.FileName) & "\" & TargetTextBox.Text
+                Dim InfoPath As String = IO.Path.GetDirectoryName(OpenDialog.FileName)
                 If IO.File.Exists(InfoPath & "\water_surface.bmp") Then
                     ConvertedBitmap = LoadImageFile(InfoPath & "\water_surface.bmp")
                 End If
@@ -337,7 +337,7 @@ Partial Public Class MapConvForm
         Next
     End Sub
 
-    Private Sub SaveRegenToFolder(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveRegenToFolder(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetToolStripMenuItem12.Click
         If IsVerbose Then
             Me.Enabled = False
 
@@ -371,11 +371,11 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub OnViewChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnViewChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FormatComboBox.SelectedIndexChanged
         SelectedView()
     End Sub
 
-    Private Sub ResizePictureBox(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ResizePictureBox(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetTrackBar1.ValueChanged
         ' The size is recomputed from the image each time, so zoom changes never build on an
         ' earlier scaled size.
         If Not MapPictureBox.Image Is Nothing And IsVerbose Then
@@ -383,11 +383,11 @@ Partial Public Class MapConvForm
         End If
     End Sub
 
-    Private Sub OpenSubForm(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenSubForm(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetToolStripMenuItem18.Click
         NewMapForm.Show()
     End Sub
 
-    Private Sub CreateEmptyMap(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CreateEmptyMap(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetToolStripMenuItem19.Click
         If IsVerbose Then
             If IO.Directory.Exists(LVLDir & TargetTextBox.Text & "\data\ShipWith2CannonL\") Then 'Create lowdeepinfos only if everything exists
                 Try

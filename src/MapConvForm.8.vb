@@ -15,21 +15,21 @@ Partial Public Class MapConvForm
         ' since the form started.
         File.WriteAllText(StringDecryptor.DecryptString(-596711595), _logBuilder.ToString())
     End Sub
-    Private Sub ShowErrorLog(sender As Object, e As EventArgs)
+    Private Sub ShowErrorLog(sender As Object, e As EventArgs) Handles ErrorLogToolStripMenuItem.Click
         ERROR_LOG.RichTextBox1.Text = File.ReadAllText(StringDecryptor.DecryptString(-596711595))
         ERROR_LOG.Show()
     End Sub
 #End Region
 
 #Region "Help online"
-    Private Sub StartWorker(sender As Object, e As EventArgs)
+    Private Sub StartWorker(sender As Object, e As EventArgs) Handles GetMenuItem19.Click
         BackgroundWorker2.WorkerReportsProgress = True
         BackgroundWorker2.RunWorkerAsync()
     End Sub
-    Private Sub OpenLink(sender As Object, e As EventArgs)
+    Private Sub OpenLink(sender As Object, e As EventArgs) Handles GetMenuItem18.Click
         Process.Start(StringDecryptor.DecryptString(-596712364))
     End Sub
-    Private Sub CheckVersion(ByVal sender As Object, ByVal e As DoWorkEventArgs)
+    Private Sub CheckVersion(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles BackgroundWorker2.DoWork
         GetToolStripLabel1.Text = SharedState.GetText(11)
         Dim LatestVer As String
         Dim Client As New WebClient()
@@ -54,7 +54,7 @@ Partial Public Class MapConvForm
 #End Region
 
 #Region "Status Obiektów"
-    Sub ObjectsData_SelectionChanged(sender As Object, e As EventArgs)
+    Sub ObjectsData_SelectionChanged(sender As Object, e As EventArgs) Handles GetGrid6.SelectionChanged
         If IsVerbose Then
             ' RetryCount holds the selection size from the previous call. When the selection
             ' shrinks, every object is redrawn in red first so markers for deselected rows lose
@@ -95,25 +95,25 @@ Partial Public Class MapConvForm
         Next
         OutputGraphics.Dispose()
     End Sub
-    Private Sub OnUserDeletingRow(sender As Object, e As DataGridViewRowCancelEventArgs)
+    Private Sub OnUserDeletingRow(sender As Object, e As DataGridViewRowCancelEventArgs) Handles MapGrid.UserDeletingRow
         DeleteRows()
     End Sub
-    Private Sub RowDeleteConfirmed(sender As Object, e As DataGridViewRowCancelEventArgs)
+    Private Sub RowDeleteConfirmed(sender As Object, e As DataGridViewRowCancelEventArgs) Handles GetDataGridView1.UserDeletingRow
         DeleteRows()
     End Sub
-    Private Sub RowDeleteAlternate(sender As Object, e As DataGridViewRowCancelEventArgs)
+    Private Sub RowDeleteAlternate(sender As Object, e As DataGridViewRowCancelEventArgs) Handles GetDataGridView2.UserDeletingRow
         DeleteRows()
     End Sub
-    Private Sub RowDeleteFallback(sender As Object, e As DataGridViewRowCancelEventArgs)
+    Private Sub RowDeleteFallback(sender As Object, e As DataGridViewRowCancelEventArgs) Handles GetDataGridView3.UserDeletingRow
         DeleteRows()
     End Sub
-    Private Sub RowDeleteRequested(sender As Object, e As DataGridViewRowCancelEventArgs)
+    Private Sub RowDeleteRequested(sender As Object, e As DataGridViewRowCancelEventArgs) Handles GetDataGridView4.UserDeletingRow
         DeleteRows()
     End Sub
 #End Region
 
 #Region "WorldEditor Import"
-    Private Sub SaveRecoloredMap(sender As Object, e As EventArgs)
+    Private Sub SaveRecoloredMap(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
         If IsVerbose And MaskBitmap IsNot Nothing Then
             Enabled = False
             Try
@@ -153,7 +153,7 @@ Partial Public Class MapConvForm
             Enabled = True
         End If
     End Sub
-    Private Sub LoadRecoloredMap(sender As Object, e As EventArgs)
+    Private Sub LoadRecoloredMap(sender As Object, e As EventArgs) Handles TilekolorpngrawToolStripMenuItem.Click
         If IsVerbose And MaskBitmap IsNot Nothing Then
             Enabled = False
             Try
@@ -208,7 +208,7 @@ Partial Public Class MapConvForm
 #End Region
 
 #Region "WorldEditor heightmap Paste"
-    Private Sub ClampCellValue(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub ClampCellValue(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
         If IsVerbose Then
             Try
                 If e.ColumnIndex = 0 Then
@@ -229,7 +229,7 @@ Partial Public Class MapConvForm
 #End Region
 
 #Region "WorldEditor update na mapie"
-    Private Sub DrawCurrentCellMarker(sender As Object, e As EventArgs)
+    Private Sub DrawCurrentCellMarker(sender As Object, e As EventArgs) Handles DataGridView1.CurrentCellChanged
         If IsVerbose Then
             Try
                 'Plik mapy
@@ -254,7 +254,7 @@ Partial Public Class MapConvForm
 
 
 #Region "Mapa skalowanie zdjecia i picture box"
-    Private Sub OnScaleCheckChanged(sender As Object, e As EventArgs)
+    Private Sub OnScaleCheckChanged(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
         If CheckBox2.Checked Then
             SetTrackBar1.Enabled = False
         Else
@@ -281,11 +281,11 @@ Partial Public Class MapConvForm
         If IsVerbose Then Pic1Size()
     End Sub
 
-    Private Sub SetBlackBrush(sender As Object, e As EventArgs)
+    Private Sub SetBlackBrush(sender As Object, e As EventArgs) Handles RadioButton8.Click
         GrayBrush = Brushes.Black
     End Sub
 
-    Private Sub SetWhiteBrush(sender As Object, e As EventArgs)
+    Private Sub SetWhiteBrush(sender As Object, e As EventArgs) Handles RadioButton7.Click
         GrayBrush = Brushes.White
     End Sub
 #End Region

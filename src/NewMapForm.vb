@@ -32,6 +32,7 @@ Public Class NewMapForm
             TBXMap.SourceTextBox.Text = Me.BasePositionYBox.Text
             TBXMap.YTextBox.Text = Me.TextureSetBox.Text
             TBXMap.XTextBox.Text = Me.EnvironmentBox.Text
+            TBXMap.CreateWaterCol()
             TBXMap = Nothing
 
             ' The outer Bitmap gives a non-indexed copy of the 8bpp image, because
