@@ -195,7 +195,7 @@ Partial Public Class MapConvForm
                 ' output is removed first.
                 IfExistDelete(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1) & Map_File_MinimapTarget)
                 System.IO.Directory.CreateDirectory(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1))
-                Bitmap_Full.Save(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1) & Map_File_Minimap)
+                Bitmap_Full.Save(ImagePath(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1) & Map_File_Minimap))
 
                 ' RenameFile takes a bare file name, so the renamed file stays in the same area
                 ' folder.
@@ -258,7 +258,7 @@ Partial Public Class MapConvForm
                 IfExistDelete(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1) & Map_File_ShadowDDSTarget)
                 System.IO.Directory.CreateDirectory(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1))
 
-                Bitmap_Full.Save(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1) & Map_File_ShadowDDS)
+                Bitmap_Full.Save(ImagePath(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1) & Map_File_ShadowDDS))
 
                 My.Computer.FileSystem.RenameFile(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1) & Map_File_ShadowDDS, Map_ImageDX9Filename)
                 GetBackgroundWorker1.ReportProgress(ProgressBar.Value + 1)

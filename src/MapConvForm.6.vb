@@ -32,7 +32,7 @@ Partial Public Class MapConvForm
             If AppGlobals.FolderDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Me.Enabled = False
                 Try
-                    AppGlobals.StatusText = AppGlobals.FolderDialog.SelectedPath
+                    AppGlobals.StatusText = AppGlobals.FolderDialog.SelectedPath & BackSlash
                     ' All grids are cleared before loading, so a reload never appends. A grid
                     ' whose file is absent stays empty.
                     MapGrid().Rows.Clear()
@@ -301,11 +301,10 @@ Partial Public Class MapConvForm
                     Next
                 Next
             Else
-                ' The bounds come from MapSizeX/MapSizeY text, not from the image, and are
-                ' inclusive. With a size of 2 the loop covers 0 through 510, i.e. 511 pixels per
-                ' side.
-                For Y As Integer = 0 To MapSizeY.Text * 255
-                    For X As Integer = 0 To MapSizeX.Text * 255
+                ' The bounds come from MapSizeX/MapSizeY text, not from the image: 256 pixels for
+                ' each area, so a size of 2 covers 0 through 511.
+                For Y As Integer = 0 To MapSizeY.Text * 256 - 1
+                    For X As Integer = 0 To MapSizeX.Text * 256 - 1
                         Value = ImageMap.getColor(X, Y).ToArgb
                         ' Only exact ARGB matches map back to 0..5, and anything else becomes 6.
                         ' Color.Green is (0,128,0), not pure green. The colours written by the
@@ -390,11 +389,12 @@ Partial Public Class MapConvForm
                 Case 0
                     Text.Append("regen = [").AppendLine()
                     Text.Append("    [ Pos_x,  Pos_y,Radius, Mob_Count, Mob_ID ,Rest_x, Rest_y, Attacked_x, Attacked_y,Layer] ").AppendLine()
-                    ' Every cell is followed by a space, so each line ends with a trailing space.
-                    ' A row whose cells are all empty still produces a line of spaces.
+                    ' Every cell is followed by a tab, the separator LoadRegenFromFile splits on, so
+                    ' each line ends with a trailing tab. A row whose cells are all empty still
+                    ' produces a line of tabs.
                     For Each Row As DataGridViewRow In Regen.Rows
                         For Each Cell As DataGridViewCell In Row.Cells
-                            Text.Append(Cell.Value & " ")
+                            Text.Append(Cell.Value & vbTab)
                         Next
                         Text.AppendLine()
                     Next
@@ -403,7 +403,7 @@ Partial Public Class MapConvForm
                     Text.Append("    [ Pos_x,  Pos_y,Radius, Mob_Count, Mob_ID ,Rest_x, Rest_y, Attacked_x, Attacked_y,Layer] ").AppendLine()
                     For Each Row As DataGridViewRow In Regen.Rows
                         For Each Cell As DataGridViewCell In Row.Cells
-                            Text.Append(Cell.Value & " ")
+                            Text.Append(Cell.Value & vbTab)
                         Next
                         Text.AppendLine()
                     Next

@@ -75,15 +75,15 @@ Partial Public Class MapConvForm
                 IfExistDelete(LVLDir & TargetTextBox.Text & "\water_deep_water.bmp")
 
                 'saving bitmaps
-                SourceBitmap.Save(LVLDir & TargetTextBox.Text & "\ground_surface1.bmp")
-                TargetBitmap.Save(LVLDir & TargetTextBox.Text & "\ground_surface2.bmp")
-                OverlayBitmap.Save(LVLDir & TargetTextBox.Text & "\ground_detail.bmp")
-                ConvertedBitmap.Save(LVLDir & TargetTextBox.Text & "\water_surface.bmp")
-                HighlightBitmap.Save(LVLDir & TargetTextBox.Text & "\water_detail2.bmp")
-                ScaledBitmap.Save(LVLDir & TargetTextBox.Text & "\water_deep_detail.bmp")
-                ThumbnailBitmap.Save(LVLDir & TargetTextBox.Text & "\water_deep_blend1.bmp")
-                TileBitmap.Save(LVLDir & TargetTextBox.Text & "\water_deep_blend2.bmp")
-                MaskBitmap.Save(LVLDir & TargetTextBox.Text & "\water_deep_water.bmp")
+                SourceBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\ground_surface1.bmp"))
+                TargetBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\ground_surface2.bmp"))
+                OverlayBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\ground_detail.bmp"))
+                ConvertedBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_surface.bmp"))
+                HighlightBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_detail2.bmp"))
+                ScaledBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_deep_detail.bmp"))
+                ThumbnailBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_deep_blend1.bmp"))
+                TileBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_deep_blend2.bmp"))
+                MaskBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_deep_water.bmp"))
 
                 'Now saving mapinfo.ini
                 Dim INIFile As String = "#mapinfo.ini generated with " & My.Application.Info.ProductName & " " & TargetTextBox.Text & vbCrLf
@@ -310,7 +310,7 @@ Partial Public Class MapConvForm
     ''' Without it, the later IfExistDelete and Save calls on these same paths would fail.
     ''' </summary>
     Public Function LoadImageFile(ByVal path As String)
-        Dim dummyImg As New Bitmap(path)
+        Dim dummyImg As New Bitmap(ImagePath(path))
         Dim dummyImg2 As New Bitmap(CType(dummyImg, Image))
         dummyImg.Dispose()
 

@@ -4,10 +4,10 @@
 ''' RenameFile takes a bare name.
 ''' </summary>
 Module MapPaths
-    Public ReadOnly MainPath As String = Application.StartupPath
-    Public ReadOnly LVLDir As String = MainPath & "\export\"
-    Public ReadOnly ToolDir As String = MainPath & "\tools\"
-    Public ReadOnly Map_SavePos As String = MainPath & "\maps\"
+    Public MainPath As String = Application.StartupPath
+    Public LVLDir As String = MainPath & "\export\"
+    Public ToolDir As String = MainPath & "\tools\"
+    Public Map_SavePos As String = MainPath & "\maps\"
     Public Const BackSlash As String = "\"
     Public Const DataFolderText As String = "dat"
     Public Const Global_PictureboxStatus As String = "{0}% completed"
@@ -41,4 +41,12 @@ Module MapPaths
     Public Const Map_File_Planetloc As String = "\planetloc.txt"
     Public Const Map_File_PlanetRegen As String = "\planetregen.txt"
     Public Const Map_FileMapDefinitions As String = "\mapdefinitions.txt"
+
+    ''' <summary>
+    ''' GDI+ opens and writes image files itself, past Mono's MONO_IOMAP, so a path handed to it
+    ''' gets the platform's own separator in place of "\".
+    ''' </summary>
+    Public Function ImagePath(ByVal path As String) As String
+        Return path.Replace("\"c, IO.Path.DirectorySeparatorChar)
+    End Function
 End Module
