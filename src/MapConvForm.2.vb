@@ -9,19 +9,19 @@ Partial Public Class MapConvForm
         ' Errors are logged rather than rethrown, so the increment below still runs when the load
         ' fails.
         Try : LoadShadowMap() : Catch ex As Exception : AddErrorLog("error while loading loading shadowmap : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadLoad2Start()
         GetToolStripLabel1.Text = "loading " & "tile infos"
         Try : LoadTile() : Catch ex As Exception : AddErrorLog("error while loading loading tile : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadLoad3Start()
         GetToolStripLabel1.Text = "loading " & "attr.dat"
         Try : LoadAttr() : Catch ex As Exception : AddErrorLog("error while loading loading attr.dat : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     ''' <summary>
@@ -32,7 +32,7 @@ Partial Public Class MapConvForm
         GetToolStripLabel1.Text = "loading " & "ahdr.dat(height), resource and object"
         Try : LoadHeight() : Catch ex As Exception : AddErrorLog("error while loading loading a(h)dr.dat : " & ex.Message) : End Try
         Try : LoadObjects() : Catch ex As Exception : AddErrorLog("error while loading loading huge dat : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadLoad5Start()
@@ -40,14 +40,14 @@ Partial Public Class MapConvForm
         Try : LoadShadowMapDDS() : Catch ex As Exception : AddErrorLog("error while loading loading shadowmapDDS : " & ex.Message) : End Try
         GetToolStripLabel1.Text = "loading " & "minimapmask.tga"
         Try : LoadMinimap() : Catch ex As Exception : AddErrorLog("error while loading loading minimap : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadLoad6Start()
         GetToolStripLabel1.Text = "loading " & "water.dat"
         Try : LoadAttr() : Catch ex As Exception : AddErrorLog("error while loading loading attr.dat : " & ex.Message) : End Try
         Try : LoadWater() : Catch ex As Exception : AddErrorLog("error while loading loading water.dat : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     ''' <summary>
@@ -88,25 +88,25 @@ Partial Public Class MapConvForm
     Public Sub ThreadSave1Start()
         GetToolStripLabel1.Text = "saving " & "shadowmap.bmp"
         Try : SaveShadowMap() : Catch ex As Exception : AddErrorLog("error while saving shadowmapDDS : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadSave2Start()
         GetToolStripLabel1.Text = "saving " & "tile infos"
         Try : SaveTile() : Catch ex As Exception : AddErrorLog("error while saving tile : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadSave3Start()
         GetToolStripLabel1.Text = "saving " & "attr.dat"
         Try : SaveAttr() : Catch ex As Exception : AddErrorLog("error while saving attr : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadSave4Start()
         GetToolStripLabel1.Text = "saving " & "ahdr.dat(height), resource and object"
         Try : SaveHeight() : Catch ex As Exception : AddErrorLog("error while saving height : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadSave5Start()
@@ -114,14 +114,14 @@ Partial Public Class MapConvForm
         Try : SaveShadowMapDDS() : Catch ex As Exception : AddErrorLog("error while saving shadowmapDDS : " & ex.Message) : End Try
         GetToolStripLabel1.Text = "saving " & "minimapmask.tga"
         Try : SaveMinimap() : Catch ex As Exception : AddErrorLog("error while saving minimap : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadSave6Start()
         GetToolStripLabel1.Text = "saving " & "water.dat"
         Try : SaveWater() : Catch ex As Exception : AddErrorLog("error while saving water : " & ex.Message) : End Try
         Try : SaveObjects() : Catch ex As Exception : AddErrorLog("error while saving huge dat : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadsSavingEnd()
