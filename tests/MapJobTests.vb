@@ -173,23 +173,22 @@ Public Class MapJobTests
     End Sub
 
     <Fact>
-    Public Sub LoadLogsAMissingAreaFileAndGoesOn()
+    Public Sub LoadLogsAMissingOrShortAreaFileAndGoesOn()
         OnUiThread(Sub()
-                       Dim main = NewMap(1, 1)
+                       Dim main = NewMap(2, 1)
                        Dim map = NewFolder() & "/island"
-                       Directory.CreateDirectory(map & "/dat")
+                       Directory.CreateDirectory(map)
                        WriteArea(map)
-                       File.Delete(map & "-596709583000000-596709779")
+                       File.Move(map & "-596709583000000-596709779", map & "-596709583001000-596709779")
                        File.WriteAllLines(map & "\obj000000.dat", {"x", "landscape_object", "100 -200 5"})
-                       AppGlobals.FolderDialog.SelectedPath = map
-                       Answer("ok")
-                       main.MenuItem1.PerformClick()
-                       WaitForThreads(main)
-                       Dim log = File.ReadAllText(LogFile)
-                       Assert.Contains("Error while reading the data file ", log)
-                       Assert.Contains("error while loading loading huge dat", log)
+                       File.WriteAllLines(map & "\obj001000.dat", {"landscape_object", "1 2 3", "rock", "a#b#c", "1"})
+                       AppGlobals.CurrentFileName = map
+                       main.LoadHeight()
+                       Assert.Contains("Error while reading the data file ", File.ReadAllText(LogFile))
+                       Assert.Equal(11, AppGlobals.SourceBitmap.GetPixel(128 + 1, 0).R)
+                       ' A marker within the last four lines of a file ends the whole object load.
+                       Assert.Throws(Of IndexOutOfRangeException)(Sub() main.LoadObjects())
                        Assert.Equal(0, main.GetGrid6.RowCount)
-                       Assert.Equal(4, AppGlobals.ConvertedBitmap.GetPixel(1, 0).R)
                    End Sub)
     End Sub
 

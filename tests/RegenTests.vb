@@ -112,7 +112,11 @@ Public Class RegenTests
                        main.GetCheckBox1.Checked = True
                        main.HeightUpDown.Value = 20
                        Raise(main.MapPictureBox, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 100, 100, 0))
+                       Raise(main.MapPictureBox, "OnMouseEnter", EventArgs.Empty)
+                       Assert.NotEqual(Cursors.Default, main.Cursor)
                        main.GetButton1.PerformClick()
+                       Raise(main.MapPictureBox, "OnMouseLeave", EventArgs.Empty)
+                       Assert.Equal(Cursors.Default, main.Cursor)
                        Assert.Equal(1, main.GetDataGridView1.RowCount)
                        Dim map = CType(main.MapPictureBox.Image, Bitmap)
                        Dim green = Color.LightGreen.ToArgb()
@@ -134,6 +138,9 @@ Public Class RegenTests
                        main.MapGrid.Rows(1).Selected = True
                        main.GetButton7.PerformClick()
                        Assert.Equal(1, main.MapGrid.RowCount)
+                       main.MapGrid.Rows(0).Selected = True
+                       Raise(main.MapGrid, "OnUserDeletingRow", New DataGridViewRowCancelEventArgs(main.MapGrid.Rows(0)))
+                       Assert.Equal(0, main.MapGrid.RowCount)
                        main.GetTabControl1.SelectedIndex = 5
                        main.GetDataGridView5.Rows(0).Selected = True
                        main.GetButton7.PerformClick()

@@ -105,6 +105,7 @@ Friend Module TestSupport
         While AppGlobals.CurrentIndex < 6 AndAlso DateTime.Now < until
             Thread.Sleep(10)
         End While
+        Assert.True(AppGlobals.CurrentIndex >= 6, "threads done: " & AppGlobals.CurrentIndex)
         WaitFor(Function() main.Enabled)
     End Sub
 
