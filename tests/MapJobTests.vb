@@ -67,6 +67,7 @@ Public Class MapJobTests
                        Assert.False(main.Enabled)
                        WaitForThreads(main)
                        Assert.StartsWith("Saving finished", main.GetToolStripLabel1.Text)
+                       Assert.Equal("100% completed", main.GetToolStripLabel2.Text)
 
                        Dim map = MapPaths.Map_SavePos & "Test_Map"
                        Assert.Contains("playerdata 1x1", File.ReadAllLines(map & "\regen.rmd"))

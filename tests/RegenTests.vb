@@ -175,6 +175,8 @@ Public Class RegenTests
                        main.MapGrid.ClearSelection()
                        main.MapGrid.Rows(0).Selected = True
                        Assert.Equal(Color.Yellow.ToArgb(), CType(main.MapPictureBox.Image, Bitmap).GetPixel(48, 48).ToArgb())
+                       main.MapGrid.ClearSelection()
+                       Assert.Equal(Color.Red.ToArgb(), CType(main.MapPictureBox.Image, Bitmap).GetPixel(48, 48).ToArgb())
                    End Sub)
     End Sub
 End Class
