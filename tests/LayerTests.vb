@@ -2,6 +2,15 @@ Imports System.IO
 
 ''' <summary>Exporting a layer to an image or raw file, and importing it back.</summary>
 Public Class LayerTests
+    ''' <summary>A 10 x 10 image, smaller than any layer.</summary>
+    Private Shared Function SmallImage() As String
+        Dim image = NewFolder() & "/small.png"
+        Using small As New Bitmap(10, 10)
+            small.Save(image, Imaging.ImageFormat.Png)
+        End Using
+        Return image
+    End Function
+
     <Fact>
     Public Sub ALayerExportsAsAnImageAndImportsBack()
         OnUiThread(Sub()
@@ -22,10 +31,7 @@ Public Class LayerTests
     Public Sub AnImageOfAnotherSizeIsRefused()
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
-                       Dim image = NewFolder() & "/small.png"
-                       Using small As New Bitmap(10, 10)
-                           small.Save(image, Imaging.ImageFormat.Png)
-                       End Using
+                       Dim image = SmallImage()
                        Dim before = AppGlobals.HighlightBitmap
                        Answer(image)
                        main.CloseMenuItem.PerformClick()
@@ -110,10 +116,7 @@ Public Class LayerTests
     Public Sub ARecolouredMapOfAnotherSizeIsLoggedAndLeftOut()
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
-                       Dim image = NewFolder() & "/tiles.png"
-                       Using small As New Bitmap(10, 10)
-                           small.Save(image, Imaging.ImageFormat.Png)
-                       End Using
+                       Dim image = SmallImage()
                        Dim before = AppGlobals.MaskBitmap
                        Answer(image)
                        main.TilekolorpngrawToolStripMenuItem.PerformClick()

@@ -193,14 +193,22 @@ Public Class MapJobTests
                    End Sub)
     End Sub
 
+    ''' <summary>A new 1 x 1 map with a regen row, a town, an object and a water type, exported.</summary>
+    Private Shared Function ExportedMap() As MapConvForm
+        Dim main = NewMap(1, 1)
+        main.MapGrid.Rows.Add("m", "10", "20", "1", "2", "0", "0", "0", "100", "1", "1")
+        main.GetDataGridView4.Rows.Add("Town", "30", "40", "10", "10", "0", "0", "0", "0")
+        main.GetGrid6.Rows.Add("100", "-200", "5", "tree", "a", "b", "c", "1", "0")
+        main.DataGridView1(1, 0).Value = "3"
+        AppGlobals.ConvertedBitmap.SetPixel(4, 4, Color.FromArgb(3, 3, 3))
+        main.HelpMenuItem.PerformClick()
+        Return main
+    End Function
+
     <Fact>
     Public Sub ExportWritesMapinfoLayersAndLists()
         OnUiThread(Sub()
-                       Dim main = NewMap(1, 1)
-                       main.MapGrid.Rows.Add("m", "10", "20", "1", "2", "0", "0", "0", "100", "1", "1")
-                       main.GetGrid6.Rows.Add("100", "-200", "5", "tree", "a", "b", "c", "1", "0")
-                       main.DataGridView1(1, 0).Value = "3"
-                       main.HelpMenuItem.PerformClick()
+                       Dim main = ExportedMap()
                        Dim folder = MapPaths.LVLDir & "Test_Map\"
                        Dim info = File.ReadAllLines(folder & "mapinfo.ini")
                        Assert.Equal("map_size = 1x1", info(1))
@@ -210,6 +218,7 @@ Public Class MapJobTests
                            Assert.True(File.Exists(folder & layer & ".bmp"), layer)
                        Next
                        Assert.Contains("m" & vbTab & "10" & vbTab & "20", File.ReadAllText(folder & "trees.txt"))
+                       Assert.Equal({"30 40"}, File.ReadAllLines(folder & "townobjects.txt"))
                        Assert.StartsWith("Map files exported in", main.GetToolStripLabel1.Text)
                    End Sub)
     End Sub
@@ -217,13 +226,7 @@ Public Class MapJobTests
     <Fact>
     Public Sub OpenReadsAnExportedMapBack()
         OnUiThread(Sub()
-                       Dim main = NewMap(1, 1)
-                       main.MapGrid.Rows.Add("m", "10", "20", "1", "2", "0", "0", "0", "100", "1", "1")
-                       main.GetDataGridView4.Rows.Add("Town", "30", "40", "10", "10", "0", "0", "0", "0")
-                       main.GetGrid6.Rows.Add("100", "-200", "5", "tree", "a", "b", "c", "1", "0")
-                       main.DataGridView1(1, 0).Value = "3"
-                       AppGlobals.ConvertedBitmap.SetPixel(4, 4, Color.FromArgb(3, 3, 3))
-                       main.HelpMenuItem.PerformClick()
+                       Dim main = ExportedMap()
                        main.MapGrid.Rows.Clear()
                        main.GetDataGridView4.Rows.Clear()
                        main.GetGrid6.Rows.Clear()
