@@ -5,23 +5,23 @@ Partial Public Class MapConvForm
 
 #Region "ThreadsLoading"
     Public Sub ThreadLoad1Start()
-        GetToolStripLabel1.Text = "loading " & "shadowmap.bmp"
+        Invoke(Sub() GetToolStripLabel1.Text = "loading " & "shadowmap.bmp")
         ' Errors are logged rather than rethrown, so the increment below still runs when the load
         ' fails.
         Try : LoadShadowMap() : Catch ex As Exception : AddErrorLog("error while loading loading shadowmap : " & ex.Message) : End Try
-        Interlocked.Increment(AppGlobals.CurrentIndex)
+        AppGlobals.CurrentIndex += 1
     End Sub
 
     Public Sub ThreadLoad2Start()
-        GetToolStripLabel1.Text = "loading " & "tile infos"
+        Invoke(Sub() GetToolStripLabel1.Text = "loading " & "tile infos")
         Try : LoadTile() : Catch ex As Exception : AddErrorLog("error while loading loading tile : " & ex.Message) : End Try
-        Interlocked.Increment(AppGlobals.CurrentIndex)
+        AppGlobals.CurrentIndex += 1
     End Sub
 
     Public Sub ThreadLoad3Start()
-        GetToolStripLabel1.Text = "loading " & "attr.dat"
+        Invoke(Sub() GetToolStripLabel1.Text = "loading " & "attr.dat")
         Try : LoadAttr() : Catch ex As Exception : AddErrorLog("error while loading loading attr.dat : " & ex.Message) : End Try
-        Interlocked.Increment(AppGlobals.CurrentIndex)
+        AppGlobals.CurrentIndex += 1
     End Sub
 
     ''' <summary>
@@ -29,25 +29,25 @@ Partial Public Class MapConvForm
     ''' objects.
     ''' </summary>
     Public Sub ThreadLoad4Start()
-        GetToolStripLabel1.Text = "loading " & "ahdr.dat(height), resource and object"
+        Invoke(Sub() GetToolStripLabel1.Text = "loading " & "ahdr.dat(height), resource and object")
         Try : LoadHeight() : Catch ex As Exception : AddErrorLog("error while loading loading a(h)dr.dat : " & ex.Message) : End Try
         Try : LoadObjects() : Catch ex As Exception : AddErrorLog("error while loading loading huge dat : " & ex.Message) : End Try
-        Interlocked.Increment(AppGlobals.CurrentIndex)
+        AppGlobals.CurrentIndex += 1
     End Sub
 
     Public Sub ThreadLoad5Start()
-        GetToolStripLabel1.Text = "loading " & "shadowmapDDS.bmp"
+        Invoke(Sub() GetToolStripLabel1.Text = "loading " & "shadowmapDDS.bmp")
         Try : LoadShadowMapDDS() : Catch ex As Exception : AddErrorLog("error while loading loading shadowmapDDS : " & ex.Message) : End Try
-        GetToolStripLabel1.Text = "loading " & "minimapmask.tga"
+        Invoke(Sub() GetToolStripLabel1.Text = "loading " & "minimapmask.tga")
         Try : LoadMinimap() : Catch ex As Exception : AddErrorLog("error while loading loading minimap : " & ex.Message) : End Try
-        Interlocked.Increment(AppGlobals.CurrentIndex)
+        AppGlobals.CurrentIndex += 1
     End Sub
 
     Public Sub ThreadLoad6Start()
-        GetToolStripLabel1.Text = "loading " & "water.dat"
+        Invoke(Sub() GetToolStripLabel1.Text = "loading " & "water.dat")
         Try : LoadAttr() : Catch ex As Exception : AddErrorLog("error while loading loading attr.dat : " & ex.Message) : End Try
         Try : LoadWater() : Catch ex As Exception : AddErrorLog("error while loading loading water.dat : " & ex.Message) : End Try
-        Interlocked.Increment(AppGlobals.CurrentIndex)
+        AppGlobals.CurrentIndex += 1
     End Sub
 
     ''' <summary>
@@ -86,42 +86,42 @@ Partial Public Class MapConvForm
 
 #Region "ThreadsSaving"
     Public Sub ThreadSave1Start()
-        GetToolStripLabel1.Text = "saving " & "shadowmap.bmp"
+        Invoke(Sub() GetToolStripLabel1.Text = "saving " & "shadowmap.bmp")
         Try : SaveShadowMap() : Catch ex As Exception : AddErrorLog("error while saving shadowmapDDS : " & ex.Message) : End Try
-        Interlocked.Increment(AppGlobals.CurrentIndex)
+        AppGlobals.CurrentIndex += 1
     End Sub
 
     Public Sub ThreadSave2Start()
-        GetToolStripLabel1.Text = "saving " & "tile infos"
+        Invoke(Sub() GetToolStripLabel1.Text = "saving " & "tile infos")
         Try : SaveTile() : Catch ex As Exception : AddErrorLog("error while saving tile : " & ex.Message) : End Try
-        Interlocked.Increment(AppGlobals.CurrentIndex)
+        AppGlobals.CurrentIndex += 1
     End Sub
 
     Public Sub ThreadSave3Start()
-        GetToolStripLabel1.Text = "saving " & "attr.dat"
+        Invoke(Sub() GetToolStripLabel1.Text = "saving " & "attr.dat")
         Try : SaveAttr() : Catch ex As Exception : AddErrorLog("error while saving attr : " & ex.Message) : End Try
-        Interlocked.Increment(AppGlobals.CurrentIndex)
+        AppGlobals.CurrentIndex += 1
     End Sub
 
     Public Sub ThreadSave4Start()
-        GetToolStripLabel1.Text = "saving " & "ahdr.dat(height), resource and object"
+        Invoke(Sub() GetToolStripLabel1.Text = "saving " & "ahdr.dat(height), resource and object")
         Try : SaveHeight() : Catch ex As Exception : AddErrorLog("error while saving height : " & ex.Message) : End Try
-        Interlocked.Increment(AppGlobals.CurrentIndex)
+        AppGlobals.CurrentIndex += 1
     End Sub
 
     Public Sub ThreadSave5Start()
-        GetToolStripLabel1.Text = "saving " & "shadowmapDDS.bmp"
+        Invoke(Sub() GetToolStripLabel1.Text = "saving " & "shadowmapDDS.bmp")
         Try : SaveShadowMapDDS() : Catch ex As Exception : AddErrorLog("error while saving shadowmapDDS : " & ex.Message) : End Try
-        GetToolStripLabel1.Text = "saving " & "minimapmask.tga"
+        Invoke(Sub() GetToolStripLabel1.Text = "saving " & "minimapmask.tga")
         Try : SaveMinimap() : Catch ex As Exception : AddErrorLog("error while saving minimap : " & ex.Message) : End Try
-        Interlocked.Increment(AppGlobals.CurrentIndex)
+        AppGlobals.CurrentIndex += 1
     End Sub
 
     Public Sub ThreadSave6Start()
-        GetToolStripLabel1.Text = "saving " & "water.dat"
+        Invoke(Sub() GetToolStripLabel1.Text = "saving " & "water.dat")
         Try : SaveWater() : Catch ex As Exception : AddErrorLog("error while saving water : " & ex.Message) : End Try
         Try : SaveObjects() : Catch ex As Exception : AddErrorLog("error while saving huge dat : " & ex.Message) : End Try
-        Interlocked.Increment(AppGlobals.CurrentIndex)
+        AppGlobals.CurrentIndex += 1
     End Sub
 
     Public Sub ThreadsSavingEnd()

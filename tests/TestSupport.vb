@@ -97,15 +97,10 @@ Friend Module TestSupport
     End Sub
 
     ''' <summary>
-    ''' Waits, without running the message loop, for the six load or save threads to count up,
-    ''' then runs the loop until the timer has wrapped the run up and enabled the form again.
+    ''' Runs the message loop, which the six load or save threads report through, until the timer
+    ''' has counted them finished and enabled the form again.
     ''' </summary>
     Public Sub WaitForThreads(ByVal main As MapConvForm)
-        Dim until = DateTime.Now.AddSeconds(20)
-        While AppGlobals.CurrentIndex < 6 AndAlso DateTime.Now < until
-            Thread.Sleep(10)
-        End While
-        Assert.True(AppGlobals.CurrentIndex >= 6, "threads done: " & AppGlobals.CurrentIndex)
         WaitFor(Function() main.Enabled)
     End Sub
 
