@@ -49,7 +49,8 @@ Friend Module TestSupport
                              done.Set()
                          End Try
                      End Sub)
-            done.Wait()
+            ' A test whose message loop never returns fails here instead of holding up the run.
+            If Not done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("the UI thread did not finish the test")
         End Using
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
