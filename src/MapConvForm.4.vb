@@ -366,7 +366,8 @@ Partial Public Class MapConvForm
 
     Private Sub OnWorkerProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles GetBackgroundWorker1.ProgressChanged
 
-        ' The load and save threads report from their own thread; the bar and label are set on the UI thread.
+        ' The load and save threads report from their own thread; the bar and the label are set
+        ' on the UI thread.
         If InvokeRequired Then Invoke(Sub() OnWorkerProgressChanged(sender, e)) : Exit Sub
         ProgressBar.Value = e.ProgressPercentage
         ' Shows progress as a percentage of Maximum. For example, a value of 30 out of 120 gives
