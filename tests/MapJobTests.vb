@@ -65,7 +65,7 @@ Public Class MapJobTests
                        main.GetGrid6.Rows.Add("100", "-200", "5", "tree", "a", "b", "c", "1", 0)
                        main.SaveMapMenuItem.PerformClick()
                        Assert.False(main.Enabled)
-                       WaitForThreads(main)
+                       WaitFor(Function() main.Enabled)
                        Assert.StartsWith("Saving finished", main.GetToolStripLabel1.Text)
                        Assert.Equal("100% completed", main.GetToolStripLabel2.Text)
 
@@ -140,7 +140,7 @@ Public Class MapJobTests
                        AppGlobals.FolderDialog.SelectedPath = map
                        Answer("ok")
                        main.MenuItem1.PerformClick()
-                       WaitForThreads(main)
+                       WaitFor(Function() main.Enabled)
                        Assert.StartsWith("Loading finished", main.GetToolStripLabel1.Text)
                        Assert.Equal("-596714599Island", main.NameTextBox.Text)
                        Assert.Equal(11, AppGlobals.SourceBitmap.GetPixel(1, 0).R)

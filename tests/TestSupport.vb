@@ -97,14 +97,6 @@ Friend Module TestSupport
         Assert.True(condition(), "timed out")
     End Sub
 
-    ''' <summary>
-    ''' Runs the message loop, which the six load or save threads report through, until the timer
-    ''' has counted them finished and enabled the form again.
-    ''' </summary>
-    Public Sub WaitForThreads(ByVal main As MapConvForm)
-        WaitFor(Function() main.Enabled)
-    End Sub
-
     ''' <summary>Raises a control's protected On... event method, so its Handles clauses run.</summary>
     Public Sub Raise(ByVal target As Object, ByVal onEvent As String, ByVal args As EventArgs)
         target.GetType().GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, New Type() {args.GetType()}, Nothing).Invoke(target, New Object() {args})
