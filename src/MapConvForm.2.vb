@@ -155,8 +155,9 @@ Partial Public Class MapConvForm
                 AppGlobals.ElapsedTimer = Stopwatch.StartNew
                 GetTimer1.Start()
                 Enabled = False
-                ' The last path segment becomes the target name: "C:\maps\island" gives "island".
-                Dim path() As String = AppGlobals.CurrentFileName.Split("\"c)
+                ' The last path segment becomes the target name: "C:\maps\island" gives "island",
+                ' and so does "/maps/island" from the folder dialog under Mono.
+                Dim path() As String = AppGlobals.CurrentFileName.Split("\"c, IO.Path.DirectorySeparatorChar)
                 TargetTextBox.Text = path(path.Length - 1)
                 AppGlobals.IsVerbose = False
 

@@ -142,6 +142,7 @@ Public Class MapJobTests
                        main.MenuItem1.PerformClick()
                        WaitFor(Function() main.Enabled)
                        Assert.StartsWith("Loading finished", main.GetToolStripLabel1.Text)
+                       Assert.Equal("island", main.TargetTextBox.Text)
                        Assert.Equal("-596714599Island", main.NameTextBox.Text)
                        Assert.Equal(11, AppGlobals.SourceBitmap.GetPixel(1, 0).R)
                        Assert.Equal(12, AppGlobals.TargetBitmap.GetPixel(1, 0).R)
