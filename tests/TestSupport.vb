@@ -14,6 +14,8 @@ Friend Module TestSupport
     Private ReadOnly folders As New List(Of String)
     Private answers As New Queue(Of String)
     Private ticker As Windows.Forms.Timer
+    Private settling As Form
+    Private settlingSince As DateTime
     Public MessageBoxes As Integer
 
     Private Function StartUiThread() As Thread
@@ -58,11 +60,16 @@ Friend Module TestSupport
     ''' <summary>
     ''' Answers the next file or folder dialogs in order: a path is typed into the file name box
     ''' (folder dialogs keep the path set on them) and accepted; Nothing cancels. Message boxes
-    ''' are accepted and counted.
+    ''' are accepted and counted. Mono's file view makes thumbnails of a folder's images on its own
+    ''' thread, and a dialog closed while it does so never returns; so the first file dialog opens
+    ''' in an empty folder, not in the last one used (LastFolder in ~/.mono/mwf_config), and a file
+    ''' or folder dialog is answered once it has been shown for half a second.
     ''' </summary>
     Public Sub Answer(ByVal ParamArray paths() As String)
         answers = New Queue(Of String)(paths)
         MessageBoxes = 0
+        settling = Nothing
+        GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig")?.GetMethod("SetValue").Invoke(Nothing, New Object() {"FileDialog", "LastFolder", NewFolder()})
         If ticker Is Nothing Then
             ticker = New Windows.Forms.Timer With {.Interval = 30}
             AddHandler ticker.Tick, AddressOf AnswerOpenDialog
@@ -75,13 +82,20 @@ Friend Module TestSupport
             If f.GetType().Name = "MessageBoxForm" Then
                 MessageBoxes += 1
                 f.AcceptButton.PerformClick()
+            ElseIf f IsNot settling Then
+                settling = f
+                settlingSince = DateTime.Now
+            ElseIf DateTime.Now - settlingSince < TimeSpan.FromSeconds(0.5) Then
+                Continue For
             ElseIf answers.Count = 0 OrElse answers.Peek() Is Nothing Then
                 If answers.Count > 0 Then answers.Dequeue()
+                settling = Nothing
                 f.CancelButton.PerformClick()
             Else
                 Dim name = f.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList)
                 If name IsNot Nothing Then name.Text = answers.Peek()
                 answers.Dequeue()
+                settling = Nothing
                 f.AcceptButton.PerformClick()
             End If
         Next
