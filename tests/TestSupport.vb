@@ -32,10 +32,13 @@ Friend Module TestSupport
 
     Public Sub OnUiThread(ByVal body As Action)
         Dim failure As Exception = Nothing
+        ' Mono can run AppGlobals' type initializer (it creates dialogs, and so opens the display) as
+        ' the method that names it is entered: naming it only in an inner Sub keeps a failure inside the Try.
+        Dim quiet As Action = Sub() AppGlobals.IsVerbose = False
         Using done As New ManualResetEventSlim()
             work.Add(Sub()
                          Try
-                             AppGlobals.IsVerbose = False
+                             quiet()
                              body()
                          Catch ex As Exception
                              failure = ex
