@@ -9,19 +9,19 @@ Partial Public Class MapConvForm
         ' Errors are logged rather than rethrown, so the increment below still runs when the load
         ' fails.
         Try : LoadShadowMap() : Catch ex As Exception : AddErrorLog("error while loading loading shadowmap : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadLoad2Start()
         Invoke(Sub() GetToolStripLabel1.Text = "loading " & "tile infos")
         Try : LoadTile() : Catch ex As Exception : AddErrorLog("error while loading loading tile : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadLoad3Start()
         Invoke(Sub() GetToolStripLabel1.Text = "loading " & "attr.dat")
         Try : LoadAttr() : Catch ex As Exception : AddErrorLog("error while loading loading attr.dat : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     ''' <summary>
@@ -32,7 +32,7 @@ Partial Public Class MapConvForm
         Invoke(Sub() GetToolStripLabel1.Text = "loading " & "ahdr.dat(height), resource and object")
         Try : LoadHeight() : Catch ex As Exception : AddErrorLog("error while loading loading a(h)dr.dat : " & ex.Message) : End Try
         Try : LoadObjects() : Catch ex As Exception : AddErrorLog("error while loading loading huge dat : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadLoad5Start()
@@ -40,14 +40,13 @@ Partial Public Class MapConvForm
         Try : LoadShadowMapDDS() : Catch ex As Exception : AddErrorLog("error while loading loading shadowmapDDS : " & ex.Message) : End Try
         Invoke(Sub() GetToolStripLabel1.Text = "loading " & "minimapmask.tga")
         Try : LoadMinimap() : Catch ex As Exception : AddErrorLog("error while loading loading minimap : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadLoad6Start()
         Invoke(Sub() GetToolStripLabel1.Text = "loading " & "water.dat")
-        Try : LoadAttr() : Catch ex As Exception : AddErrorLog("error while loading loading attr.dat : " & ex.Message) : End Try
         Try : LoadWater() : Catch ex As Exception : AddErrorLog("error while loading loading water.dat : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     ''' <summary>
@@ -88,25 +87,25 @@ Partial Public Class MapConvForm
     Public Sub ThreadSave1Start()
         Invoke(Sub() GetToolStripLabel1.Text = "saving " & "shadowmap.bmp")
         Try : SaveShadowMap() : Catch ex As Exception : AddErrorLog("error while saving shadowmapDDS : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadSave2Start()
         Invoke(Sub() GetToolStripLabel1.Text = "saving " & "tile infos")
         Try : SaveTile() : Catch ex As Exception : AddErrorLog("error while saving tile : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadSave3Start()
         Invoke(Sub() GetToolStripLabel1.Text = "saving " & "attr.dat")
         Try : SaveAttr() : Catch ex As Exception : AddErrorLog("error while saving attr : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadSave4Start()
         Invoke(Sub() GetToolStripLabel1.Text = "saving " & "ahdr.dat(height), resource and object")
         Try : SaveHeight() : Catch ex As Exception : AddErrorLog("error while saving height : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadSave5Start()
@@ -114,14 +113,14 @@ Partial Public Class MapConvForm
         Try : SaveShadowMapDDS() : Catch ex As Exception : AddErrorLog("error while saving shadowmapDDS : " & ex.Message) : End Try
         Invoke(Sub() GetToolStripLabel1.Text = "saving " & "minimapmask.tga")
         Try : SaveMinimap() : Catch ex As Exception : AddErrorLog("error while saving minimap : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadSave6Start()
         Invoke(Sub() GetToolStripLabel1.Text = "saving " & "water.dat")
         Try : SaveWater() : Catch ex As Exception : AddErrorLog("error while saving water : " & ex.Message) : End Try
         Try : SaveObjects() : Catch ex As Exception : AddErrorLog("error while saving huge dat : " & ex.Message) : End Try
-        AppGlobals.CurrentIndex += 1
+        Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
     Public Sub ThreadsSavingEnd()
@@ -166,9 +165,9 @@ Partial Public Class MapConvForm
                 ' MapSizeY.
                 Try : LoadMapSettings() : Catch ex As Exception : AddErrorLog("error while saving huge dat : " & ex.Message) : End Try
 
-                ' Seven progress units per map tile: a 4 by 3 map gives a maximum of 84.
-                ' Non-numeric size text throws here, outside any Try.
-                ProgressBar.Maximum = (Convert.ToInt32(MapSizeX.Text) * Convert.ToInt32(MapSizeY.Text)) * 7
+                ' Six progress units per map tile: a 4 by 3 map gives a maximum of 72. Non-numeric
+                ' size text is logged here, and each loader then logs its own failure.
+                Try : ProgressBar.Maximum = (Convert.ToInt32(MapSizeX.Text) * Convert.ToInt32(MapSizeY.Text)) * 6 : Catch ex As Exception : AddErrorLog("error while loading map size : " & ex.Message) : End Try
                 ProgressBar.Value = 0
 
                 ' Background threads do not keep the process alive once the form closes. All six
@@ -190,7 +189,8 @@ Partial Public Class MapConvForm
     ''' replaces rather than appends.
     ''' </summary>
     Public Sub LoadObjects()
-        GetGrid6.Rows.Clear()
+        ' It runs on a loader thread, so the grid is changed on the UI thread.
+        Invoke(Sub() GetGrid6.Rows.Clear())
         Dim objindex As Integer = 0
         ' Runs MapSizeY times: a size of "3" gives ty = 0, 1, 2.
         For ty As Integer = 0 To CDbl(MapSizeY.Text) - 1
@@ -205,7 +205,8 @@ Partial Public Class MapConvForm
                         ' line splits on "#".
                         Dim Line1() As String = ObjectsFile(ind + 1).Replace("landscape_pos", String.Empty).Split(" "c)
                         Dim Line2() As String = ObjectsFile(ind + 3).Replace("landscape_pos", String.Empty).Split("#"c)
-                        GetGrid6.Rows.Add(Line1(0), Line1(1), Line1(2), ObjectsFile(ind + 2).Replace("landscape_pos", String.Empty), Line2(0), Line2(1), Line2(2), ObjectsFile(ind + 4).Replace("landscape_pos", String.Empty), objindex)
+                        Dim Row() As Object = {Line1(0), Line1(1), Line1(2), ObjectsFile(ind + 2).Replace("landscape_pos", String.Empty), Line2(0), Line2(1), Line2(2), ObjectsFile(ind + 4).Replace("landscape_pos", String.Empty), objindex}
+                        Invoke(Sub() GetGrid6.Rows.Add(Row))
                     End If
                 Next
                 ' Counts tiles, not objects: every object from the same file gets the same index.

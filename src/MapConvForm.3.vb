@@ -127,10 +127,11 @@ Partial Public Class MapConvForm
 
     ''' <summary>
     ''' CreateWaterCol must run first because it clears the grid and rebuilds one row per chunk row.
+    ''' It runs on a loader thread, so the grid is changed on the UI thread.
     ''' </summary>
     Public Sub LoadWater()
         'load water map
-        CreateWaterCol()
+        Invoke(Sub() CreateWaterCol())
         Dim espCwater As BitmapLocker
         Dim ChunkPixel As Integer
         Dim heightMapAr() As Byte = New Byte() {}
@@ -159,12 +160,13 @@ Partial Public Class MapConvForm
                         Next
                     Next
 
-                    If (heightMapAr.Length > 16391) Then
-                        ' Column 0 holds the row labels, so chunk X goes in column X + 1. Shorter
-                        ' files get 0.
-                        DataGridView1().Item(coordChX + 1, coordChY).Value = heightMapAr(16392)
+                    ' Column 0 holds the row labels, so chunk X goes in column X + 1. Shorter files
+                    ' get 0.
+                    Dim column As Integer = coordChX + 1, row As Integer = coordChY
+                    If (heightMapAr.Length > 16392) Then
+                        Invoke(Sub() DataGridView1().Item(column, row).Value = heightMapAr(16392))
                     Else
-                        DataGridView1().Item(coordChX + 1, coordChY).Value = 0
+                        Invoke(Sub() DataGridView1().Item(column, row).Value = 0)
                     End If
 
                 Catch ex As Exception

@@ -8,6 +8,8 @@ Partial Public Class MapConvForm
 
 #Region "Błąd logi"
     Sub AddErrorLog(Log As String)
+        ' The loader and save threads log too; the log and its window are written on the UI thread.
+        If InvokeRequired Then Invoke(Sub() AddErrorLog(Log)) : Exit Sub
         _logBuilder.Append(StringDecryptor.DecryptString(-596712210) & TimeOfDay.TimeOfDay.ToString & StringDecryptor.DecryptString(-596712202) & Log).AppendLine()
         ERROR_LOG.RichTextBox1.Text = _logBuilder.ToString()
         If ErrorLogToolStripMenuItem.Visible = False Then ErrorLogToolStripMenuItem.Visible = True

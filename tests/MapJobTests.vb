@@ -162,6 +162,21 @@ Public Class MapJobTests
     End Sub
 
     <Fact>
+    Public Sub LoadWithAnUnreadableMapSizeLogsItAndGivesTheFormBack()
+        OnUiThread(Sub()
+                       Dim main = NewMap(1, 1)
+                       Dim map = NewFolder() & "/island"
+                       Directory.CreateDirectory(map & "/dat")
+                       main.MapSizeX.Text = ""
+                       AppGlobals.FolderDialog.SelectedPath = map
+                       Answer("ok")
+                       main.MenuItem1.PerformClick()
+                       WaitFor(Function() main.Enabled)
+                       Assert.Contains("error while loading map size", File.ReadAllText(LogFile))
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LoadRefusesAFolderWithoutMapData()
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
