@@ -4,8 +4,9 @@ Partial Public Class MapConvForm
     Public Sub SelectedView()
         If IsVerbose Then
             ' The displayed image is always a copy from GetImage, so disposing it leaves the layer
-            ' bitmaps intact.
-            MapPictureBox.Image.Dispose()
+            ' bitmaps intact. It is disposed once replaced, since GetImage sizes the blank image
+            ' for a missing layer from it.
+            Dim shown As Image = MapPictureBox.Image
             ' The combo indexes map to layers in this order, which differs from the export order.
             ' Reordering the combo items needs the same change here.
             Select Case FormatComboBox.SelectedIndex
@@ -28,6 +29,7 @@ Partial Public Class MapConvForm
                 Case 8
                     MapPictureBox.Image = GetImage(TileBitmap, True)
             End Select
+            shown.Dispose()
             Pic1Size()
         End If
     End Sub
@@ -192,6 +194,9 @@ Partial Public Class MapConvForm
 
                 'Now converting maps
                 Dim InfoPath As String = IO.Path.GetDirectoryName(OpenDialog.FileName)
+                ' A layer whose file is missing stays empty rather than keep the previous map's.
+                ConvertedBitmap = Nothing : SourceBitmap = Nothing : TargetBitmap = Nothing : OverlayBitmap = Nothing : HighlightBitmap = Nothing
+                ScaledBitmap = Nothing : ThumbnailBitmap = Nothing : TileBitmap = Nothing : MaskBitmap = Nothing
                 If IO.File.Exists(InfoPath & "\water_surface.bmp") Then
                     ConvertedBitmap = LoadImageFile(InfoPath & "\water_surface.bmp")
                 End If
@@ -281,8 +286,10 @@ Partial Public Class MapConvForm
                 End If
 
                 ' The overlay layer is shown after loading, whatever the view selector currently
-                ' says.
+                ' says. The copy shown before is disposed once replaced.
+                Dim shown As Image = MapPictureBox.Image
                 MapPictureBox.Image = GetImage(OverlayBitmap, True)
+                shown?.Dispose()
                 MapPictureBox.Size = New Size(CInt(MapPictureBox.Image.Width * Skala()), CInt(MapPictureBox.Image.Height * Skala()))
                 ' IsVerbose is only set after a load that did not throw. Export, launch, save and
                 ' view changes do nothing until then.

@@ -249,11 +249,14 @@ Public Class MapJobTests
                        main.TargetTextBox.Text = ""
                        main.MapSizeX.Text = "5"
                        AppGlobals.ConvertedBitmap = Nothing
+                       ' A layer whose file is missing is left empty, not kept from the map before.
+                       File.Delete(MapPaths.LVLDir & "Test_Map\water_deep_water.bmp")
                        Answer(Path.Combine(MapPaths.LVLDir.Replace("\", "/"), "Test_Map/mapinfo.ini"))
                        main.ExportMenuItem.PerformClick()
                        Assert.Equal("Test_Map", main.TargetTextBox.Text)
                        Assert.Equal("1", main.MapSizeX.Text)
                        Assert.Equal(3, AppGlobals.ConvertedBitmap.GetPixel(4, 4).R)
+                       Assert.Null(AppGlobals.MaskBitmap)
                        Assert.Equal("20", main.MapGrid(2, 0).Value)
                        Assert.Equal("40", main.GetDataGridView4(2, 0).Value)
                        Assert.Equal("20", main.GetDataGridView5(2, 0).Value)

@@ -126,6 +126,11 @@ Public Class TabTests
                        main.FormatComboBox.SelectedIndex = 0
                        Assert.Equal(New Size(131, 131), main.MapPictureBox.Image.Size)
                        Assert.NotSame(AppGlobals.SourceBitmap, main.MapPictureBox.Image)
+                       ' A layer that is not loaded shows as a blank image of the same size.
+                       AppGlobals.MaskBitmap = Nothing
+                       main.FormatComboBox.SelectedIndex = 3
+                       Assert.Equal(New Size(131, 131), main.MapPictureBox.Image.Size)
+                       main.FormatComboBox.SelectedIndex = 0
                        main.SetTrackBar1.Value = 4
                        Assert.Equal(New Size(262, 262), main.MapPictureBox.Size)
                        main.CheckBox2.Checked = True
