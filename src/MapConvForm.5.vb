@@ -326,7 +326,10 @@ Partial Public Class MapConvForm
         AppGlobals.OpenDialog.Filter = "Bitmap|*.png" 'only png files
         AppGlobals.OpenDialog.InitialDirectory = 0
         If AppGlobals.OpenDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-            GetPictureBox1.Image = Image.FromFile(AppGlobals.OpenDialog.FileName)
+            ' A copy, so the file is not held open and can be saved over; painting then goes
+            ' into it.
+            GetPictureBox1.Image = LoadImageFile(AppGlobals.OpenDialog.FileName)
+            AppGlobals.SourceGraphics = Graphics.FromImage(GetPictureBox1.Image)
         End If
     End Sub
 

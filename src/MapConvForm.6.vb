@@ -192,17 +192,18 @@ Partial Public Class MapConvForm
                 AppGlobals.OpenDialog.FileName = "attribute.png"
                 AppGlobals.OpenDialog.InitialDirectory = 0
                 If AppGlobals.OpenDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Dim Image As New System.Drawing.Bitmap(AppGlobals.OpenDialog.FileName)
-                    ' The colour map must match ConvertedBitmap's size, and the converted result
-                    ' replaces ConvertedBitmap.
-                    If Not Image.Size = AppGlobals.ConvertedBitmap.Size Then
-                        MsgBox(SharedState.GetText(0), MsgBoxStyle.Exclamation)
-                    Else
-                        AppGlobals.ConvertedBitmap = DoColorAttribute(Image, False)
-                    End If
+                    Using Image As New System.Drawing.Bitmap(AppGlobals.OpenDialog.FileName)
+                        ' The colour map must match ConvertedBitmap's size, and the converted
+                        ' result replaces ConvertedBitmap.
+                        If Not Image.Size = AppGlobals.ConvertedBitmap.Size Then
+                            MsgBox(SharedState.GetText(0), MsgBoxStyle.Exclamation)
+                        Else
+                            AppGlobals.ConvertedBitmap = DoColorAttribute(Image, False)
+                        End If
+                    End Using
                 End If
-                Me.Enabled = True
             Catch ex As Exception : AddErrorLog(ex.Message) : End Try
+            Me.Enabled = True
         End If
     End Sub
 
@@ -210,21 +211,24 @@ Partial Public Class MapConvForm
     Public Function ImportPngImage(ByVal ImageName As String, ByVal Image1 As System.Drawing.Bitmap)
         If AppGlobals.IsVerbose = True Then
             Me.Enabled = False
-            AppGlobals.OpenDialog.Filter = String.Empty
-            AppGlobals.OpenDialog.FileName = ImageName
-            AppGlobals.OpenDialog.InitialDirectory = 0
-            If AppGlobals.OpenDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Dim ImageSelected As New System.Drawing.Bitmap(AppGlobals.OpenDialog.FileName)
-                ' On a size mismatch or a cancelled dialog, the bitmap passed in is returned
-                ' unchanged, so callers can always assign the result back.
-                If Not ImageSelected.Size = Image1.Size Then
-                    MsgBox(SharedState.GetText(0), MsgBoxStyle.Exclamation)
-                Else
-                    ' The loaded bitmap is copied into a new Bitmap, and the copy is what is
-                    ' returned.
-                    Image1 = New System.Drawing.Bitmap(ImageSelected)
+            Try
+                AppGlobals.OpenDialog.Filter = String.Empty
+                AppGlobals.OpenDialog.FileName = ImageName
+                AppGlobals.OpenDialog.InitialDirectory = 0
+                If AppGlobals.OpenDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    Using ImageSelected As New System.Drawing.Bitmap(AppGlobals.OpenDialog.FileName)
+                        ' On a size mismatch, a cancelled dialog or an error, the bitmap passed in
+                        ' is returned unchanged, so callers can always assign the result back.
+                        If Not ImageSelected.Size = Image1.Size Then
+                            MsgBox(SharedState.GetText(0), MsgBoxStyle.Exclamation)
+                        Else
+                            ' The loaded bitmap is copied into a new Bitmap, and the copy is what
+                            ' is returned.
+                            Image1 = New System.Drawing.Bitmap(ImageSelected)
+                        End If
+                    End Using
                 End If
-            End If
+            Catch ex As Exception : AddErrorLog(ex.Message) : End Try
             Me.Enabled = True
         End If
         Return Image1

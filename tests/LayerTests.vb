@@ -37,6 +37,12 @@ Public Class LayerTests
                        main.CloseMenuItem.PerformClick()
                        Assert.Equal(1, MessageBoxes)
                        Assert.Same(before, AppGlobals.HighlightBitmap)
+                       ' With no layer to compare with, the error is logged and the form given back.
+                       AppGlobals.HighlightBitmap = Nothing
+                       Answer(image)
+                       main.CloseMenuItem.PerformClick()
+                       Assert.Null(AppGlobals.HighlightBitmap)
+                       Assert.True(main.Enabled)
                    End Sub)
     End Sub
 
@@ -84,6 +90,11 @@ Public Class LayerTests
                        Answer(image)
                        main.PrintMenuItem.PerformClick()
                        Assert.Equal({0, 1, 2, 3, 4, 5, 6, 6}, Enumerable.Range(0, 8).Select(Function(x) CInt(AppGlobals.ConvertedBitmap.GetPixel(x, 0).R)))
+                       ' A file that is no image is logged and the form given back.
+                       File.WriteAllText(image, "no image")
+                       Answer(image)
+                       main.PrintMenuItem.PerformClick()
+                       Assert.True(main.Enabled)
                    End Sub)
     End Sub
 

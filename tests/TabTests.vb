@@ -25,6 +25,36 @@ Public Class TabTests
     End Sub
 
     <Fact>
+    Public Sub TheAttributeImageIsSavedOpenedPaintedAndSavedOverItself()
+        OnUiThread(Sub()
+                       Dim main = NewMap(1, 1)
+                       main.MainTabs.SelectedIndex = 2
+                       main.SetButton3.PerformClick()
+                       Dim image = NewFolder() & "/attributes.png"
+                       Answer(image)
+                       main.GetButton6.PerformClick()
+                       Answer(image)
+                       main.GetButton5.PerformClick()
+                       main.GetRadioButton2.PerformClick()
+                       PointAt(main, 20, 30)
+                       Raise(main.MapPictureBox, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 20, 30, 0))
+                       Assert.Equal(Color.Yellow.ToArgb(), CType(main.GetPictureBox1.Image, Bitmap).GetPixel(20, 30).ToArgb())
+                       ' Saved over the file it was opened from, with no overwrite question to answer.
+                       AppGlobals.SaveDialog.OverwritePrompt = False
+                       Try
+                           Answer(image)
+                           main.GetButton6.PerformClick()
+                       Finally
+                           AppGlobals.SaveDialog.OverwritePrompt = True
+                       End Try
+                       Assert.True(main.Enabled)
+                       Using saved As New Bitmap(image)
+                           Assert.Equal(Color.Yellow.ToArgb(), saved.GetPixel(20, 30).ToArgb())
+                       End Using
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DraggingPaintsOnlyWhileTheButtonIsHeld()
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
