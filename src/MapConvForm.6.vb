@@ -70,7 +70,7 @@ Partial Public Class MapConvForm
 
     Private Sub SaveRegenGrid1Click(ByVal e As Object, ByVal x As EventArgs) Handles GetToolStripMenuItem13.Click
         If AppGlobals.IsVerbose = True Then
-            AppGlobals.SaveDialog.FileName = "regen.txt"
+            AppGlobals.SaveDialog.FileName = "mobregen.txt"
             AppGlobals.SaveDialog.InitialDirectory = 0
             If AppGlobals.SaveDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' A grid with one row or fewer is treated as empty, and no file is written at all.
@@ -83,7 +83,7 @@ Partial Public Class MapConvForm
 
     Private Sub SaveRegenGrid2Click(ByVal e As Object, ByVal x As EventArgs) Handles GetToolStripMenuItem14.Click
         If AppGlobals.IsVerbose = True Then
-            AppGlobals.SaveDialog.FileName = "mobregen_vehicle.txt"
+            AppGlobals.SaveDialog.FileName = "mobregen_quest.txt"
             AppGlobals.SaveDialog.InitialDirectory = 0
             If AppGlobals.SaveDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 If GetDataGridView1().RowCount > 1 Then
@@ -95,7 +95,7 @@ Partial Public Class MapConvForm
 
     Private Sub SaveRegenGrid3Click(ByVal e As Object, ByVal x As EventArgs) Handles GetToolStripMenuItem15.Click
         If AppGlobals.IsVerbose = True Then
-            AppGlobals.SaveDialog.FileName = "mobregen.txt"
+            AppGlobals.SaveDialog.FileName = "mobregen_vehicle.txt"
             AppGlobals.SaveDialog.InitialDirectory = 0
             If AppGlobals.SaveDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 If GetDataGridView2().RowCount > 1 Then

@@ -38,9 +38,14 @@ Public Class RegenTests
     End Sub
 
     <Fact>
-    Public Sub SaveOneListNeedsMoreThanOneRow()
+    Public Sub SaveOneListNeedsMoreThanOneRowAndOffersTheNameTheFolderLoadReads()
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
+                       For Each save In {Tuple.Create(main.GetToolStripMenuItem13, "mobregen.txt"), Tuple.Create(main.GetToolStripMenuItem14, "mobregen_quest.txt"), Tuple.Create(main.GetToolStripMenuItem15, "mobregen_vehicle.txt")}
+                           Answer()
+                           save.Item1.PerformClick()
+                           Assert.Equal(save.Item2, AppGlobals.SaveDialog.FileName)
+                       Next
                        Dim file1 = NewFolder() & "/regen.txt"
                        main.MapGrid.Rows.Add(Row.Split(CChar(vbTab)))
                        Answer(file1)
