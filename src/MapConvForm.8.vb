@@ -32,7 +32,8 @@ Partial Public Class MapConvForm
         Process.Start(StringDecryptor.DecryptString(-596712364))
     End Sub
     Private Sub CheckVersion(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles BackgroundWorker2.DoWork
-        GetToolStripLabel1.Text = SharedState.GetText(11)
+        ' This runs on the worker's thread, so the label and the messages go through the UI thread.
+        Invoke(Sub() GetToolStripLabel1.Text = SharedState.GetText(11))
         Dim LatestVer As String
         Dim Client As New WebClient()
         ' Set before the Try so the Finally block always has a value to compare, even when
@@ -42,15 +43,22 @@ Partial Public Class MapConvForm
             LatestVer = Client.DownloadString(StringDecryptor.DecryptString(-596712337))
         Catch
         Finally
-            ' If the download throws, LatestVer is still empty here, so this text comparison falls
-            ' through to the else branch.
-            If LatestVer > Me.ProductVersion Then
-                GetToolStripLabel1.Text = SharedState.GetText(12)
-                MsgBox(SharedState.GetText(13), MsgBoxStyle.Information)
-            Else
-                GetToolStripLabel1.Text = SharedState.GetText(14)
-                MsgBox(SharedState.GetText(15), MsgBoxStyle.Information)
-            End If
+            Client.Dispose()
+            ' Versions are compared as numbers, part by part, so 1.10 is newer than 1.9. If the
+            ' download throws, LatestVer is still empty here and the check is reported as failed.
+            Dim Latest As Version = Nothing
+            Invoke(Sub()
+                       If Not Version.TryParse(LatestVer, Latest) Then
+                           GetToolStripLabel1.Text = SharedState.GetText(16)
+                           MsgBox(SharedState.GetText(17), MsgBoxStyle.Exclamation)
+                       ElseIf Latest > New Version(Me.ProductVersion) Then
+                           GetToolStripLabel1.Text = SharedState.GetText(12)
+                           MsgBox(SharedState.GetText(13), MsgBoxStyle.Information)
+                       Else
+                           GetToolStripLabel1.Text = SharedState.GetText(14)
+                           MsgBox(SharedState.GetText(15), MsgBoxStyle.Information)
+                       End If
+                   End Sub)
         End Try
     End Sub
 #End Region

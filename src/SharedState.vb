@@ -21,6 +21,8 @@ Module SharedState
         entries(0, 13) = "A new version of MapConv is available for download."
         entries(0, 14) = "No update found"
         entries(0, 15) = "This is the newest version of MapConv."
+        entries(0, 16) = "Update check failed"
+        entries(0, 17) = "The newest version could not be read, so the update check failed."
         entries(0, 18) = "Error while reading the image file "
         entries(0, 19) = ": "
         entries(0, 20) = "Error while reading the data file "

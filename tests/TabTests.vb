@@ -170,6 +170,22 @@ Public Class TabTests
     End Sub
 
     <Fact>
+    Public Sub TheUpdateCheckComparesVersionsAsNumbersAndReportsAFailedCheck()
+        OnUiThread(Sub()
+                       Dim main = NewMap(1, 1)
+                       ' The stand-in's token for the update address names a file in the working folder.
+                       Dim latest = "-596712337"
+                       For Each check In {Tuple.Create("1.0.0" & vbCrLf, "No update found"), Tuple.Create("1.10", "A new version is available"), Tuple.Create("", "Update check failed")}
+                           If check.Item1 = "" Then File.Delete(latest) Else File.WriteAllText(latest, check.Item1)
+                           Answer()
+                           main.GetMenuItem19.PerformClick()
+                           WaitFor(Function() MessageBoxes = 1 AndAlso Not main.BackgroundWorker2.IsBusy)
+                           Assert.Equal(check.Item2, main.GetToolStripLabel1.Text)
+                       Next
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheErrorLogIsWrittenAndShown()
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
