@@ -14,9 +14,12 @@ Public Class NewMapForm
     End Sub
 
     Private Sub GenerateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GenerateButton.Click
-        ' Text compared with a number is converted to Double, so non-numeric text throws here. Or
-        ' evaluates both sides.
-        If (MapSizeX.Text > 16 Or MapSizeY.Text > 16) Then
+        ' Text compared with a number is converted to Double, so each size is first checked to be
+        ' a number of at least 1; a Bitmap needs a width and height of at least 1. Or evaluates
+        ' both sides.
+        If Not (IsNumeric(MapSizeX.Text) AndAlso IsNumeric(MapSizeY.Text)) OrElse MapSizeX.Text < 1 OrElse MapSizeY.Text < 1 Then
+            MsgBox("The map size must be a number from 1 to 16.", MsgBoxStyle.Information)
+        ElseIf (MapSizeX.Text > 16 Or MapSizeY.Text > 16) Then
             MsgBox("Windows cant handle more then 512 Textures at once!" & vbNewLine & _
                    "Map Editing can crash.", MsgBoxStyle.Information)
         Else
@@ -40,8 +43,6 @@ Public Class NewMapForm
             ' pixels a side.
             AppGlobals.SourceBitmap = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text) + 3, CDbl(128 * MapSizeY.Text) + 3, Imaging.PixelFormat.Format8bppIndexed))
             AppGlobals.TargetBitmap = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text) + 3, CDbl(128 * MapSizeY.Text) + 3, Imaging.PixelFormat.Format8bppIndexed))
-            ' A size of 0 passes the check above but fails here, since a Bitmap needs a width and
-            ' height of at least 1.
             AppGlobals.HighlightBitmap = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text), CDbl(128 * MapSizeY.Text), Imaging.PixelFormat.Format8bppIndexed))
             AppGlobals.ConvertedBitmap = New System.Drawing.Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
             AppGlobals.MaskBitmap = New System.Drawing.Bitmap(New System.Drawing.Bitmap(CDbl(258 * MapSizeX.Text), CDbl(258 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))

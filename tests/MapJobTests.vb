@@ -38,17 +38,19 @@ Public Class MapJobTests
     End Sub
 
     <Fact>
-    Public Sub NewMapOfMoreThanSixteenAreasGivesTheMessageInstead()
+    Public Sub NewMapOfASizeOutsideOneToSixteenGivesAMessageInstead()
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
                        main.GetToolStripMenuItem18.PerformClick()
                        Dim dialog = MapConv.My.MyProject.Forms.NewMapForm
-                       dialog.MapSizeX.Text = "17"
-                       Answer()
-                       dialog.GenerateButton.PerformClick()
-                       Assert.Equal(1, MessageBoxes)
-                       Assert.Equal("1", main.MapSizeX.Text)
-                       Assert.True(dialog.Visible)
+                       For Each size In {"17", "", "0"}
+                           dialog.MapSizeX.Text = size
+                           Answer()
+                           dialog.GenerateButton.PerformClick()
+                           Assert.Equal(1, MessageBoxes)
+                           Assert.Equal("1", main.MapSizeX.Text)
+                           Assert.True(dialog.Visible)
+                       Next
                    End Sub)
     End Sub
 
