@@ -20,8 +20,8 @@ Partial Public NotInheritable Class BitmapLocker
             Throw New Exception("Bitmap is not in an acceptable pixel format.")
         End If
         _Bitmap = p_Bitmap
-        ' Same flag test: true for any format carrying the Alpha bit.
-        isPremultiplied = (Bitmap.PixelFormat = (Bitmap.PixelFormat Or System.Drawing.Imaging.PixelFormat.Alpha))
+        ' Same flag test: true for any format carrying the premultiplied-alpha bit.
+        isPremultiplied = (Bitmap.PixelFormat = (Bitmap.PixelFormat Or System.Drawing.Imaging.PixelFormat.PAlpha))
 
         m_Width = p_Bitmap.Width
         m_Height = p_Bitmap.Height

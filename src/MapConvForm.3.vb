@@ -27,7 +27,7 @@ Partial Public Class MapConvForm
             ElseIf (heihtMapNum(GetGrid6().Item(8, i2).Value).Length = 2) Then
                 curLine = StringDecryptor.DecryptString(-596713872) & heihtMapNum(GetGrid6().Item(8, i2).Value) - 1
             Else
-                curLine = heihtMapNum(GetGrid6().Item(8, i2).Value)
+                curLine = heihtMapNum(GetGrid6().Item(8, i2).Value) - 1
             End If
 
             'File body
@@ -325,6 +325,7 @@ Partial Public Class MapConvForm
                         mapImage = DevIL.DevIL.LoadBitmap(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709834))
                     End Try
                     g.DrawImage(mapImage, New Point(coordChX * 256, coordChY * 256))
+                    mapImage.Dispose()
                     ' The report sits inside the Try, so a chunk whose image fails to load does
                     ' not advance the bar.
                     GetBackgroundWorker1().ReportProgress(ProgressBar().Value + 1)
@@ -394,24 +395,24 @@ Partial Public Class MapConvForm
     Public Sub LoadShadowMapDDS()
         AppGlobals.TileBitmap = New Bitmap(New Bitmap(256 * MapSizeX.Text, 256 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
 
-        Dim g As Graphics = Graphics.FromImage(AppGlobals.TileBitmap)
         Dim mapImage As Bitmap
 
-        For coordChY As Integer = 0 To MapSizeY.Text - 1
-            For coordChX As Integer = 0 To MapSizeX.Text - 1
-                ' This pass has no outer Catch. A file that neither GDI+ nor DevIL can load throws
-                ' out of the method.
-                Try
-                    mapImage = New Bitmap(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709666))
-                Catch
-                    mapImage = DevIL.DevIL.LoadBitmap(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709666))
-                End Try
-                g.DrawImage(mapImage, New Point(coordChX * 256, coordChY * 256))
-                GetBackgroundWorker1().ReportProgress(ProgressBar().Value + 1)
+        Using g As Graphics = Graphics.FromImage(AppGlobals.TileBitmap)
+            For coordChY As Integer = 0 To MapSizeY.Text - 1
+                For coordChX As Integer = 0 To MapSizeX.Text - 1
+                    ' This pass has no outer Catch. A file that neither GDI+ nor DevIL can load
+                    ' throws out of the method, and Using still releases the graphics.
+                    Try
+                        mapImage = New Bitmap(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709666))
+                    Catch
+                        mapImage = DevIL.DevIL.LoadBitmap(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709666))
+                    End Try
+                    g.DrawImage(mapImage, New Point(coordChX * 256, coordChY * 256))
+                    mapImage.Dispose()
+                    GetBackgroundWorker1().ReportProgress(ProgressBar().Value + 1)
+                Next
             Next
-        Next
-
-        g.Dispose()
+        End Using
     End Sub
 
     ''' <summary>

@@ -205,6 +205,7 @@ Partial Public Class MapConvForm
                 graphic1.Dispose()
             Next
         Next
+        Bitmap_Full.Dispose()
     End Sub
 
     Public Sub SaveShadowMap()
@@ -266,6 +267,7 @@ Partial Public Class MapConvForm
                 graphic1.Dispose()
             Next
         Next
+        Bitmap_Full.Dispose()
     End Sub
 
     ''' <summary>

@@ -495,6 +495,7 @@ Partial Public Class MapConvForm
                         ' twice the map size in each direction.
                         GetPictureBox1().Image = New Bitmap(image18)
                         GetPictureBox1().Size = New Size(AppGlobals.ConvertedBitmap.Width * 2, AppGlobals.ConvertedBitmap.Height * 2)
+                        grafik18.Dispose()
                         image18.Dispose()
                         MapPictureBox().Image = GetImage(AppGlobals.OverlayBitmap, True)
                         AppGlobals.SourceGraphics = Graphics.FromImage(GetPictureBox1().Image)

@@ -142,7 +142,7 @@ Partial Public Class MapConvForm
                         System.IO.File.WriteAllText(ToolDir & "MapConvW\plylvlref.txt", LVLDir & TargetTextBox.Text & "\mapinfo.ini" & vbCrLf & MapSizeX.Text & "," & MapSizeY.Text)
                         System.Diagnostics.Process.Start(ToolDir & "nymphopen.exe")
                     Catch ex As Exception
-
+                        AddErrorLog(ex.Message)
                     End Try
                 Else
                     System.IO.Directory.CreateDirectory(MainPath & "\tools\ValsaRen\")

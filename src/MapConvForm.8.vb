@@ -154,6 +154,7 @@ Partial Public Class MapConvForm
                     Next
                     CreateBmpColors.UnlockBits(True)
                     BmpOldImage.Save(SaveDialog.FileName)
+                    BmpOldImage.Dispose()
                 End If
             Catch ex As Exception
                 AddErrorLog(ex.Message)
@@ -208,6 +209,8 @@ Partial Public Class MapConvForm
                         ' MaskBitmap is replaced only after every pixel has been converted.
                         MaskBitmap = New Bitmap(BmpNewImage)
                     End If
+                    ' Disposing the file's bitmap releases the file.
+                    BmpNewImage.Dispose()
                 End If
             Catch ex As Exception
                 AddErrorLog(ex.Message)
@@ -251,7 +254,9 @@ Partial Public Class MapConvForm
 
                 ' Because column 0 is the label, grid column c maps to x=(c-1)*256 and row r to
                 ' y=r*256. Column 3, row 2 outlines the 256x256 tile at (512, 512).
-                TMapGr.DrawRectangle(New Pen(Brushes.Red, 2), New Rectangle(Me.DataGridView1.CurrentCell.ColumnIndex * 256 - 256, Me.DataGridView1.CurrentCell.RowIndex * 256, 256, 256))
+                Using RedPen As New Pen(Brushes.Red, 2)
+                    TMapGr.DrawRectangle(RedPen, New Rectangle(Me.DataGridView1.CurrentCell.ColumnIndex * 256 - 256, Me.DataGridView1.CurrentCell.RowIndex * 256, 256, 256))
+                End Using
                 TMapGr.Dispose()
 
             Catch ex As Exception
