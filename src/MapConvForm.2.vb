@@ -45,7 +45,8 @@ Partial Public Class MapConvForm
 
     Public Sub ThreadLoad6Start()
         Invoke(Sub() GetToolStripLabel1.Text = "loading " & "water.dat")
-        Try : LoadWater() : Catch ex As Exception : AddErrorLog("error while loading loading water.dat : " & ex.Message) : End Try
+        ' LoadWater builds its grid through Invoke, which under Mono wraps what the grid throws.
+        Try : LoadWater() : Catch ex As Exception : AddErrorLog("error while loading loading water.dat : " & ex.GetBaseException().Message) : End Try
         Interlocked.Increment(AppGlobals.CurrentIndex)
     End Sub
 
