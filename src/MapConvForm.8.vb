@@ -93,9 +93,11 @@ Partial Public Class MapConvForm
     Public Sub SelectObjects()
         Dim iposx, iposy As Double
         GetGrid6.PerformLayout()
-        ' The old image is disposed before it is replaced so its GDI+ resources are freed.
-        MapPictureBox.Image.Dispose()
+        ' The old image is disposed once replaced so its GDI+ resources are freed; GetImage sizes
+        ' the blank image for a missing overlay from it.
+        Dim shown As Image = MapPictureBox.Image
         MapPictureBox.Image = GetImage(OverlayBitmap, True)
+        shown.Dispose()
 
         OutputGraphics = Graphics.FromImage(MapPictureBox.Image)
         For Each row As DataGridViewRow In GetGrid6.Rows
@@ -246,8 +248,9 @@ Partial Public Class MapConvForm
         If IsVerbose Then
             Try
                 'Plik mapy
-                MapPictureBox.Image.Dispose()
+                Dim shown As Image = MapPictureBox.Image
                 MapPictureBox.Image = GetImage(OverlayBitmap, True)
+                shown.Dispose()
 
                 'Ramka
                 Dim TMapGr As Graphics = Graphics.FromImage(MapPictureBox.Image)

@@ -101,6 +101,11 @@ Public Class TabTests
                        Assert.Equal(Color.Yellow.ToArgb(), CType(main.MapPictureBox.Image, Bitmap).GetPixel(101, 21).ToArgb())
                        main.GetGrid6.ClearSelection()
                        Assert.Equal(Color.Red.ToArgb(), CType(main.MapPictureBox.Image, Bitmap).GetPixel(101, 21).ToArgb())
+                       ' With no overlay layer, as after opening a map without its file, they are drawn on a blank image.
+                       AppGlobals.OverlayBitmap = Nothing
+                       main.MainTabs.SelectedIndex = 0
+                       main.MainTabs.SelectedIndex = 3
+                       Assert.Equal(Color.Red.ToArgb(), CType(main.MapPictureBox.Image, Bitmap).GetPixel(51, 61).ToArgb())
                    End Sub)
     End Sub
 
