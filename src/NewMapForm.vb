@@ -8,7 +8,7 @@ Public Class NewMapForm
     End Sub
 
     Private Sub NewMapForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Me.Icon = Resources2.GetAppIcon()
+        Me.Icon = Resources.GetAppIcon()
         ' The main window stays disabled while this dialog is open.
         My.Forms.MapConvForm.Enabled = False
     End Sub
@@ -74,7 +74,7 @@ Public Class NewMapForm
         Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.OverlayBitmap)
         For j As Integer = 0 To (MapSizeY.Text - 1)
             For i As Integer = 0 To (MapSizeX.Text - 1)
-                grfx.DrawImage(Resources2.GetThumbnailBitmap(), New Point(i * 256, j * 256))
+                grfx.DrawImage(Resources.GetThumbnailBitmap(), New Point(i * 256, j * 256))
             Next
         Next
         grfx.Dispose()
@@ -86,7 +86,7 @@ Public Class NewMapForm
         Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.ScaledBitmap)
         For j As Integer = 0 To (MapSizeY.Text - 1)
             For i As Integer = 0 To (MapSizeX.Text - 1)
-                grfx.DrawImage(Resources2.GetBackgroundBitmap(), New Point(i * 256, j * 256))
+                grfx.DrawImage(Resources.GetBackgroundBitmap(), New Point(i * 256, j * 256))
             Next
         Next
         grfx.Dispose()
@@ -98,7 +98,7 @@ Public Class NewMapForm
         Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.ThumbnailBitmap)
         For j As Integer = 0 To (MapSizeY.Text - 1)
             For i As Integer = 0 To (MapSizeX.Text - 1)
-                grfx.DrawImage(Resources2.GetOverlayBitmap(), New Point(i * 256, j * 256))
+                grfx.DrawImage(Resources.GetOverlayBitmap(), New Point(i * 256, j * 256))
             Next
         Next
         grfx.Dispose()

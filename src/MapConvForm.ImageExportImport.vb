@@ -428,7 +428,7 @@ Partial Public Class MapConvForm
     ''' Form wird geladen
     ''' </summary>
     Private Sub FormLoaded(ByVal e As Object, ByVal x As EventArgs) Handles MyBase.Load
-        Me.Icon = Resources2.GetAppIcon()
+        Me.Icon = Resources.GetAppIcon()
         ' output.txt in the working directory is deleted on every start.
         If IO.File.Exists("output.txt") = True Then
             IO.File.Delete("output.txt")
