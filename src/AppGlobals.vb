@@ -10,19 +10,19 @@ Module AppGlobals
     Public FolderDialog As New FolderBrowserDialog
     Public SaveDialog As New SaveFileDialog
     Public StatusText As String
-    Public SourceBitmap As Bitmap
-    Public TargetBitmap As Bitmap
-    Public ConvertedBitmap As Bitmap
+    Public HeightBitmap1 As Bitmap
+    Public HeightBitmap2 As Bitmap
+    Public AttrBitmap As Bitmap
     Public PreviewBitmap As Bitmap
     Public SourceGraphics As Graphics
     Public TargetGraphics As Graphics
     Public BufferBitmap As Bitmap
-    Public OverlayBitmap As Bitmap
-    Public MaskBitmap As Bitmap
+    Public MinimapBitmap As Bitmap
     Public TileBitmap As Bitmap
-    Public ScaledBitmap As Bitmap
-    Public ThumbnailBitmap As Bitmap
-    Public HighlightBitmap As Bitmap
+    Public ShadowDDSBitmap As Bitmap
+    Public ShadowBitmap1 As Bitmap
+    Public ShadowBitmap2 As Bitmap
+    Public WaterBitmap As Bitmap
     Public ScaledGraphics As Graphics
     Public ThumbnailGraphics As Graphics
     Public RecentFiles As String()

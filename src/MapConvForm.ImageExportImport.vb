@@ -136,53 +136,53 @@ Partial Public Class MapConvForm
     ''' inside ExportImage.
     ''' </summary>
     Private Sub ExportMapPngClick(ByVal e As Object, ByVal x As EventArgs) Handles SettingsMenuItem.Click
-        ExportImage("output.tga", AppGlobals.ConvertedBitmap)
+        ExportImage("output.tga", AppGlobals.AttrBitmap)
     End Sub
     Private Sub ExportMapRawClick(ByVal e As Object, ByVal x As EventArgs) Handles FitMenuItem.Click
-        ExportImage("Heightmap.raw", AppGlobals.SourceBitmap, AppGlobals.TargetBitmap)
+        ExportImage("Heightmap.raw", AppGlobals.HeightBitmap1, AppGlobals.HeightBitmap2)
     End Sub
     Private Sub ExportLayer1PngClick(ByVal e As Object, ByVal x As EventArgs) Handles MenuItem4.Click
-        ExportImage("ShadowLayer.png", AppGlobals.HighlightBitmap)
+        ExportImage("ShadowLayer.png", AppGlobals.WaterBitmap)
     End Sub
     Private Sub ExportLayer2PngClick(ByVal e As Object, ByVal x As EventArgs) Handles RecentMenuItem.Click
-        ExportImage("Attribute.png", AppGlobals.OverlayBitmap)
+        ExportImage("Attribute.png", AppGlobals.MinimapBitmap)
     End Sub
     Private Sub ExportLayer3PngClick(ByVal e As Object, ByVal x As EventArgs) Handles AboutMenuItem.Click
-        ExportImage("MiniMap.png", AppGlobals.TileBitmap)
+        ExportImage("MiniMap.png", AppGlobals.ShadowDDSBitmap)
     End Sub
     Private Sub ExportLayer4RawClick(ByVal e As Object, ByVal x As EventArgs) Handles GetMenuItem2.Click
-        ExportImage("Water.raw", AppGlobals.ScaledBitmap, AppGlobals.ThumbnailBitmap)
+        ExportImage("Water.raw", AppGlobals.ShadowBitmap1, AppGlobals.ShadowBitmap2)
     End Sub
     Private Sub ExportLayer5PngClick(ByVal e As Object, ByVal x As EventArgs) Handles ZoomInMenuItem.Click
-        ExportImage("ReflectionMap.png", AppGlobals.MaskBitmap)
+        ExportImage("ReflectionMap.png", AppGlobals.TileBitmap)
     End Sub
     Private Sub ExportLayer6PngClick(ByVal e As Object, ByVal x As EventArgs) Handles ZoomOutMenuItem.Click
-        ' PreviewBitmap is not used for this name. ExportImage exports ConvertedBitmap instead.
+        ' PreviewBitmap is not used for this name. ExportImage exports AttrBitmap instead.
         ExportImage("attribute.png", AppGlobals.PreviewBitmap)
     End Sub
 
     Private Sub ImportMapPngClick(ByVal e As Object, ByVal x As EventArgs) Handles ReloadMenuItem.Click
         ' PNG imports return a new bitmap, so the global must be reassigned. Raw imports below
         ' write into the existing bitmaps instead.
-        AppGlobals.ConvertedBitmap = ImportPngImage("output.tga", AppGlobals.ConvertedBitmap)
+        AppGlobals.AttrBitmap = ImportPngImage("output.tga", AppGlobals.AttrBitmap)
     End Sub
     Private Sub ImportMapRawClick(ByVal e As Object, ByVal x As EventArgs) Handles ToolsMenuItem2.Click
-        ImportRawImage("Heightmap.raw", AppGlobals.SourceBitmap, AppGlobals.TargetBitmap)
+        ImportRawImage("Heightmap.raw", AppGlobals.HeightBitmap1, AppGlobals.HeightBitmap2)
     End Sub
     Private Sub ImportLayer1PngClick(ByVal e As Object, ByVal x As EventArgs) Handles CloseMenuItem.Click
-        AppGlobals.HighlightBitmap = ImportPngImage("ShadowLayer.png", AppGlobals.HighlightBitmap)
+        AppGlobals.WaterBitmap = ImportPngImage("ShadowLayer.png", AppGlobals.WaterBitmap)
     End Sub
     Private Sub ImportLayer2PngClick(ByVal e As Object, ByVal x As EventArgs) Handles OpenMenuItem.Click
-        AppGlobals.OverlayBitmap = ImportPngImage("Attribute.png", AppGlobals.OverlayBitmap)
+        AppGlobals.MinimapBitmap = ImportPngImage("Attribute.png", AppGlobals.MinimapBitmap)
     End Sub
     Private Sub ImportLayer3PngClick(ByVal e As Object, ByVal x As EventArgs) Handles ToolsMenuItem6.Click
-        AppGlobals.TileBitmap = ImportPngImage("MiniMap.png", AppGlobals.TileBitmap)
+        AppGlobals.ShadowDDSBitmap = ImportPngImage("MiniMap.png", AppGlobals.ShadowDDSBitmap)
     End Sub
     Private Sub ImportLayer4RawClick(ByVal e As Object, ByVal x As EventArgs) Handles ToolsMenuItem7.Click
-        ImportRawImage("Water.raw", AppGlobals.ScaledBitmap, AppGlobals.ThumbnailBitmap)
+        ImportRawImage("Water.raw", AppGlobals.ShadowBitmap1, AppGlobals.ShadowBitmap2)
     End Sub
     Private Sub ImportLayer5PngClick(ByVal e As Object, ByVal x As EventArgs) Handles NewMenuItem.Click
-        AppGlobals.MaskBitmap = ImportPngImage("ReflectionMap.png", AppGlobals.MaskBitmap)
+        AppGlobals.TileBitmap = ImportPngImage("ReflectionMap.png", AppGlobals.TileBitmap)
     End Sub
     Private Sub ImportColorMapClick(ByVal e As Object, ByVal x As EventArgs) Handles PrintMenuItem.Click
         If AppGlobals.IsVerbose = True Then
@@ -193,12 +193,12 @@ Partial Public Class MapConvForm
                 AppGlobals.OpenDialog.InitialDirectory = 0
                 If AppGlobals.OpenDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Using Image As New System.Drawing.Bitmap(AppGlobals.OpenDialog.FileName)
-                        ' The colour map must match ConvertedBitmap's size, and the converted
-                        ' result replaces ConvertedBitmap.
-                        If Not Image.Size = AppGlobals.ConvertedBitmap.Size Then
+                        ' The colour map must match AttrBitmap's size, and the converted
+                        ' result replaces AttrBitmap.
+                        If Not Image.Size = AppGlobals.AttrBitmap.Size Then
                             MsgBox(SharedState.GetText(0), MsgBoxStyle.Exclamation)
                         Else
-                            AppGlobals.ConvertedBitmap = DoColorAttribute(Image, False)
+                            AppGlobals.AttrBitmap = DoColorAttribute(Image, False)
                         End If
                     End Using
                 End If
@@ -373,9 +373,9 @@ Partial Public Class MapConvForm
                         IO.File.WriteAllBytes(AppGlobals.SaveDialog.FileName, Buffer)
                     Else
                         If ImageName = "attribute.png" Then
-                            ' This branch ignores Image1 and exports ConvertedBitmap as display
+                            ' This branch ignores Image1 and exports AttrBitmap as display
                             ' colours. For this name, Image1 only matters for the entry check.
-                            DoColorAttribute(AppGlobals.ConvertedBitmap, True).Save(AppGlobals.SaveDialog.FileName)
+                            DoColorAttribute(AppGlobals.AttrBitmap, True).Save(AppGlobals.SaveDialog.FileName)
                         Else
                             Image1.Save(AppGlobals.SaveDialog.FileName)
                         End If
@@ -481,38 +481,38 @@ Partial Public Class MapConvForm
                 Case 1
                     LoadRegenMap()
                 Case 2
-                    If Not AppGlobals.OverlayBitmap Is Nothing And Not AppGlobals.ConvertedBitmap Is Nothing Then
+                    If Not AppGlobals.MinimapBitmap Is Nothing And Not AppGlobals.AttrBitmap Is Nothing Then
                         AppGlobals.GrayBrush = Brushes.Green
                         CheckBox2().Checked = False
                         ' The old image is disposed before it is replaced. SourceGraphics is then
                         ' rebuilt on the new image, so drawing never targets the disposed one.
                         If GetPictureBox1().Image Is Nothing = False Then GetPictureBox1().Image.Dispose()
-                        Dim image18 As New Bitmap(AppGlobals.ConvertedBitmap.Width, AppGlobals.ConvertedBitmap.Height)
+                        Dim image18 As New Bitmap(AppGlobals.AttrBitmap.Width, AppGlobals.AttrBitmap.Height)
                         Dim grafik18 As Graphics
                         grafik18 = Graphics.FromImage(image18)
                         grafik18.Clear(Color.Green)
                         ' A copy is shown so that image18 can be disposed right after. The box is
                         ' twice the map size in each direction.
                         GetPictureBox1().Image = New Bitmap(image18)
-                        GetPictureBox1().Size = New Size(AppGlobals.ConvertedBitmap.Width * 2, AppGlobals.ConvertedBitmap.Height * 2)
+                        GetPictureBox1().Size = New Size(AppGlobals.AttrBitmap.Width * 2, AppGlobals.AttrBitmap.Height * 2)
                         grafik18.Dispose()
                         image18.Dispose()
-                        MapPictureBox().Image = GetImage(AppGlobals.OverlayBitmap, True)
+                        MapPictureBox().Image = GetImage(AppGlobals.MinimapBitmap, True)
                         AppGlobals.SourceGraphics = Graphics.FromImage(GetPictureBox1().Image)
                     End If
                 Case 3
                     SelectObjects()
                 Case 4
-                    MapPictureBox().Image = GetImage(AppGlobals.OverlayBitmap, True)
+                    MapPictureBox().Image = GetImage(AppGlobals.MinimapBitmap, True)
                 Case 5
-                    If Not AppGlobals.OverlayBitmap Is Nothing And Not AppGlobals.HighlightBitmap Is Nothing Then
+                    If Not AppGlobals.MinimapBitmap Is Nothing And Not AppGlobals.WaterBitmap Is Nothing Then
                         AppGlobals.GrayBrush = Brushes.Black
                         CheckBox2().Checked = False
-                        ' The box shows HighlightBitmap itself, not a copy. Drawing through
+                        ' The box shows WaterBitmap itself, not a copy. Drawing through
                         ' SourceGraphics therefore paints straight into that global layer.
-                        PictureBox4().Image = AppGlobals.HighlightBitmap
-                        PictureBox4().Size = New Size(AppGlobals.HighlightBitmap.Width, AppGlobals.HighlightBitmap.Height)
-                        MapPictureBox().Image = GetImage(AppGlobals.OverlayBitmap, True)
+                        PictureBox4().Image = AppGlobals.WaterBitmap
+                        PictureBox4().Size = New Size(AppGlobals.WaterBitmap.Width, AppGlobals.WaterBitmap.Height)
+                        MapPictureBox().Image = GetImage(AppGlobals.MinimapBitmap, True)
                         ' The overlay is scaled by Skala here, which matches the cursor size drawn
                         ' in DrawCursorGrid5Click.
                         MapPictureBox().Size = New Size(MapPictureBox().Image.Width * Skala(), MapPictureBox().Image.Height * Skala())

@@ -73,13 +73,13 @@ Partial Public Class MapConvForm
     Public Sub LoadHeight()
         'Load Heightmap
 
-        AppGlobals.SourceBitmap = New Bitmap(New Bitmap(128 * MapSizeX.Text + 3, 128 * MapSizeY.Text + 3, Imaging.PixelFormat.Format8bppIndexed))
+        AppGlobals.HeightBitmap1 = New Bitmap(New Bitmap(128 * MapSizeX.Text + 3, 128 * MapSizeY.Text + 3, Imaging.PixelFormat.Format8bppIndexed))
         ' The outer New Bitmap(Image) copy produces a non-indexed bitmap. Graphics.FromImage needs
         ' that in the minimap and shadow passes.
-        AppGlobals.TargetBitmap = New Bitmap(New Bitmap(128 * MapSizeX.Text + 3, 128 * MapSizeY.Text + 3, Imaging.PixelFormat.Format8bppIndexed))
+        AppGlobals.HeightBitmap2 = New Bitmap(New Bitmap(128 * MapSizeX.Text + 3, 128 * MapSizeY.Text + 3, Imaging.PixelFormat.Format8bppIndexed))
 
-        Dim espC As New BitmapLocker(AppGlobals.SourceBitmap)
-        Dim espC2 As New BitmapLocker(AppGlobals.TargetBitmap)
+        Dim espC As New BitmapLocker(AppGlobals.HeightBitmap1)
+        Dim espC2 As New BitmapLocker(AppGlobals.HeightBitmap2)
 
         Dim ChunkPixel As Integer = 0
 
@@ -94,8 +94,8 @@ Partial Public Class MapConvForm
                     Dim testihtmap() As Byte = File.ReadAllBytes(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709779))
                     For j As Integer = 0 To 130
                         For i As Integer = 0 To 130
-                            ' The first byte of each pair goes to SourceBitmap and the second to
-                            ' TargetBitmap.
+                            ' The first byte of each pair goes to HeightBitmap1 and the second to
+                            ' HeightBitmap2.
                             ChunkPixel = testihtmap(vdsdv)
                             espC.SetPixel(i + coordChX * 128, j + coordChY * 128, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
 
@@ -136,9 +136,9 @@ Partial Public Class MapConvForm
         Dim ChunkPixel As Integer
         Dim heightMapAr() As Byte = New Byte() {}
 
-        AppGlobals.HighlightBitmap = New Bitmap(New Bitmap(128 * MapSizeX.Text, 128 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
+        AppGlobals.WaterBitmap = New Bitmap(New Bitmap(128 * MapSizeX.Text, 128 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
 
-        espCwater = New BitmapLocker(AppGlobals.HighlightBitmap)
+        espCwater = New BitmapLocker(AppGlobals.WaterBitmap)
 
         Dim IterationY As Integer = 0
 
@@ -219,9 +219,9 @@ Partial Public Class MapConvForm
     Public Sub LoadAttr()
         'Load attribues
 
-        AppGlobals.ConvertedBitmap = New Bitmap(New Bitmap(256 * MapSizeX.Text, 256 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
+        AppGlobals.AttrBitmap = New Bitmap(New Bitmap(256 * MapSizeX.Text, 256 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
 
-        Dim espC As New BitmapLocker(AppGlobals.ConvertedBitmap)
+        Dim espC As New BitmapLocker(AppGlobals.AttrBitmap)
         Dim ChunkPixel As Integer = 0
         Dim ChunkPixel2 As Integer = 0
         Dim heightMapAr() As Byte
@@ -267,9 +267,9 @@ Partial Public Class MapConvForm
         Dim ChunkPixel2 As Integer = 0
         Dim heightMapAr() As Byte = New Byte() {}
 
-        AppGlobals.MaskBitmap = New Bitmap(New Bitmap(258 * MapSizeX.Text, 258 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
+        AppGlobals.TileBitmap = New Bitmap(New Bitmap(258 * MapSizeX.Text, 258 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
 
-        espC = New BitmapLocker(AppGlobals.MaskBitmap)
+        espC = New BitmapLocker(AppGlobals.TileBitmap)
 
         For coordChY As Integer = 0 To MapSizeY.Text - 1
             For coordChX As Integer = 0 To MapSizeX.Text - 1
@@ -308,11 +308,11 @@ Partial Public Class MapConvForm
     Public Sub LoadMinimap()
         'Load minimap
 
-        AppGlobals.OverlayBitmap = New Bitmap(New Bitmap(256 * MapSizeX.Text, 256 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
+        AppGlobals.MinimapBitmap = New Bitmap(New Bitmap(256 * MapSizeX.Text, 256 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
 
         ' Graphics.FromImage throws on indexed formats. This works only because of the non-indexed
         ' copy made above.
-        Dim g As Graphics = Graphics.FromImage(AppGlobals.OverlayBitmap)
+        Dim g As Graphics = Graphics.FromImage(AppGlobals.MinimapBitmap)
         Dim mapImage As Bitmap
 
         For coordChY As Integer = 0 To MapSizeY.Text - 1
@@ -341,17 +341,17 @@ Partial Public Class MapConvForm
 
     ''' <summary>
     ''' Each shadow file holds 256 x 256 two-byte samples, 131072 bytes. The first byte of each pair
-    ''' goes to ScaledBitmap and the second to ThumbnailBitmap. This pass reports no progress.
+    ''' goes to ShadowBitmap1 and the second to ShadowBitmap2. This pass reports no progress.
     ''' </summary>
     Public Sub LoadShadowMap()
         'Load shadows
 
-        AppGlobals.ScaledBitmap = New Bitmap(New Bitmap(256 * MapSizeX.Text, 256 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
+        AppGlobals.ShadowBitmap1 = New Bitmap(New Bitmap(256 * MapSizeX.Text, 256 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
         ' The copy is taken before either bitmap is locked, so both start the same size.
-        AppGlobals.ThumbnailBitmap = New Bitmap(AppGlobals.ScaledBitmap)
+        AppGlobals.ShadowBitmap2 = New Bitmap(AppGlobals.ShadowBitmap1)
 
-        Dim espC As New BitmapLocker(AppGlobals.ScaledBitmap)
-        Dim espC2 As New BitmapLocker(AppGlobals.ThumbnailBitmap)
+        Dim espC As New BitmapLocker(AppGlobals.ShadowBitmap1)
+        Dim espC2 As New BitmapLocker(AppGlobals.ShadowBitmap2)
 
         Dim ChunkPixel As Integer = 0
         Dim ChunkPixel2 As Integer = 0
@@ -393,11 +393,11 @@ Partial Public Class MapConvForm
     End Sub
 
     Public Sub LoadShadowMapDDS()
-        AppGlobals.TileBitmap = New Bitmap(New Bitmap(256 * MapSizeX.Text, 256 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
+        AppGlobals.ShadowDDSBitmap = New Bitmap(New Bitmap(256 * MapSizeX.Text, 256 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
 
         Dim mapImage As Bitmap
 
-        Using g As Graphics = Graphics.FromImage(AppGlobals.TileBitmap)
+        Using g As Graphics = Graphics.FromImage(AppGlobals.ShadowDDSBitmap)
             For coordChY As Integer = 0 To MapSizeY.Text - 1
                 For coordChX As Integer = 0 To MapSizeX.Text - 1
                     ' This pass has no outer Catch. A file that neither GDI+ nor DevIL can load

@@ -11,23 +11,23 @@ Partial Public Class MapConvForm
             ' Reordering the combo items needs the same change here.
             Select Case FormatComboBox.SelectedIndex
                 Case 0
-                    MapPictureBox.Image = GetImage(SourceBitmap, True)
+                    MapPictureBox.Image = GetImage(HeightBitmap1, True)
                 Case 1
-                    MapPictureBox.Image = GetImage(TargetBitmap, True)
+                    MapPictureBox.Image = GetImage(HeightBitmap2, True)
                 Case 2
-                    MapPictureBox.Image = GetImage(ConvertedBitmap, True)
+                    MapPictureBox.Image = GetImage(AttrBitmap, True)
                 Case 3
-                    MapPictureBox.Image = GetImage(MaskBitmap, True)
-                Case 4
-                    MapPictureBox.Image = GetImage(OverlayBitmap, True)
-                Case 5
-                    MapPictureBox.Image = GetImage(HighlightBitmap, True)
-                Case 6
-                    MapPictureBox.Image = GetImage(ScaledBitmap, True)
-                Case 7
-                    MapPictureBox.Image = GetImage(ThumbnailBitmap, True)
-                Case 8
                     MapPictureBox.Image = GetImage(TileBitmap, True)
+                Case 4
+                    MapPictureBox.Image = GetImage(MinimapBitmap, True)
+                Case 5
+                    MapPictureBox.Image = GetImage(WaterBitmap, True)
+                Case 6
+                    MapPictureBox.Image = GetImage(ShadowBitmap1, True)
+                Case 7
+                    MapPictureBox.Image = GetImage(ShadowBitmap2, True)
+                Case 8
+                    MapPictureBox.Image = GetImage(ShadowDDSBitmap, True)
             End Select
             shown.Dispose()
             Pic1Size()
@@ -77,15 +77,15 @@ Partial Public Class MapConvForm
                 IfExistDelete(LVLDir & TargetTextBox.Text & "\water_deep_water.bmp")
 
                 'saving bitmaps
-                SourceBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\ground_surface1.bmp"))
-                TargetBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\ground_surface2.bmp"))
-                OverlayBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\ground_detail.bmp"))
-                ConvertedBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_surface.bmp"))
-                HighlightBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_detail2.bmp"))
-                ScaledBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_deep_detail.bmp"))
-                ThumbnailBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_deep_blend1.bmp"))
-                TileBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_deep_blend2.bmp"))
-                MaskBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_deep_water.bmp"))
+                HeightBitmap1.Save(ImagePath(LVLDir & TargetTextBox.Text & "\ground_surface1.bmp"))
+                HeightBitmap2.Save(ImagePath(LVLDir & TargetTextBox.Text & "\ground_surface2.bmp"))
+                MinimapBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\ground_detail.bmp"))
+                AttrBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_surface.bmp"))
+                WaterBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_detail2.bmp"))
+                ShadowBitmap1.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_deep_detail.bmp"))
+                ShadowBitmap2.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_deep_blend1.bmp"))
+                ShadowDDSBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_deep_blend2.bmp"))
+                TileBitmap.Save(ImagePath(LVLDir & TargetTextBox.Text & "\water_deep_water.bmp"))
 
                 'Now saving mapinfo.ini
                 Dim INIFile As String = "#mapinfo.ini generated with " & My.Application.Info.ProductName & " " & TargetTextBox.Text & vbCrLf
@@ -195,42 +195,42 @@ Partial Public Class MapConvForm
                 'Now converting maps
                 Dim InfoPath As String = IO.Path.GetDirectoryName(OpenDialog.FileName)
                 ' A layer whose file is missing stays empty rather than keep the previous map's.
-                ConvertedBitmap = Nothing : SourceBitmap = Nothing : TargetBitmap = Nothing : OverlayBitmap = Nothing : HighlightBitmap = Nothing
-                ScaledBitmap = Nothing : ThumbnailBitmap = Nothing : TileBitmap = Nothing : MaskBitmap = Nothing
+                AttrBitmap = Nothing : HeightBitmap1 = Nothing : HeightBitmap2 = Nothing : MinimapBitmap = Nothing : WaterBitmap = Nothing
+                ShadowBitmap1 = Nothing : ShadowBitmap2 = Nothing : ShadowDDSBitmap = Nothing : TileBitmap = Nothing
                 If IO.File.Exists(InfoPath & "\water_surface.bmp") Then
-                    ConvertedBitmap = LoadImageFile(InfoPath & "\water_surface.bmp")
+                    AttrBitmap = LoadImageFile(InfoPath & "\water_surface.bmp")
                 End If
 
                 If IO.File.Exists(InfoPath & "\ground_surface1.bmp") Then
-                    SourceBitmap = LoadImageFile(InfoPath & "\ground_surface1.bmp")
+                    HeightBitmap1 = LoadImageFile(InfoPath & "\ground_surface1.bmp")
                 End If
 
                 If IO.File.Exists(InfoPath & "\ground_surface2.bmp") Then
-                    TargetBitmap = LoadImageFile(InfoPath & "\ground_surface2.bmp")
+                    HeightBitmap2 = LoadImageFile(InfoPath & "\ground_surface2.bmp")
                 End If
 
                 If IO.File.Exists(InfoPath & "\ground_detail.bmp") Then
-                    OverlayBitmap = LoadImageFile(InfoPath & "\ground_detail.bmp")
+                    MinimapBitmap = LoadImageFile(InfoPath & "\ground_detail.bmp")
                 End If
 
                 If IO.File.Exists(InfoPath & "\water_detail2.bmp") Then
-                    HighlightBitmap = LoadImageFile(InfoPath & "\water_detail2.bmp")
+                    WaterBitmap = LoadImageFile(InfoPath & "\water_detail2.bmp")
                 End If
 
                 If IO.File.Exists(InfoPath & "\water_deep_detail.bmp") Then
-                    ScaledBitmap = LoadImageFile(InfoPath & "\water_deep_detail.bmp")
+                    ShadowBitmap1 = LoadImageFile(InfoPath & "\water_deep_detail.bmp")
                 End If
 
                 If IO.File.Exists(InfoPath & "\water_deep_blend1.bmp") Then
-                    ThumbnailBitmap = LoadImageFile(InfoPath & "\water_deep_blend1.bmp")
+                    ShadowBitmap2 = LoadImageFile(InfoPath & "\water_deep_blend1.bmp")
                 End If
 
                 If IO.File.Exists(InfoPath & "\water_deep_blend2.bmp") Then
-                    TileBitmap = LoadImageFile(InfoPath & "\water_deep_blend2.bmp")
+                    ShadowDDSBitmap = LoadImageFile(InfoPath & "\water_deep_blend2.bmp")
                 End If
 
                 If IO.File.Exists(InfoPath & "\water_deep_water.bmp") Then
-                    MaskBitmap = LoadImageFile(InfoPath & "\water_deep_water.bmp")
+                    TileBitmap = LoadImageFile(InfoPath & "\water_deep_water.bmp")
                 End If
 
 
@@ -288,7 +288,7 @@ Partial Public Class MapConvForm
                 ' The overlay layer is shown after loading, whatever the view selector currently
                 ' says. The copy shown before is disposed once replaced.
                 Dim shown As Image = MapPictureBox.Image
-                MapPictureBox.Image = GetImage(OverlayBitmap, True)
+                MapPictureBox.Image = GetImage(MinimapBitmap, True)
                 shown?.Dispose()
                 MapPictureBox.Size = New Size(CInt(MapPictureBox.Image.Width * Skala()), CInt(MapPictureBox.Image.Height * Skala()))
                 ' IsVerbose is only set after a load that did not throw. Export, launch, save and

@@ -96,7 +96,7 @@ Partial Public Class MapConvForm
         ' The old image is disposed once replaced so its GDI+ resources are freed; GetImage sizes
         ' the blank image for a missing overlay from it.
         Dim shown As Image = MapPictureBox.Image
-        MapPictureBox.Image = GetImage(OverlayBitmap, True)
+        MapPictureBox.Image = GetImage(MinimapBitmap, True)
         shown.Dispose()
 
         OutputGraphics = Graphics.FromImage(MapPictureBox.Image)
@@ -126,21 +126,21 @@ Partial Public Class MapConvForm
 
 #Region "WorldEditor Import"
     Private Sub SaveRecoloredMap(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
-        If IsVerbose And MaskBitmap IsNot Nothing Then
+        If IsVerbose And TileBitmap IsNot Nothing Then
             Enabled = False
             Try
                 OpenDialog.Filter = String.Empty
                 SaveDialog.FileName = StringDecryptor.DecryptString(-596712421)
                 SaveDialog.InitialDirectory = 0
                 If SaveDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    ' The recolouring runs on a copy, so MaskBitmap keeps its terrain codes after
+                    ' The recolouring runs on a copy, so TileBitmap keeps its terrain codes after
                     ' export.
-                    Dim BmpOldImage As New Bitmap(MaskBitmap)
+                    Dim BmpOldImage As New Bitmap(TileBitmap)
                     Dim CreateBmpColors As New BitmapLocker(BmpOldImage)
                     CreateBmpColors.LockBits()
                     Dim BmpColor, iposx, iposy As Integer
-                    For iposy = 0 To MaskBitmap.Height - 1
-                        For iposx = 0 To MaskBitmap.Width - 1
+                    For iposy = 0 To TileBitmap.Height - 1
+                        For iposx = 0 To TileBitmap.Width - 1
                             ' Only the red channel is read. Codes 5 and 6 both export as one
                             ' colour and 8 and 9 as another, so that split is lost. Code 14 gets
                             ' its own colour, and every other code is left as it is.
@@ -167,7 +167,7 @@ Partial Public Class MapConvForm
         End If
     End Sub
     Private Sub LoadRecoloredMap(sender As Object, e As EventArgs) Handles TilekolorpngrawToolStripMenuItem.Click
-        If IsVerbose And MaskBitmap IsNot Nothing Then
+        If IsVerbose And TileBitmap IsNot Nothing Then
             Enabled = False
             Try
                 OpenDialog.Filter = String.Empty
@@ -176,14 +176,14 @@ Partial Public Class MapConvForm
                 If OpenDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Dim BmpNewImage As New Bitmap(OpenDialog.FileName)
                     ' A size mismatch is logged and the mask is left as it was.
-                    If BmpNewImage.Size <> MaskBitmap.Size Then
+                    If BmpNewImage.Size <> TileBitmap.Size Then
                         AddErrorLog(StringDecryptor.DecryptString(-596712401))
                     Else
                         Dim CreateBmpColors As New BitmapLocker(BmpNewImage)
                         CreateBmpColors.LockBits()
                         Dim BmpColor, iposx, iposy As Integer
-                        For iposy = 0 To MaskBitmap.Height - 1
-                            For iposx = 0 To MaskBitmap.Width - 1
+                        For iposy = 0 To TileBitmap.Height - 1
+                            For iposx = 0 To TileBitmap.Width - 1
                                 ' Whole ARGB values are compared, alpha included, so only exact
                                 ' palette colours are converted back.
                                 BmpColor = CreateBmpColors.getColor(iposx, iposy).ToArgb
@@ -208,8 +208,8 @@ Partial Public Class MapConvForm
                             Next
                         Next
                         CreateBmpColors.UnlockBits(True)
-                        ' MaskBitmap is replaced only after every pixel has been converted.
-                        MaskBitmap = New Bitmap(BmpNewImage)
+                        ' TileBitmap is replaced only after every pixel has been converted.
+                        TileBitmap = New Bitmap(BmpNewImage)
                     End If
                     ' Disposing the file's bitmap releases the file.
                     BmpNewImage.Dispose()
@@ -249,7 +249,7 @@ Partial Public Class MapConvForm
             Try
                 'Plik mapy
                 Dim shown As Image = MapPictureBox.Image
-                MapPictureBox.Image = GetImage(OverlayBitmap, True)
+                MapPictureBox.Image = GetImage(MinimapBitmap, True)
                 shown.Dispose()
 
                 'Ramka

@@ -10,12 +10,12 @@ Partial Public Class MapConvForm
     End Sub
 
     Sub LoadRegenMap()
-        If AppGlobals.OverlayBitmap Is Nothing Then Exit Sub
+        If AppGlobals.MinimapBitmap Is Nothing Then Exit Sub
         Try
             ' The old image is released first. If there is no image this throws, the error is
             ' logged and nothing is redrawn.
             MapPictureBox.Image.Dispose()
-            MapPictureBox.Image = GetImage(AppGlobals.OverlayBitmap, True)
+            MapPictureBox.Image = GetImage(AppGlobals.MinimapBitmap, True)
             CheckBox2.Checked = False
             Pic1Size()
 
@@ -287,13 +287,13 @@ Partial Public Class MapConvForm
 #Region "Menu Func"
 
     Private Sub LoadMapImage(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetButton3.Click
-        If AppGlobals.ConvertedBitmap Is Nothing Then Exit Sub
+        If AppGlobals.AttrBitmap Is Nothing Then Exit Sub
         Me.Enabled = False
         Try
-            MapPictureBox.Image = GetImage(AppGlobals.OverlayBitmap, True)
+            MapPictureBox.Image = GetImage(AppGlobals.MinimapBitmap, True)
             MapPictureBox.Size = New Size(MapPictureBox.Image.Width * Skala(), MapPictureBox.Image.Height * Skala())
-            GetPictureBox1.Image = DoColorAttribute(AppGlobals.ConvertedBitmap, True)
-            GetPictureBox1.Size = New Size(AppGlobals.ConvertedBitmap.Width * 2, AppGlobals.ConvertedBitmap.Height * 2)
+            GetPictureBox1.Image = DoColorAttribute(AppGlobals.AttrBitmap, True)
+            GetPictureBox1.Size = New Size(AppGlobals.AttrBitmap.Width * 2, AppGlobals.AttrBitmap.Height * 2)
             ' Painting on tabs 2 and 5 goes through SourceGraphics, which is bound to the image
             ' set here.
             AppGlobals.SourceGraphics = Graphics.FromImage(GetPictureBox1.Image)
@@ -338,7 +338,7 @@ Partial Public Class MapConvForm
         If Not GetPictureBox1.Image Is Nothing Then
             Me.Enabled = False
             ' The converted result is what LoadMapImage requires before it will load.
-            AppGlobals.ConvertedBitmap = DoColorAttribute(GetPictureBox1.Image, False)
+            AppGlobals.AttrBitmap = DoColorAttribute(GetPictureBox1.Image, False)
             Me.Enabled = True
         End If
     End Sub

@@ -8,8 +8,8 @@ Partial Public Class MapConvForm
         ' exactly and there is no header.
         Dim height_map_16(34321) As Byte
         Dim size As Integer = 0
-        Dim heightstream As New BitmapLocker(AppGlobals.SourceBitmap)
-        Dim mapstream2 As New BitmapLocker(AppGlobals.TargetBitmap)
+        Dim heightstream As New BitmapLocker(AppGlobals.HeightBitmap1)
+        Dim mapstream2 As New BitmapLocker(AppGlobals.HeightBitmap2)
 
         Dim mapPixel As Color
 
@@ -26,8 +26,8 @@ Partial Public Class MapConvForm
                 ' pixels wide and high.
                 For blocky = 0 To 130
                     For blockx = 0 To 130
-                        ' Bytes are interleaved: even offsets take the red channel of SourceBitmap
-                        ' and odd offsets the red channel of TargetBitmap for the same pixel.
+                        ' Bytes are interleaved: even offsets take the red channel of HeightBitmap1
+                        ' and odd offsets the red channel of HeightBitmap2 for the same pixel.
                         mapPixel = heightstream.getColor(blockx + (128 * x1), blocky + (128 * y1))
                         height_map_16(size) = mapPixel.R
                         mapPixel = mapstream2.getColor(blockx + (128 * x1), blocky + (128 * y1))
@@ -52,7 +52,7 @@ Partial Public Class MapConvForm
         ' then 4 trailer bytes, for 16395 in all.
         Dim water_map(16394) As Byte
         Dim size As Integer = 0
-        Dim mapstream2 As New BitmapLocker(AppGlobals.HighlightBitmap)
+        Dim mapstream2 As New BitmapLocker(AppGlobals.WaterBitmap)
         Dim mapPixel As Color
 
         For y1 As Integer = 0 To MapSizeY.Text - 1
@@ -96,7 +96,7 @@ Partial Public Class MapConvForm
         ' 6 header bytes plus 256 x 256 = 65536 attribute bytes gives 65542 in all. Areas here
         ' step by 256 with no overlap, unlike the height, tile and shadow data.
         Dim atr_map(65541) As Byte
-        Dim mapstream As New BitmapLocker(AppGlobals.ConvertedBitmap)
+        Dim mapstream As New BitmapLocker(AppGlobals.AttrBitmap)
         Dim size As Integer = 0
         Dim mapPixel As Color
 
@@ -134,7 +134,7 @@ Partial Public Class MapConvForm
         ' 258 x 258 = 66564 bytes, filled exactly. With a step of 255 per area, adjacent tiles
         ' overlap by 3 pixels.
         Dim tile_map(66563) As Byte
-        Dim mapstream As New BitmapLocker(AppGlobals.MaskBitmap)
+        Dim mapstream As New BitmapLocker(AppGlobals.TileBitmap)
         Dim size, sy, sx As Integer
         Dim mapPixel As Color
 
@@ -181,7 +181,7 @@ Partial Public Class MapConvForm
 
     Public Sub SaveMinimap()
         ' One bitmap is reused for every area. Each pass draws the next 256 x 256 crop of
-        ' OverlayBitmap into it.
+        ' MinimapBitmap into it.
         Dim Bitmap_Full As New Bitmap(256, 256)
         For y1 As Integer = 0 To MapSizeY.Text - 1
             For x1 As Integer = 0 To MapSizeX.Text - 1
@@ -190,7 +190,7 @@ Partial Public Class MapConvForm
 
                 Dim rect As New Rectangle(0, 0, 256, 256)
 
-                graphic1.DrawImage(AppGlobals.OverlayBitmap, rect, rectMedium, GraphicsUnit.Pixel)
+                graphic1.DrawImage(AppGlobals.MinimapBitmap, rect, rectMedium, GraphicsUnit.Pixel)
                 ' RenameFile throws if a file with the new name already exists, so the earlier
                 ' output is removed first.
                 IfExistDelete(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1) & Map_File_MinimapTarget)
@@ -212,8 +212,8 @@ Partial Public Class MapConvForm
         ' &H1FFFF gives 131072 bytes, which is 256 x 256 pixels of two interleaved bytes each. The
         ' step of 255 makes adjacent areas share one pixel row and column.
         Dim sm_map(&H1FFFF) As Byte
-        Dim mapstream As New BitmapLocker(AppGlobals.ScaledBitmap)
-        Dim mapstream2 As New BitmapLocker(AppGlobals.ThumbnailBitmap)
+        Dim mapstream As New BitmapLocker(AppGlobals.ShadowBitmap1)
+        Dim mapstream2 As New BitmapLocker(AppGlobals.ShadowBitmap2)
 
         Dim size As Integer = 0
         Dim mapPixel As Color
@@ -253,7 +253,7 @@ Partial Public Class MapConvForm
                 Dim graphic1 As Graphics = Graphics.FromImage(Bitmap_Full)
                 Dim rectMedium As New Rectangle((x1 * 256), (y1 * 256), 256, 256)
 
-                graphic1.DrawImage(AppGlobals.TileBitmap, rect, rectMedium, GraphicsUnit.Pixel)
+                graphic1.DrawImage(AppGlobals.ShadowDDSBitmap, rect, rectMedium, GraphicsUnit.Pixel)
 
                 ' This uses the same delete-then-rename order as the minimap, for the same reason.
                 IfExistDelete(Map_SavePos & TargetTextBox.Text & Map_FolderFolder & GetFolder(x1, y1) & Map_File_ShadowDDSTarget)

@@ -71,10 +71,10 @@ Partial Public Class MapConvForm
         GetToolStripLabel2.Text = "Idle"
         ' Reporting the maximum leaves the bar full however far the per-tile progress got.
         GetBackgroundWorker1.ReportProgress(ProgressBar.Maximum)
-        If AppGlobals.OverlayBitmap IsNot Nothing Then
+        If AppGlobals.MinimapBitmap IsNot Nothing Then
             FormatComboBox.SelectedIndex = 4
-            MapPictureBox.Image = GetImage(AppGlobals.OverlayBitmap, True)
-            MapPictureBox.Size = New Size(AppGlobals.OverlayBitmap.Width, AppGlobals.OverlayBitmap.Height)
+            MapPictureBox.Image = GetImage(AppGlobals.MinimapBitmap, True)
+            MapPictureBox.Size = New Size(AppGlobals.MinimapBitmap.Width, AppGlobals.MinimapBitmap.Height)
         End If
         ' Restores the verbose flag that the load handler clears before starting the workers.
         AppGlobals.IsVerbose = True

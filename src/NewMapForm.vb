@@ -41,19 +41,19 @@ Public Class NewMapForm
             ' The outer Bitmap gives a non-indexed copy of the 8bpp image, because
             ' Graphics.FromImage throws on indexed formats. For size 2, this is 128*2+3 = 259
             ' pixels a side.
-            AppGlobals.SourceBitmap = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text) + 3, CDbl(128 * MapSizeY.Text) + 3, Imaging.PixelFormat.Format8bppIndexed))
-            AppGlobals.TargetBitmap = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text) + 3, CDbl(128 * MapSizeY.Text) + 3, Imaging.PixelFormat.Format8bppIndexed))
-            AppGlobals.HighlightBitmap = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text), CDbl(128 * MapSizeY.Text), Imaging.PixelFormat.Format8bppIndexed))
-            AppGlobals.ConvertedBitmap = New System.Drawing.Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
-            AppGlobals.MaskBitmap = New System.Drawing.Bitmap(New System.Drawing.Bitmap(CDbl(258 * MapSizeX.Text), CDbl(258 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
-            AppGlobals.OverlayBitmap = (CreateMinimap())
-            AppGlobals.ScaledBitmap = (CreateShadowmapCH1())
-            AppGlobals.ThumbnailBitmap = (CreateShadowmapCH2())
-            ' CreateShadowmapCH1 also sets ScaledBitmap, so after this line ScaledBitmap and
-            ' TileBitmap refer to the same new bitmap.
-            AppGlobals.TileBitmap = (CreateShadowmapCH1())
+            AppGlobals.HeightBitmap1 = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text) + 3, CDbl(128 * MapSizeY.Text) + 3, Imaging.PixelFormat.Format8bppIndexed))
+            AppGlobals.HeightBitmap2 = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text) + 3, CDbl(128 * MapSizeY.Text) + 3, Imaging.PixelFormat.Format8bppIndexed))
+            AppGlobals.WaterBitmap = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text), CDbl(128 * MapSizeY.Text), Imaging.PixelFormat.Format8bppIndexed))
+            AppGlobals.AttrBitmap = New System.Drawing.Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+            AppGlobals.TileBitmap = New System.Drawing.Bitmap(New System.Drawing.Bitmap(CDbl(258 * MapSizeX.Text), CDbl(258 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+            AppGlobals.MinimapBitmap = (CreateMinimap())
+            AppGlobals.ShadowBitmap1 = (CreateShadowmapCH1())
+            AppGlobals.ShadowBitmap2 = (CreateShadowmapCH2())
+            ' CreateShadowmapCH1 also sets ShadowBitmap1, so after this line ShadowBitmap1 and
+            ' ShadowDDSBitmap refer to the same new bitmap.
+            AppGlobals.ShadowDDSBitmap = (CreateShadowmapCH1())
             Dim TBXMainForm As MapConvForm = My.Forms.MapConvForm
-            TBXMainForm.MapPictureBox.Image = TBXMainForm.GetImage(AppGlobals.OverlayBitmap, True)
+            TBXMainForm.MapPictureBox.Image = TBXMainForm.GetImage(AppGlobals.MinimapBitmap, True)
             ' The preview is the image size times Skala, e.g. 2 tiles give 512 pixels times Skala.
             TBXMainForm.MapPictureBox.Size = New System.Drawing.Size(TBXMainForm.MapPictureBox.Image.Width * TBXMainForm.Skala, TBXMainForm.MapPictureBox.Image.Height * TBXMainForm.Skala)
             TBXMainForm.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
@@ -66,43 +66,43 @@ Public Class NewMapForm
     End Sub
 
     ''' <summary>
-    ''' Draws one thumbnail per map cell at 256-pixel steps, sets OverlayBitmap itself and returns
+    ''' Draws one thumbnail per map cell at 256-pixel steps, sets MinimapBitmap itself and returns
     ''' it.
     ''' </summary>
     Function CreateMinimap()
-        AppGlobals.OverlayBitmap = New Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
-        Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.OverlayBitmap)
+        AppGlobals.MinimapBitmap = New Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+        Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.MinimapBitmap)
         For j As Integer = 0 To (MapSizeY.Text - 1)
             For i As Integer = 0 To (MapSizeX.Text - 1)
                 grfx.DrawImage(Resources.GetThumbnailBitmap(), New Point(i * 256, j * 256))
             Next
         Next
         grfx.Dispose()
-        Return AppGlobals.OverlayBitmap
+        Return AppGlobals.MinimapBitmap
     End Function
 
     Function CreateShadowmapCH1()
-        AppGlobals.ScaledBitmap = New Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
-        Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.ScaledBitmap)
+        AppGlobals.ShadowBitmap1 = New Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+        Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.ShadowBitmap1)
         For j As Integer = 0 To (MapSizeY.Text - 1)
             For i As Integer = 0 To (MapSizeX.Text - 1)
                 grfx.DrawImage(Resources.GetBackgroundBitmap(), New Point(i * 256, j * 256))
             Next
         Next
         grfx.Dispose()
-        Return AppGlobals.ScaledBitmap
+        Return AppGlobals.ShadowBitmap1
     End Function
 
     Function CreateShadowmapCH2()
-        AppGlobals.ThumbnailBitmap = New Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
-        Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.ThumbnailBitmap)
+        AppGlobals.ShadowBitmap2 = New Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+        Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.ShadowBitmap2)
         For j As Integer = 0 To (MapSizeY.Text - 1)
             For i As Integer = 0 To (MapSizeX.Text - 1)
                 grfx.DrawImage(Resources.GetOverlayBitmap(), New Point(i * 256, j * 256))
             Next
         Next
         grfx.Dispose()
-        Return AppGlobals.ThumbnailBitmap
+        Return AppGlobals.ShadowBitmap2
     End Function
 
 End Class

@@ -15,14 +15,14 @@ Public Class LayerTests
     Public Sub ALayerExportsAsAnImageAndImportsBack()
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
-                       AppGlobals.ConvertedBitmap.SetPixel(1, 1, Color.FromArgb(4, 4, 4))
+                       AppGlobals.AttrBitmap.SetPixel(1, 1, Color.FromArgb(4, 4, 4))
                        Dim image = NewFolder() & "/layer.png"
                        Answer(image)
                        main.SettingsMenuItem.PerformClick()
-                       AppGlobals.ConvertedBitmap = New Bitmap(256, 256)
+                       AppGlobals.AttrBitmap = New Bitmap(256, 256)
                        Answer(image)
                        main.ReloadMenuItem.PerformClick()
-                       Assert.Equal(4, AppGlobals.ConvertedBitmap.GetPixel(1, 1).R)
+                       Assert.Equal(4, AppGlobals.AttrBitmap.GetPixel(1, 1).R)
                        Assert.True(main.Enabled)
                    End Sub)
     End Sub
@@ -32,16 +32,16 @@ Public Class LayerTests
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
                        Dim image = SmallImage()
-                       Dim before = AppGlobals.HighlightBitmap
+                       Dim before = AppGlobals.WaterBitmap
                        Answer(image)
                        main.CloseMenuItem.PerformClick()
                        Assert.Equal(1, MessageBoxes)
-                       Assert.Same(before, AppGlobals.HighlightBitmap)
+                       Assert.Same(before, AppGlobals.WaterBitmap)
                        ' With no layer to compare with, the error is logged and the form given back.
-                       AppGlobals.HighlightBitmap = Nothing
+                       AppGlobals.WaterBitmap = Nothing
                        Answer(image)
                        main.CloseMenuItem.PerformClick()
-                       Assert.Null(AppGlobals.HighlightBitmap)
+                       Assert.Null(AppGlobals.WaterBitmap)
                        Assert.True(main.Enabled)
                    End Sub)
     End Sub
@@ -50,8 +50,8 @@ Public Class LayerTests
     Public Sub TwoLayersExportAsARawPairAndImportBack()
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
-                       AppGlobals.SourceBitmap.SetPixel(2, 1, Color.FromArgb(30, 30, 30))
-                       AppGlobals.TargetBitmap.SetPixel(2, 1, Color.FromArgb(31, 31, 31))
+                       AppGlobals.HeightBitmap1.SetPixel(2, 1, Color.FromArgb(30, 30, 30))
+                       AppGlobals.HeightBitmap2.SetPixel(2, 1, Color.FromArgb(31, 31, 31))
                        Dim raw = NewFolder() & "/height.raw"
                        Answer(raw)
                        main.FitMenuItem.PerformClick()
@@ -63,13 +63,13 @@ Public Class LayerTests
                        File.WriteAllBytes(raw, bytes)
                        Answer(raw)
                        main.ToolsMenuItem2.PerformClick()
-                       Assert.Equal(99, AppGlobals.SourceBitmap.GetPixel(2, 1).R)
-                       Assert.Equal(31, AppGlobals.TargetBitmap.GetPixel(2, 1).R)
+                       Assert.Equal(99, AppGlobals.HeightBitmap1.GetPixel(2, 1).R)
+                       Assert.Equal(31, AppGlobals.HeightBitmap2.GetPixel(2, 1).R)
                        File.WriteAllBytes(raw, New Byte(9) {})
                        Answer(raw)
                        main.ToolsMenuItem2.PerformClick()
                        Assert.Equal(1, MessageBoxes)
-                       Assert.Equal(99, AppGlobals.SourceBitmap.GetPixel(2, 1).R)
+                       Assert.Equal(99, AppGlobals.HeightBitmap1.GetPixel(2, 1).R)
                    End Sub)
     End Sub
 
@@ -78,7 +78,7 @@ Public Class LayerTests
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
                        For code = 0 To 7
-                           AppGlobals.ConvertedBitmap.SetPixel(code, 0, Color.FromArgb(code, code, code))
+                           AppGlobals.AttrBitmap.SetPixel(code, 0, Color.FromArgb(code, code, code))
                        Next
                        Dim image = NewFolder() & "/attribute.png"
                        Answer(image)
@@ -89,7 +89,7 @@ Public Class LayerTests
                        End Using
                        Answer(image)
                        main.PrintMenuItem.PerformClick()
-                       Assert.Equal({0, 1, 2, 3, 4, 5, 6, 6}, Enumerable.Range(0, 8).Select(Function(x) CInt(AppGlobals.ConvertedBitmap.GetPixel(x, 0).R)))
+                       Assert.Equal({0, 1, 2, 3, 4, 5, 6, 6}, Enumerable.Range(0, 8).Select(Function(x) CInt(AppGlobals.AttrBitmap.GetPixel(x, 0).R)))
                        ' A file that is no image is logged and the form given back.
                        File.WriteAllText(image, "no image")
                        Answer(image)
@@ -103,7 +103,7 @@ Public Class LayerTests
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
                        For Each code In {5, 8, 14, 3}
-                           AppGlobals.MaskBitmap.SetPixel(code, 0, Color.FromArgb(code, code, code))
+                           AppGlobals.TileBitmap.SetPixel(code, 0, Color.FromArgb(code, code, code))
                        Next
                        Dim image = NewFolder() & "/tiles.png"
                        Answer(image)
@@ -113,13 +113,13 @@ Public Class LayerTests
                            Assert.Equal(-791191, colours.GetPixel(14, 0).ToArgb())
                            Assert.Equal(3, colours.GetPixel(3, 0).R)
                        End Using
-                       Assert.Equal(5, AppGlobals.MaskBitmap.GetPixel(5, 0).R)
+                       Assert.Equal(5, AppGlobals.TileBitmap.GetPixel(5, 0).R)
                        Answer(image)
                        main.TilekolorpngrawToolStripMenuItem.PerformClick()
-                       Assert.Contains(CInt(AppGlobals.MaskBitmap.GetPixel(5, 0).R), {5, 6})
-                       Assert.Contains(CInt(AppGlobals.MaskBitmap.GetPixel(8, 0).R), {8, 9})
-                       Assert.Equal(14, AppGlobals.MaskBitmap.GetPixel(14, 0).R)
-                       Assert.Equal(3, AppGlobals.MaskBitmap.GetPixel(3, 0).R)
+                       Assert.Contains(CInt(AppGlobals.TileBitmap.GetPixel(5, 0).R), {5, 6})
+                       Assert.Contains(CInt(AppGlobals.TileBitmap.GetPixel(8, 0).R), {8, 9})
+                       Assert.Equal(14, AppGlobals.TileBitmap.GetPixel(14, 0).R)
+                       Assert.Equal(3, AppGlobals.TileBitmap.GetPixel(3, 0).R)
                    End Sub)
     End Sub
 
@@ -128,10 +128,10 @@ Public Class LayerTests
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
                        Dim image = SmallImage()
-                       Dim before = AppGlobals.MaskBitmap
+                       Dim before = AppGlobals.TileBitmap
                        Answer(image)
                        main.TilekolorpngrawToolStripMenuItem.PerformClick()
-                       Assert.Same(before, AppGlobals.MaskBitmap)
+                       Assert.Same(before, AppGlobals.TileBitmap)
                        Assert.Contains("-596712401", File.ReadAllText("-596711595"))
                    End Sub)
     End Sub

@@ -10,7 +10,7 @@ Public Class TabTests
     Public Sub AttributesArePaintedAndReadBackToCodes()
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
-                       AppGlobals.ConvertedBitmap.SetPixel(100, 100, Color.FromArgb(4, 4, 4))
+                       AppGlobals.AttrBitmap.SetPixel(100, 100, Color.FromArgb(4, 4, 4))
                        main.MainTabs.SelectedIndex = 2
                        main.SetButton3.PerformClick()
                        Assert.Equal(Color.Yellow.ToArgb(), CType(main.GetPictureBox1.Image, Bitmap).GetPixel(100, 100).ToArgb())
@@ -18,9 +18,9 @@ Public Class TabTests
                        PointAt(main, 20, 30)
                        Raise(main.MapPictureBox, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 20, 30, 0))
                        main.GetButton4.PerformClick()
-                       Assert.Equal(3, AppGlobals.ConvertedBitmap.GetPixel(20, 30).R)
-                       Assert.Equal(4, AppGlobals.ConvertedBitmap.GetPixel(100, 100).R)
-                       Assert.Equal(0, AppGlobals.ConvertedBitmap.GetPixel(200, 200).R)
+                       Assert.Equal(3, AppGlobals.AttrBitmap.GetPixel(20, 30).R)
+                       Assert.Equal(4, AppGlobals.AttrBitmap.GetPixel(100, 100).R)
+                       Assert.Equal(0, AppGlobals.AttrBitmap.GetPixel(200, 200).R)
                    End Sub)
     End Sub
 
@@ -102,7 +102,7 @@ Public Class TabTests
                        main.GetGrid6.ClearSelection()
                        Assert.Equal(Color.Red.ToArgb(), CType(main.MapPictureBox.Image, Bitmap).GetPixel(101, 21).ToArgb())
                        ' With no overlay layer, as after opening a map without its file, they are drawn on a blank image.
-                       AppGlobals.OverlayBitmap = Nothing
+                       AppGlobals.MinimapBitmap = Nothing
                        main.MainTabs.SelectedIndex = 0
                        main.MainTabs.SelectedIndex = 3
                        Assert.Equal(Color.Red.ToArgb(), CType(main.MapPictureBox.Image, Bitmap).GetPixel(51, 61).ToArgb())
@@ -129,14 +129,14 @@ Public Class TabTests
         OnUiThread(Sub()
                        Dim main = NewMap(1, 1)
                        main.MainTabs.SelectedIndex = 5
-                       Assert.Same(AppGlobals.HighlightBitmap, main.PictureBox4.Image)
+                       Assert.Same(AppGlobals.WaterBitmap, main.PictureBox4.Image)
                        main.RadioButton7.PerformClick()
                        PointAt(main, 80, 80)
                        Raise(main.MapPictureBox, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 80, 80, 0))
-                       Assert.Equal(Color.White.ToArgb(), AppGlobals.HighlightBitmap.GetPixel(40, 40).ToArgb())
+                       Assert.Equal(Color.White.ToArgb(), AppGlobals.WaterBitmap.GetPixel(40, 40).ToArgb())
                        main.RadioButton8.PerformClick()
                        Raise(main.MapPictureBox, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 80, 80, 0))
-                       Assert.Equal(Color.Black.ToArgb(), AppGlobals.HighlightBitmap.GetPixel(40, 40).ToArgb())
+                       Assert.Equal(Color.Black.ToArgb(), AppGlobals.WaterBitmap.GetPixel(40, 40).ToArgb())
                    End Sub)
     End Sub
 
@@ -160,9 +160,9 @@ Public Class TabTests
                        Dim main = NewMap(1, 1)
                        main.FormatComboBox.SelectedIndex = 0
                        Assert.Equal(New Size(131, 131), main.MapPictureBox.Image.Size)
-                       Assert.NotSame(AppGlobals.SourceBitmap, main.MapPictureBox.Image)
+                       Assert.NotSame(AppGlobals.HeightBitmap1, main.MapPictureBox.Image)
                        ' A layer that is not loaded shows as a blank image of the same size.
-                       AppGlobals.MaskBitmap = Nothing
+                       AppGlobals.TileBitmap = Nothing
                        main.FormatComboBox.SelectedIndex = 3
                        Assert.Equal(New Size(131, 131), main.MapPictureBox.Image.Size)
                        main.FormatComboBox.SelectedIndex = 0
