@@ -1,5 +1,5 @@
 Module AppGlobals
-    Public IsVerbose As Boolean = False
+    Public IsMapLoaded As Boolean = False
     Public CurrentIndex As Integer
     Public CurrentFileName As String
     ''' <summary>
@@ -9,7 +9,7 @@ Module AppGlobals
     Public OpenDialog As New OpenFileDialog
     Public FolderDialog As New FolderBrowserDialog
     Public SaveDialog As New SaveFileDialog
-    Public StatusText As String
+    Public RegenFolder As String
     Public HeightBitmap1 As Bitmap
     Public HeightBitmap2 As Bitmap
     Public AttrBitmap As Bitmap
@@ -23,8 +23,8 @@ Module AppGlobals
     Public ShadowBitmap1 As Bitmap
     Public ShadowBitmap2 As Bitmap
     Public WaterBitmap As Bitmap
-    Public ScaledGraphics As Graphics
-    Public ThumbnailGraphics As Graphics
+    Public RegenDotGraphics As Graphics
+    Public SelectionGraphics As Graphics
     Public RecentFiles As String()
     Public ColumnNames As String()
     Public RowLabels As String()
@@ -39,7 +39,7 @@ Module AppGlobals
     Public LightGrayBrush As Brush = Brushes.LightGray
     Public DeepPinkBrush As Brush = Brushes.DeepPink
     Public BlueBrush As Brush = Brushes.Blue
-    Public IsConverting As Boolean
+    Public IsDrawing As Boolean
     Public GrayBrush As Brush = Brushes.Gray
     Public IsCancelled As Boolean
     Public MainWorker As Threading.Thread
@@ -54,13 +54,13 @@ Module AppGlobals
     Public WriteWorker As Threading.Thread
     Public CleanupWorker As Threading.Thread
     Public MonitorWorker As Threading.Thread
-    Public OutputGraphics As Graphics
+    Public ObjectGraphics As Graphics
     ''' <summary>
     ''' Upper bound 255 gives 256 entries, indexes 0 to 255, so any Byte value can index it.
     ''' </summary>
     Public LookupTable(255) As String
     Public ElapsedTimer As Stopwatch
-    Public LastError As String
-    Public IsDirty As Boolean = False
-    Public RetryCount As Integer = 0
+    Public RunningJob As String
+    Public IsDeletingRows As Boolean = False
+    Public LastSelectionCount As Integer = 0
 End Module

@@ -27,12 +27,12 @@ Partial Public Class MapConvForm
         Catch ex As Exception : AddErrorLog(ex.Message) : End Try
     End Sub
     Private Sub LoadFolderClick(ByVal e As Object, ByVal x As EventArgs) Handles ToolStripMenuItem6.Click
-        If AppGlobals.IsVerbose = True Then
+        If AppGlobals.IsMapLoaded = True Then
             AppGlobals.FolderDialog.ShowNewFolderButton = False
             If AppGlobals.FolderDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Me.Enabled = False
                 Try
-                    AppGlobals.StatusText = AppGlobals.FolderDialog.SelectedPath & BackSlash
+                    AppGlobals.RegenFolder = AppGlobals.FolderDialog.SelectedPath & BackSlash
                     ' All grids are cleared before loading, so a reload never appends. A grid
                     ' whose file is absent stays empty.
                     MapGrid().Rows.Clear()
@@ -41,20 +41,20 @@ Partial Public Class MapConvForm
                     GetDataGridView3().Rows.Clear()
                     GetDataGridView4().Rows.Clear()
                     GetDataGridView5().Rows.Clear()
-                    If IO.File.Exists(AppGlobals.StatusText & "mobregen.txt") = True Then
-                        LoadRegenFromFile(IO.File.ReadAllLines(AppGlobals.StatusText & "mobregen.txt"), MapGrid())
+                    If IO.File.Exists(AppGlobals.RegenFolder & "mobregen.txt") = True Then
+                        LoadRegenFromFile(IO.File.ReadAllLines(AppGlobals.RegenFolder & "mobregen.txt"), MapGrid())
                     End If
-                    If IO.File.Exists(AppGlobals.StatusText & "mobregen_vehicle.txt") = True Then
-                        LoadRegenFromFile(IO.File.ReadAllLines(AppGlobals.StatusText & "mobregen_vehicle.txt"), GetDataGridView2())
+                    If IO.File.Exists(AppGlobals.RegenFolder & "mobregen_vehicle.txt") = True Then
+                        LoadRegenFromFile(IO.File.ReadAllLines(AppGlobals.RegenFolder & "mobregen_vehicle.txt"), GetDataGridView2())
                     End If
-                    If IO.File.Exists(AppGlobals.StatusText & "mobregen_quest.txt") = True Then
-                        LoadRegenFromFile(IO.File.ReadAllLines(AppGlobals.StatusText & "mobregen_quest.txt"), GetDataGridView1())
+                    If IO.File.Exists(AppGlobals.RegenFolder & "mobregen_quest.txt") = True Then
+                        LoadRegenFromFile(IO.File.ReadAllLines(AppGlobals.RegenFolder & "mobregen_quest.txt"), GetDataGridView1())
                     End If
-                    If IO.File.Exists(AppGlobals.StatusText & "mobregen_quest_vehicle.txt") = True Then
-                        LoadRegenFromFile(IO.File.ReadAllLines(AppGlobals.StatusText & "mobregen_quest_vehicle.txt"), GetDataGridView3())
+                    If IO.File.Exists(AppGlobals.RegenFolder & "mobregen_quest_vehicle.txt") = True Then
+                        LoadRegenFromFile(IO.File.ReadAllLines(AppGlobals.RegenFolder & "mobregen_quest_vehicle.txt"), GetDataGridView3())
                     End If
-                    If IO.File.Exists(AppGlobals.StatusText & "regen.txt") = True Then
-                        LoadRegenFromFileTown(IO.File.ReadAllLines(AppGlobals.StatusText & "regen.txt"))
+                    If IO.File.Exists(AppGlobals.RegenFolder & "regen.txt") = True Then
+                        LoadRegenFromFileTown(IO.File.ReadAllLines(AppGlobals.RegenFolder & "regen.txt"))
                     End If
                     ' The regen map is only redrawn if its tab is showing. Otherwise
                     ' ViewSelectionChanged loads it when the tab is selected.
@@ -69,7 +69,7 @@ Partial Public Class MapConvForm
     End Sub
 
     Private Sub SaveRegenGrid1Click(ByVal e As Object, ByVal x As EventArgs) Handles GetToolStripMenuItem13.Click
-        If AppGlobals.IsVerbose = True Then
+        If AppGlobals.IsMapLoaded = True Then
             AppGlobals.SaveDialog.FileName = "mobregen.txt"
             AppGlobals.SaveDialog.InitialDirectory = 0
             If AppGlobals.SaveDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -82,7 +82,7 @@ Partial Public Class MapConvForm
     End Sub
 
     Private Sub SaveRegenGrid2Click(ByVal e As Object, ByVal x As EventArgs) Handles GetToolStripMenuItem14.Click
-        If AppGlobals.IsVerbose = True Then
+        If AppGlobals.IsMapLoaded = True Then
             AppGlobals.SaveDialog.FileName = "mobregen_quest.txt"
             AppGlobals.SaveDialog.InitialDirectory = 0
             If AppGlobals.SaveDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -94,7 +94,7 @@ Partial Public Class MapConvForm
     End Sub
 
     Private Sub SaveRegenGrid3Click(ByVal e As Object, ByVal x As EventArgs) Handles GetToolStripMenuItem15.Click
-        If AppGlobals.IsVerbose = True Then
+        If AppGlobals.IsMapLoaded = True Then
             AppGlobals.SaveDialog.FileName = "mobregen_vehicle.txt"
             AppGlobals.SaveDialog.InitialDirectory = 0
             If AppGlobals.SaveDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -106,7 +106,7 @@ Partial Public Class MapConvForm
     End Sub
 
     Private Sub SaveRegenGrid4Click(ByVal e As Object, ByVal x As EventArgs) Handles ToolStripMenuItem16.Click
-        If AppGlobals.IsVerbose = True Then
+        If AppGlobals.IsMapLoaded = True Then
             AppGlobals.SaveDialog.FileName = "mobregen_quest_vehicle.txt"
             AppGlobals.SaveDialog.InitialDirectory = 0
             If AppGlobals.SaveDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -118,7 +118,7 @@ Partial Public Class MapConvForm
     End Sub
 
     Private Sub SaveRegenGrid5Click(ByVal e As Object, ByVal x As EventArgs) Handles GetToolStripMenuItem17.Click
-        If AppGlobals.IsVerbose = True Then
+        If AppGlobals.IsMapLoaded = True Then
             AppGlobals.SaveDialog.FileName = "mobregen_assign.txt"
             AppGlobals.SaveDialog.InitialDirectory = 0
             If AppGlobals.SaveDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -185,7 +185,7 @@ Partial Public Class MapConvForm
         AppGlobals.TileBitmap = ImportPngImage("ReflectionMap.png", AppGlobals.TileBitmap)
     End Sub
     Private Sub ImportColorMapClick(ByVal e As Object, ByVal x As EventArgs) Handles PrintMenuItem.Click
-        If AppGlobals.IsVerbose = True Then
+        If AppGlobals.IsMapLoaded = True Then
             Try
                 Me.Enabled = False
                 AppGlobals.OpenDialog.Filter = String.Empty
@@ -209,7 +209,7 @@ Partial Public Class MapConvForm
 
 #End Region
     Public Function ImportPngImage(ByVal ImageName As String, ByVal Image1 As System.Drawing.Bitmap)
-        If AppGlobals.IsVerbose = True Then
+        If AppGlobals.IsMapLoaded = True Then
             Me.Enabled = False
             Try
                 AppGlobals.OpenDialog.Filter = String.Empty
@@ -234,7 +234,7 @@ Partial Public Class MapConvForm
         Return Image1
     End Function
     Public Sub ImportRawImage(ByVal ImageName As String, ByVal Image1 As System.Drawing.Bitmap, ByVal Image2 As System.Drawing.Bitmap)
-        If AppGlobals.IsVerbose = True Then
+        If AppGlobals.IsMapLoaded = True Then
             Me.Enabled = False
             Try
                 AppGlobals.OpenDialog.Filter = String.Empty
@@ -339,10 +339,10 @@ Partial Public Class MapConvForm
     End Function
 
     Public Sub ExportImage(ByVal ImageName As String, ByVal Image1 As System.Drawing.Bitmap, Optional ByVal Image2 As System.Drawing.Bitmap = Nothing)
-        ' VB's And binds tighter than Or, so "attribute.png" passes this check even when IsVerbose
+        ' VB's And binds tighter than Or, so "attribute.png" passes this check even when IsMapLoaded
         ' is False or Image1 is Nothing. That name is compared case-sensitively, so
         ' "Attribute.png" takes the normal path.
-        If AppGlobals.IsVerbose = True And Not Image1 Is Nothing Or ImageName = "attribute.png" Then
+        If AppGlobals.IsMapLoaded = True And Not Image1 Is Nothing Or ImageName = "attribute.png" Then
             Me.Enabled = False
             Try
                 AppGlobals.OpenDialog.Filter = String.Empty
@@ -474,7 +474,7 @@ Partial Public Class MapConvForm
     End Sub
 
     Private Sub ViewSelectionChanged(ByVal e As Object, ByVal x As EventArgs) Handles MainTabs.SelectedIndexChanged
-        If AppGlobals.IsVerbose = True Then
+        If AppGlobals.IsMapLoaded = True Then
             Select Case MainTabs().SelectedIndex
                 Case 0
                     SelectedView()

@@ -455,12 +455,12 @@ Partial Public Class MapConvForm
 
     Private Sub SaveButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveMapMenuItem.Click
 
-        ' Nothing happens unless IsVerbose is set.
-        If AppGlobals.IsVerbose Then
+        ' Nothing happens unless IsMapLoaded is set.
+        If AppGlobals.IsMapLoaded Then
 
             Try
 
-                AppGlobals.LastError = StringDecryptor.DecryptString(-596710105)
+                AppGlobals.RunningJob = StringDecryptor.DecryptString(-596710105)
                 AppGlobals.ElapsedTimer = Stopwatch.StartNew()
                 GetTimer1().Start()
 

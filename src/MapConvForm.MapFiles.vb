@@ -2,7 +2,7 @@ Partial Public Class MapConvForm
     Inherits System.Windows.Forms.Form
 
     Public Sub SelectedView()
-        If IsVerbose Then
+        If IsMapLoaded Then
             ' The displayed image is always a copy from GetImage, so disposing it leaves the layer
             ' bitmaps intact. It is disposed once replaced, since GetImage sizes the blank image
             ' for a missing layer from it.
@@ -35,7 +35,7 @@ Partial Public Class MapConvForm
     End Sub
 
     Private Sub ExportMapFiles(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpMenuItem.Click
-        If IsVerbose Then
+        If IsMapLoaded Then
             Me.Enabled = False
             Try
                 ElapsedTimer = Stopwatch.StartNew
@@ -131,7 +131,7 @@ Partial Public Class MapConvForm
     End Sub
 
     Private Sub LaunchMapTool(ByVal sender As Object, ByVal e As System.EventArgs) Handles MainMenuItem5.Click
-        If IsVerbose Then
+        If IsMapLoaded Then
             ' The tool is started only when the level's data folder and all six ShipProperty.ini
             ' files exist.
             If System.IO.Directory.Exists(LVLDir & TargetTextBox.Text & "\data\ShipWith2CannonL\") Then 'Open lvlinfo only if everything exists
@@ -291,9 +291,9 @@ Partial Public Class MapConvForm
                 MapPictureBox.Image = GetImage(MinimapBitmap, True)
                 shown?.Dispose()
                 MapPictureBox.Size = New Size(CInt(MapPictureBox.Image.Width * Skala()), CInt(MapPictureBox.Image.Height * Skala()))
-                ' IsVerbose is only set after a load that did not throw. Export, launch, save and
+                ' IsMapLoaded is only set after a load that did not throw. Export, launch, save and
                 ' view changes do nothing until then.
-                IsVerbose = True
+                IsMapLoaded = True
 
                 Me.Enabled = True
 
@@ -345,7 +345,7 @@ Partial Public Class MapConvForm
     End Sub
 
     Private Sub SaveRegenToFolder(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetToolStripMenuItem12.Click
-        If IsVerbose Then
+        If IsMapLoaded Then
             Me.Enabled = False
 
             Try
@@ -385,7 +385,7 @@ Partial Public Class MapConvForm
     Private Sub ResizePictureBox(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetTrackBar1.ValueChanged
         ' The size is recomputed from the image each time, so zoom changes never build on an
         ' earlier scaled size.
-        If Not MapPictureBox.Image Is Nothing And IsVerbose Then
+        If Not MapPictureBox.Image Is Nothing And IsMapLoaded Then
             MapPictureBox.Size = New Size(CInt(MapPictureBox.Image.Width * Skala()), CInt(MapPictureBox.Image.Height * Skala()))
         End If
     End Sub
@@ -395,7 +395,7 @@ Partial Public Class MapConvForm
     End Sub
 
     Private Sub CreateEmptyMap(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetToolStripMenuItem19.Click
-        If IsVerbose Then
+        If IsMapLoaded Then
             If IO.Directory.Exists(LVLDir & TargetTextBox.Text & "\data\ShipWith2CannonL\") Then 'Create lowdeepinfos only if everything exists
                 Try
                     ' New Byte(n) {} allocates n + 1 elements, so the file is an 8-byte header

@@ -65,25 +65,25 @@ Partial Public Class MapConvForm
 
 #Region "Status Obiektów"
     Sub ObjectsData_SelectionChanged(sender As Object, e As EventArgs) Handles GetGrid6.SelectionChanged
-        If IsVerbose Then
-            ' RetryCount holds the selection size from the previous call. When the selection
+        If IsMapLoaded Then
+            ' LastSelectionCount holds the selection size from the previous call. When the selection
             ' shrinks, every object is redrawn in red first so markers for deselected rows lose
             ' their yellow.
-            If RetryCount > GetGrid6.SelectedRows.Count Then SelectObjects()
+            If LastSelectionCount > GetGrid6.SelectedRows.Count Then SelectObjects()
 
             Dim iposx, iposy As Double
-            OutputGraphics = Graphics.FromImage(MapPictureBox.Image)
+            ObjectGraphics = Graphics.FromImage(MapPictureBox.Image)
 
             For Each row As DataGridViewRow In GetGrid6.SelectedRows
                 iposx = Val(GetGrid6(0, row.Index).Value)
                 iposy = Val(GetGrid6(1, row.Index).Value)
                 ' Stored coordinates become pixels by dividing by 100, with y negated: x=12345,
                 ' y=-6789 gives a 3x3 marker at (123, 68).
-                OutputGraphics.FillRectangle(Brushes.Yellow, New Rectangle(Math.Round(iposx / 100), Math.Round(iposy / (-100)), 3, 3))
+                ObjectGraphics.FillRectangle(Brushes.Yellow, New Rectangle(Math.Round(iposx / 100), Math.Round(iposy / (-100)), 3, 3))
             Next
             ' Saved for the next call, which compares the new selection size against it.
-            RetryCount = GetGrid6.SelectedRows.Count
-            OutputGraphics.Dispose()
+            LastSelectionCount = GetGrid6.SelectedRows.Count
+            ObjectGraphics.Dispose()
 
             ' The marker is drawn straight into the shown image, so the box has to repaint to show
             ' it.
@@ -99,13 +99,13 @@ Partial Public Class MapConvForm
         MapPictureBox.Image = GetImage(MinimapBitmap, True)
         shown.Dispose()
 
-        OutputGraphics = Graphics.FromImage(MapPictureBox.Image)
+        ObjectGraphics = Graphics.FromImage(MapPictureBox.Image)
         For Each row As DataGridViewRow In GetGrid6.Rows
             iposx = Val(GetGrid6(0, row.Index).Value)
             iposy = Val(GetGrid6(1, row.Index).Value)
-            OutputGraphics.FillRectangle(Brushes.Red, New Rectangle(Math.Round(iposx / 100), Math.Round(iposy / (-100)), 3, 3))
+            ObjectGraphics.FillRectangle(Brushes.Red, New Rectangle(Math.Round(iposx / 100), Math.Round(iposy / (-100)), 3, 3))
         Next
-        OutputGraphics.Dispose()
+        ObjectGraphics.Dispose()
     End Sub
     Private Sub OnUserDeletingRow(sender As Object, e As DataGridViewRowCancelEventArgs) Handles MapGrid.UserDeletingRow
         DeleteRows()
@@ -126,7 +126,7 @@ Partial Public Class MapConvForm
 
 #Region "WorldEditor Import"
     Private Sub SaveRecoloredMap(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
-        If IsVerbose And TileBitmap IsNot Nothing Then
+        If IsMapLoaded And TileBitmap IsNot Nothing Then
             Enabled = False
             Try
                 OpenDialog.Filter = String.Empty
@@ -167,7 +167,7 @@ Partial Public Class MapConvForm
         End If
     End Sub
     Private Sub LoadRecoloredMap(sender As Object, e As EventArgs) Handles TilekolorpngrawToolStripMenuItem.Click
-        If IsVerbose And TileBitmap IsNot Nothing Then
+        If IsMapLoaded And TileBitmap IsNot Nothing Then
             Enabled = False
             Try
                 OpenDialog.Filter = String.Empty
@@ -224,7 +224,7 @@ Partial Public Class MapConvForm
 
 #Region "WorldEditor heightmap Paste"
     Private Sub ClampCellValue(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
-        If IsVerbose Then
+        If IsMapLoaded Then
             Try
                 If e.ColumnIndex = 0 Then
                     ' Column 0 is a row label rather than a height. Any edit there is overwritten
@@ -245,7 +245,7 @@ Partial Public Class MapConvForm
 
 #Region "WorldEditor update na mapie"
     Private Sub DrawCurrentCellMarker(sender As Object, e As EventArgs) Handles DataGridView1.CurrentCellChanged
-        If IsVerbose Then
+        If IsMapLoaded Then
             Try
                 'Plik mapy
                 Dim shown As Image = MapPictureBox.Image
@@ -288,7 +288,7 @@ Partial Public Class MapConvForm
             MapPictureBox.Width = ToolPanel.Width - 10
             MapPictureBox.Height = ToolPanel.Height - 10
         Else
-            If MapPictureBox.Image IsNot Nothing And IsVerbose Then
+            If MapPictureBox.Image IsNot Nothing And IsMapLoaded Then
                 ' Skala halves the slider value, so slider 3 shows a 200-pixel-wide image at 300
                 ' pixels.
                 MapPictureBox.Size = New Size(MapPictureBox.Image.Width * Skala(), MapPictureBox.Image.Height * Skala())
@@ -296,7 +296,7 @@ Partial Public Class MapConvForm
         End If
     End Sub
     Private Sub OnPicSizeChanged(sender As Object, e As EventArgs) Handles Me.Resize
-        If IsVerbose Then Pic1Size()
+        If IsMapLoaded Then Pic1Size()
     End Sub
 
     Private Sub SetBlackBrush(sender As Object, e As EventArgs) Handles RadioButton8.Click

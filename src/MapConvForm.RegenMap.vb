@@ -6,7 +6,7 @@ Partial Public Class MapConvForm
 
 #Region "Regen Procedures"
     Sub AddRegen_Btn() Handles GetButton1.Click
-        If AppGlobals.IsVerbose Then DodajKord()
+        If AppGlobals.IsMapLoaded Then DodajKord()
     End Sub
 
     Sub LoadRegenMap()
@@ -150,12 +150,12 @@ Partial Public Class MapConvForm
     ''' across calls.
     ''' </summary>
     Sub DoDot(ByVal x2 As Integer, ByVal y2 As Integer, ByVal kolor As Brush)
-        AppGlobals.ScaledGraphics = Graphics.FromImage(MapPictureBox.Image)
+        AppGlobals.RegenDotGraphics = Graphics.FromImage(MapPictureBox.Image)
         ' The 5x5 rectangle spans x2-4 to x2, so the dot's centre sits 2 px left of and above the
         ' point. Example: 100,100 fills 96..100. It draws into the bitmap, so callers must Refresh
         ' to show it.
-        AppGlobals.ScaledGraphics.FillEllipse(kolor, New Rectangle(x2 - 4, y2 - 4, 5, 5))
-        AppGlobals.ScaledGraphics.Dispose()
+        AppGlobals.RegenDotGraphics.FillEllipse(kolor, New Rectangle(x2 - 4, y2 - 4, 5, 5))
+        AppGlobals.RegenDotGraphics.Dispose()
     End Sub
 
     ''' <summary>
@@ -178,7 +178,7 @@ Partial Public Class MapConvForm
 #Region "MapMouse"
 
     Private Sub PaintBrushOnClick(ByVal e As Object, ByVal x As MouseEventArgs) Handles MapPictureBox.MouseClick
-        If AppGlobals.IsVerbose Then
+        If AppGlobals.IsMapLoaded Then
             If MainTabs.SelectedIndex = 1 Then
                 DodajKord()
             ElseIf MainTabs.SelectedIndex = 2 Then
@@ -195,7 +195,7 @@ Partial Public Class MapConvForm
     End Sub
 
     Private Sub UpdateCursorOnMove(ByVal e As Object, ByVal x As MouseEventArgs) Handles MapPictureBox.MouseMove
-        If AppGlobals.IsVerbose Then
+        If AppGlobals.IsMapLoaded Then
             ' Converts screen pixels to map units. Example: with Skala 2, mouse X 300 gives 150.
             ' The division is not integral, so the text can hold a fraction.
             TextBoxPosX.Text = x.X / Skala()
@@ -206,9 +206,9 @@ Partial Public Class MapConvForm
                 ' is doubled. Example: X=100 and panel width 400 give Left = -(200 - 194) = -6.
                 GetPictureBox1.Left = (TextBoxPosX.Text * 2 - (GetPanel1.Width / 2 - 6)) * -1
                 GetPictureBox1.Top = (TextBoxPosY.Text * 2 - (GetPanel1.Height / 2 - 6)) * -1
-                ' IsConverting is only true between BeginDrawing and EndDrawing, so dragging
+                ' IsDrawing is only true between BeginDrawing and EndDrawing, so dragging
                 ' paints only while the button is held.
-                If AppGlobals.IsConverting Then
+                If AppGlobals.IsDrawing Then
                     AppGlobals.SourceGraphics.FillEllipse(AppGlobals.GrayBrush, New Rectangle(TextBoxPosX.Text - GetNumericUpDown2.Value / 2, TextBoxPosY.Text - GetNumericUpDown2.Value / 2, GetNumericUpDown2.Value, GetNumericUpDown2.Value))
                     GetPictureBox1.Refresh()
                 End If
@@ -218,7 +218,7 @@ Partial Public Class MapConvForm
                 ' doubled.
                 PictureBox4.Left = (TextBoxPosX.Text / 2 - (GetPanel1.Width / 2 - 6)) * -1
                 PictureBox4.Top = (TextBoxPosY.Text / 2 - (GetPanel1.Height / 2 - 6)) * -1
-                If AppGlobals.IsConverting Then
+                If AppGlobals.IsDrawing Then
                     AppGlobals.SourceGraphics.FillEllipse(AppGlobals.GrayBrush, New Rectangle(TextBoxPosX.Text / 2 - NumericUpDown10.Value / 2, TextBoxPosY.Text / 2 - NumericUpDown10.Value / 2, NumericUpDown10.Value, NumericUpDown10.Value))
                     PictureBox4.Refresh()
                 End If
@@ -258,11 +258,11 @@ Partial Public Class MapConvForm
     End Sub
 
     Private Sub BeginDrawing(ByVal e As Object, ByVal x As MouseEventArgs) Handles MapPictureBox.MouseDown
-        AppGlobals.IsConverting = True
+        AppGlobals.IsDrawing = True
     End Sub
 
     Private Sub EndDrawing(ByVal e As Object, ByVal x As MouseEventArgs) Handles MapPictureBox.MouseUp
-        AppGlobals.IsConverting = False
+        AppGlobals.IsDrawing = False
     End Sub
 
     Private Sub UseGrayBrush(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetRadioButton4.Click
@@ -305,7 +305,7 @@ Partial Public Class MapConvForm
     End Sub
 
     Private Sub SaveOverlayImage(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetButton6.Click
-        If AppGlobals.IsVerbose And Not GetPictureBox1.Image Is Nothing Then
+        If AppGlobals.IsMapLoaded And Not GetPictureBox1.Image Is Nothing Then
             'File browser settings (png files only + optional filename)
             AppGlobals.SaveDialog.FileName = "AtributeImg" 'optional filename
             AppGlobals.SaveDialog.Filter = "Bitmap|*.png" 'only png files
@@ -320,7 +320,7 @@ Partial Public Class MapConvForm
 
     'open atribute image
     Private Sub LoadOverlayImage(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetButton5.Click
-        If Not AppGlobals.IsVerbose Then Exit Sub
+        If Not AppGlobals.IsMapLoaded Then Exit Sub
         'File browser settings (png files only + optional filename)
         AppGlobals.OpenDialog.FileName = "AtributeImg" 'optional filename
         AppGlobals.OpenDialog.Filter = "Bitmap|*.png" 'only png files
@@ -366,17 +366,17 @@ Partial Public Class MapConvForm
 #End Region
 
     Sub LoadRegenFile(ByVal RegenFileName As String, ByVal Table As DataGridView)
-        If Not AppGlobals.IsVerbose Then Exit Sub
+        If Not AppGlobals.IsMapLoaded Then Exit Sub
         Try
             AppGlobals.OpenDialog.FileName = RegenFileName
             AppGlobals.OpenDialog.Filter = RegenFileName & "|" & RegenFileName
             If AppGlobals.OpenDialog.ShowDialog = DialogResult.OK Then
-                AppGlobals.StatusText = System.IO.Path.GetDirectoryName(AppGlobals.OpenDialog.FileName)
+                AppGlobals.RegenFolder = System.IO.Path.GetDirectoryName(AppGlobals.OpenDialog.FileName)
                 Table.Rows.Clear()
                 ' The file read is the fixed name in the chosen folder, not the exact file picked.
                 ' Rows are already cleared, so a missing file leaves the table empty.
-                If File.Exists(AppGlobals.StatusText & BackSlash & RegenFileName) Then
-                    LoadRegenFromFile(File.ReadAllLines(AppGlobals.StatusText & BackSlash & RegenFileName), Table)
+                If File.Exists(AppGlobals.RegenFolder & BackSlash & RegenFileName) Then
+                    LoadRegenFromFile(File.ReadAllLines(AppGlobals.RegenFolder & BackSlash & RegenFileName), Table)
                     ' The map is redrawn only when the regen tab is showing.
                     If MainTabs.SelectedIndex = 1 Then LoadRegenMap()
                 End If
@@ -387,15 +387,15 @@ Partial Public Class MapConvForm
     End Sub
 
     Sub LoadRegenFileTown(ByVal RegenFileName As String)
-        If Not AppGlobals.IsVerbose Then Exit Sub
+        If Not AppGlobals.IsMapLoaded Then Exit Sub
         Try
             AppGlobals.OpenDialog.FileName = RegenFileName
             AppGlobals.OpenDialog.Filter = RegenFileName & "|" & RegenFileName
             If AppGlobals.OpenDialog.ShowDialog = DialogResult.OK Then
-                AppGlobals.StatusText = System.IO.Path.GetDirectoryName(AppGlobals.OpenDialog.FileName)
+                AppGlobals.RegenFolder = System.IO.Path.GetDirectoryName(AppGlobals.OpenDialog.FileName)
                 GetDataGridView4.Rows.Clear()
-                If File.Exists(AppGlobals.StatusText & BackSlash & RegenFileName) Then
-                    LoadRegenFromFileTown(File.ReadAllLines(AppGlobals.StatusText & BackSlash & RegenFileName))
+                If File.Exists(AppGlobals.RegenFolder & BackSlash & RegenFileName) Then
+                    LoadRegenFromFileTown(File.ReadAllLines(AppGlobals.RegenFolder & BackSlash & RegenFileName))
                     If MainTabs.SelectedIndex = 1 Then LoadRegenMap()
                 End If
             End If

@@ -354,13 +354,13 @@ Partial Public Class MapConvForm
 #Region " Events "
 
     Private Sub OnWorkerCompleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetTimer1.Tick
-        ' Only index 6 finishes the run. LastError then picks whether loading or saving is wrapped
+        ' Only index 6 finishes the run. RunningJob then picks whether loading or saving is wrapped
         ' up.
         If AppGlobals.CurrentIndex = 6 Then
             GetTimer1.Stop()
-            If AppGlobals.LastError = "loading" Then
+            If AppGlobals.RunningJob = "loading" Then
                 ThreadsLoadingEnd()
-            ElseIf AppGlobals.LastError = StringDecryptor.DecryptString(-596710105) Then
+            ElseIf AppGlobals.RunningJob = StringDecryptor.DecryptString(-596710105) Then
                 ThreadsSavingEnd()
             End If
         End If
@@ -405,7 +405,7 @@ Partial Public Class MapConvForm
     Private Sub OnRegenGridsCleared(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetToolStripMenuItem4.Click, GetButton8.Click
 
         ' The grids are cleared and refilled only in verbose mode.
-        If AppGlobals.IsVerbose = True Then
+        If AppGlobals.IsMapLoaded = True Then
             MapGrid.Rows.Clear()
             GetDataGridView1.Rows.Clear()
             GetDataGridView2.Rows.Clear()
@@ -438,9 +438,9 @@ Partial Public Class MapConvForm
     End Sub
 
     Public Sub DeleteRows()
-        ' IsDirty stays True while rows are removed, so SelectionChanged skips drawing during the
+        ' IsDeletingRows stays True while rows are removed, so SelectionChanged skips drawing during the
         ' removal. One redraw follows at the end.
-        AppGlobals.IsDirty = True
+        AppGlobals.IsDeletingRows = True
         Dim datagridview As DataGridView
         Select Case GetTabControl1.SelectedIndex
             Case 0 : datagridview = MapGrid
@@ -458,7 +458,7 @@ Partial Public Class MapConvForm
                 datagridview.Rows.RemoveAt(xcor.Index)
             Next
         End If
-        AppGlobals.IsDirty = False
+        AppGlobals.IsDeletingRows = False
         SelectionChanged()
     End Sub
 
@@ -468,16 +468,16 @@ Partial Public Class MapConvForm
 
     Public Sub SelectionChanged()
 
-        If AppGlobals.IsVerbose = True And AppGlobals.IsDirty = False Then
+        If AppGlobals.IsMapLoaded = True And AppGlobals.IsDeletingRows = False Then
 
             Dim datagridview As DataGridView
 
             ' Change to Data Grid
             datagridview = SelectedDataGrid()
 
-            ' RetryCount holds the selection count from the previous call. The map is reloaded
+            ' LastSelectionCount holds the selection count from the previous call. The map is reloaded
             ' only when fewer rows are selected now.
-            If AppGlobals.RetryCount > datagridview.SelectedRows.Count Then
+            If AppGlobals.LastSelectionCount > datagridview.SelectedRows.Count Then
                 LoadRegenMap()
             End If
 
@@ -519,7 +519,7 @@ Partial Public Class MapConvForm
             End If
             MapPictureBox.Refresh()
             ' This count is compared at the top of the next call.
-            AppGlobals.RetryCount = datagridview.SelectedRows.Count
+            AppGlobals.LastSelectionCount = datagridview.SelectedRows.Count
 
         End If
 
@@ -532,9 +532,9 @@ Partial Public Class MapConvForm
         radiusy = radiusy + 3
         ' Marks are drawn into MapPictureBox.Image itself, so they remain in that image until it
         ' is replaced. The caller refreshes the box once afterwards.
-        AppGlobals.ThumbnailGraphics = Graphics.FromImage(MapPictureBox.Image)
-        AppGlobals.ThumbnailGraphics.DrawEllipse(Color, New Rectangle(x1 - radiusx, y1 - radiusy, 2 * radiusx, 2 * radiusy))
-        AppGlobals.ThumbnailGraphics.Dispose()
+        AppGlobals.SelectionGraphics = Graphics.FromImage(MapPictureBox.Image)
+        AppGlobals.SelectionGraphics.DrawEllipse(Color, New Rectangle(x1 - radiusx, y1 - radiusy, 2 * radiusx, 2 * radiusy))
+        AppGlobals.SelectionGraphics.Dispose()
     End Sub
 
 #End Region

@@ -77,7 +77,7 @@ Partial Public Class MapConvForm
             MapPictureBox.Size = New Size(AppGlobals.MinimapBitmap.Width, AppGlobals.MinimapBitmap.Height)
         End If
         ' Restores the verbose flag that the load handler clears before starting the workers.
-        AppGlobals.IsVerbose = True
+        AppGlobals.IsMapLoaded = True
         Enabled = True
         ' Reset so the next load or save counts its finished workers from zero.
         AppGlobals.CurrentIndex = 0
@@ -151,7 +151,7 @@ Partial Public Class MapConvForm
             ' A folder is accepted if it has either a "dat" subfolder or an ahdr.dat file;
             ' otherwise nothing is loaded.
             If IO.Directory.Exists(AppGlobals.CurrentFileName & "\dat") Or IO.File.Exists(AppGlobals.CurrentFileName & "\ahdr.dat") Then
-                AppGlobals.LastError = "loading"
+                AppGlobals.RunningJob = "loading"
                 AppGlobals.ElapsedTimer = Stopwatch.StartNew
                 GetTimer1.Start()
                 Enabled = False
@@ -159,7 +159,7 @@ Partial Public Class MapConvForm
                 ' and so does "/maps/island" from the folder dialog under Mono.
                 Dim path() As String = AppGlobals.CurrentFileName.Split("\"c, IO.Path.DirectorySeparatorChar)
                 TargetTextBox.Text = path(path.Length - 1)
-                AppGlobals.IsVerbose = False
+                AppGlobals.IsMapLoaded = False
 
                 GetToolStripLabel1.Text = "Loading..."
                 ' This runs before the progress maximum below is computed from MapSizeX and

@@ -59,7 +59,7 @@ Public Class NewMapForm
             TBXMainForm.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
             TBXMainForm.MaximizeBox = True
             TBXMainForm = Nothing
-            AppGlobals.IsVerbose = True
+            AppGlobals.IsMapLoaded = True
 
             Me.Close()
         End If

@@ -33,7 +33,7 @@ Public Class MapJobTests
                        Assert.Equal(3, main.DataGridView1.ColumnCount)
                        Assert.Equal(1, main.DataGridView1.RowCount)
                        Assert.True(main.Enabled)
-                       Assert.True(AppGlobals.IsVerbose)
+                       Assert.True(AppGlobals.IsMapLoaded)
                    End Sub)
     End Sub
 

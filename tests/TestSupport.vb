@@ -34,7 +34,7 @@ Friend Module TestSupport
         Dim failure As Exception = Nothing
         ' Mono can run AppGlobals' type initializer (it creates dialogs, and so opens the display) as
         ' the method that names it is entered: naming it only in an inner Sub keeps a failure inside the Try.
-        Dim quiet As Action = Sub() AppGlobals.IsVerbose = False
+        Dim quiet As Action = Sub() AppGlobals.IsMapLoaded = False
         Using done As New ManualResetEventSlim()
             work.Add(Sub()
                          Try
