@@ -42,18 +42,18 @@ Module AppGlobals
     Public IsDrawing As Boolean
     Public GrayBrush As Brush = Brushes.Gray
     Public IsCancelled As Boolean
-    Public MainWorker As Threading.Thread
-    Public ConvertWorker As Threading.Thread
-    Public LoadWorker As Threading.Thread
-    Public SaveWorker As Threading.Thread
-    Public RenderWorker As Threading.Thread
-    Public ScanWorker As Threading.Thread
-    Public ExportWorker As Threading.Thread
-    Public ImportWorker As Threading.Thread
-    Public ReadWorker As Threading.Thread
-    Public WriteWorker As Threading.Thread
-    Public CleanupWorker As Threading.Thread
-    Public MonitorWorker As Threading.Thread
+    Public LoadThread1 As Threading.Thread
+    Public LoadThread2 As Threading.Thread
+    Public LoadThread3 As Threading.Thread
+    Public LoadThread4 As Threading.Thread
+    Public LoadThread5 As Threading.Thread
+    Public LoadThread6 As Threading.Thread
+    Public SaveThread1 As Threading.Thread
+    Public SaveThread2 As Threading.Thread
+    Public SaveThread3 As Threading.Thread
+    Public SaveThread4 As Threading.Thread
+    Public SaveThread5 As Threading.Thread
+    Public SaveThread6 As Threading.Thread
     Public ObjectGraphics As Graphics
     ''' <summary>
     ''' Upper bound 255 gives 256 entries, indexes 0 to 255, so any Byte value can index it.

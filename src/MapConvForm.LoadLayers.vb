@@ -482,31 +482,31 @@ Partial Public Class MapConvForm
                 ProgressBar().Value = 0
 
                 'Thread for working
-                AppGlobals.ExportWorker = New Threading.Thread(AddressOf ThreadSave1Start)
+                AppGlobals.SaveThread1 = New Threading.Thread(AddressOf ThreadSave1Start)
                 ' Background threads do not keep the process alive if the form closes
                 ' mid-conversion.
-                AppGlobals.ExportWorker.IsBackground = True
-                AppGlobals.ExportWorker.Start()
+                AppGlobals.SaveThread1.IsBackground = True
+                AppGlobals.SaveThread1.Start()
 
-                AppGlobals.ImportWorker = New Threading.Thread(AddressOf ThreadSave2Start)
-                AppGlobals.ImportWorker.IsBackground = True
-                AppGlobals.ImportWorker.Start()
+                AppGlobals.SaveThread2 = New Threading.Thread(AddressOf ThreadSave2Start)
+                AppGlobals.SaveThread2.IsBackground = True
+                AppGlobals.SaveThread2.Start()
 
-                AppGlobals.ReadWorker = New Threading.Thread(AddressOf ThreadSave3Start)
-                AppGlobals.ReadWorker.IsBackground = True
-                AppGlobals.ReadWorker.Start()
+                AppGlobals.SaveThread3 = New Threading.Thread(AddressOf ThreadSave3Start)
+                AppGlobals.SaveThread3.IsBackground = True
+                AppGlobals.SaveThread3.Start()
 
-                AppGlobals.WriteWorker = New Threading.Thread(AddressOf ThreadSave4Start)
-                AppGlobals.WriteWorker.IsBackground = True
-                AppGlobals.WriteWorker.Start()
+                AppGlobals.SaveThread4 = New Threading.Thread(AddressOf ThreadSave4Start)
+                AppGlobals.SaveThread4.IsBackground = True
+                AppGlobals.SaveThread4.Start()
 
-                AppGlobals.CleanupWorker = New Threading.Thread(AddressOf ThreadSave5Start)
-                AppGlobals.CleanupWorker.IsBackground = True
-                AppGlobals.CleanupWorker.Start()
+                AppGlobals.SaveThread5 = New Threading.Thread(AddressOf ThreadSave5Start)
+                AppGlobals.SaveThread5.IsBackground = True
+                AppGlobals.SaveThread5.Start()
 
-                AppGlobals.MonitorWorker = New Threading.Thread(AddressOf ThreadSave6Start)
-                AppGlobals.MonitorWorker.IsBackground = True
-                AppGlobals.MonitorWorker.Start()
+                AppGlobals.SaveThread6 = New Threading.Thread(AddressOf ThreadSave6Start)
+                AppGlobals.SaveThread6.IsBackground = True
+                AppGlobals.SaveThread6.Start()
 
             Catch ex As Exception
                 AddErrorLog(ex.Message)

@@ -56,12 +56,12 @@ Partial Public Class MapConvForm
     ''' </summary>
     Public Sub ThreadsLoadingEnd()
         Try
-            AppGlobals.MainWorker.Abort()
-            AppGlobals.ConvertWorker.Abort()
-            AppGlobals.LoadWorker.Abort()
-            AppGlobals.SaveWorker.Abort()
-            AppGlobals.RenderWorker.Abort()
-            AppGlobals.ScanWorker.Abort()
+            AppGlobals.LoadThread1.Abort()
+            AppGlobals.LoadThread2.Abort()
+            AppGlobals.LoadThread3.Abort()
+            AppGlobals.LoadThread4.Abort()
+            AppGlobals.LoadThread5.Abort()
+            AppGlobals.LoadThread6.Abort()
         Catch
         End Try
         AppGlobals.ElapsedTimer.Stop()
@@ -133,12 +133,12 @@ Partial Public Class MapConvForm
         AppGlobals.CurrentIndex = 0
         Enabled = True
         Try
-            AppGlobals.ExportWorker.Abort()
-            AppGlobals.ImportWorker.Abort()
-            AppGlobals.ReadWorker.Abort()
-            AppGlobals.WriteWorker.Abort()
-            AppGlobals.CleanupWorker.Abort()
-            AppGlobals.MonitorWorker.Abort()
+            AppGlobals.SaveThread1.Abort()
+            AppGlobals.SaveThread2.Abort()
+            AppGlobals.SaveThread3.Abort()
+            AppGlobals.SaveThread4.Abort()
+            AppGlobals.SaveThread5.Abort()
+            AppGlobals.SaveThread6.Abort()
         Catch
         End Try
     End Sub
@@ -173,12 +173,12 @@ Partial Public Class MapConvForm
 
                 ' Background threads do not keep the process alive once the form closes. All six
                 ' loaders start at once and run concurrently.
-                AppGlobals.MainWorker = New Thread(AddressOf ThreadLoad1Start) : AppGlobals.MainWorker.IsBackground = True : AppGlobals.MainWorker.Start()
-                AppGlobals.ConvertWorker = New Thread(AddressOf ThreadLoad2Start) : AppGlobals.ConvertWorker.IsBackground = True : AppGlobals.ConvertWorker.Start()
-                AppGlobals.LoadWorker = New Thread(AddressOf ThreadLoad3Start) : AppGlobals.LoadWorker.IsBackground = True : AppGlobals.LoadWorker.Start()
-                AppGlobals.SaveWorker = New Thread(AddressOf ThreadLoad4Start) : AppGlobals.SaveWorker.IsBackground = True : AppGlobals.SaveWorker.Start()
-                AppGlobals.RenderWorker = New Thread(AddressOf ThreadLoad5Start) : AppGlobals.RenderWorker.IsBackground = True : AppGlobals.RenderWorker.Start()
-                AppGlobals.ScanWorker = New Thread(AddressOf ThreadLoad6Start) : AppGlobals.ScanWorker.IsBackground = True : AppGlobals.ScanWorker.Start()
+                AppGlobals.LoadThread1 = New Thread(AddressOf ThreadLoad1Start) : AppGlobals.LoadThread1.IsBackground = True : AppGlobals.LoadThread1.Start()
+                AppGlobals.LoadThread2 = New Thread(AddressOf ThreadLoad2Start) : AppGlobals.LoadThread2.IsBackground = True : AppGlobals.LoadThread2.Start()
+                AppGlobals.LoadThread3 = New Thread(AddressOf ThreadLoad3Start) : AppGlobals.LoadThread3.IsBackground = True : AppGlobals.LoadThread3.Start()
+                AppGlobals.LoadThread4 = New Thread(AddressOf ThreadLoad4Start) : AppGlobals.LoadThread4.IsBackground = True : AppGlobals.LoadThread4.Start()
+                AppGlobals.LoadThread5 = New Thread(AddressOf ThreadLoad5Start) : AppGlobals.LoadThread5.IsBackground = True : AppGlobals.LoadThread5.Start()
+                AppGlobals.LoadThread6 = New Thread(AddressOf ThreadLoad6Start) : AppGlobals.LoadThread6.IsBackground = True : AppGlobals.LoadThread6.Start()
             Else
                 MsgBox("selected file or folder isn't vaild AoK map file, or the choosed option is not choosed right", MsgBoxStyle.Information)
             End If
