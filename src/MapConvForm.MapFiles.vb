@@ -318,7 +318,7 @@ Partial Public Class MapConvForm
     ''' </summary>
     Public Function LoadImageFile(ByVal path As String)
         Dim dummyImg As New Bitmap(ImagePath(path))
-        Dim dummyImg2 As New Bitmap(CType(dummyImg, Image))
+        Dim dummyImg2 As New Bitmap(dummyImg)
         dummyImg.Dispose()
 
         Return dummyImg2
@@ -491,7 +491,7 @@ Partial Public Class MapConvForm
         If Not Image Is Nothing Then
             If NewImg Then
                 Try
-                    Return New Bitmap(CType(Image, Image))
+                    Return New Bitmap(Image)
                 Catch ex As Exception
                     AddErrorLog(ex.Message)
                     Return Image

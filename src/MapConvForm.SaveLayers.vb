@@ -374,7 +374,7 @@ Partial Public Class MapConvForm
         ProgressBar.Value = e.ProgressPercentage
         ' Shows progress as a percentage of Maximum. For example, a value of 30 out of 120 gives
         ' 25.
-        GetToolStripLabel2.Text = String.Format(Global_PictureboxStatus, (e.ProgressPercentage / CInt(ProgressBar.Maximum) * 100))
+        GetToolStripLabel2.Text = String.Format(Global_PictureboxStatus, (e.ProgressPercentage / ProgressBar.Maximum * 100))
 
     End Sub
 

@@ -41,17 +41,17 @@ Public Class NewMapForm
             ' The outer Bitmap gives a non-indexed copy of the 8bpp image, because
             ' Graphics.FromImage throws on indexed formats. For size 2, this is 128*2+3 = 259
             ' pixels a side.
-            AppGlobals.HeightBitmap1 = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text) + 3, CDbl(128 * MapSizeY.Text) + 3, Imaging.PixelFormat.Format8bppIndexed))
-            AppGlobals.HeightBitmap2 = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text) + 3, CDbl(128 * MapSizeY.Text) + 3, Imaging.PixelFormat.Format8bppIndexed))
-            AppGlobals.WaterBitmap = New Bitmap(New Bitmap(CDbl(128 * MapSizeX.Text), CDbl(128 * MapSizeY.Text), Imaging.PixelFormat.Format8bppIndexed))
-            AppGlobals.AttrBitmap = New System.Drawing.Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
-            AppGlobals.TileBitmap = New System.Drawing.Bitmap(New System.Drawing.Bitmap(CDbl(258 * MapSizeX.Text), CDbl(258 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
-            AppGlobals.MinimapBitmap = (CreateMinimap())
-            AppGlobals.ShadowBitmap1 = (CreateShadowmapCH1())
-            AppGlobals.ShadowBitmap2 = (CreateShadowmapCH2())
+            AppGlobals.HeightBitmap1 = New Bitmap(New Bitmap(128 * MapSizeX.Text + 3, 128 * MapSizeY.Text + 3, Imaging.PixelFormat.Format8bppIndexed))
+            AppGlobals.HeightBitmap2 = New Bitmap(New Bitmap(128 * MapSizeX.Text + 3, 128 * MapSizeY.Text + 3, Imaging.PixelFormat.Format8bppIndexed))
+            AppGlobals.WaterBitmap = New Bitmap(New Bitmap(128 * MapSizeX.Text, 128 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
+            AppGlobals.AttrBitmap = New System.Drawing.Bitmap(New System.Drawing.Bitmap(256 * MapSizeX.Text, 256 * MapSizeY.Text, System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+            AppGlobals.TileBitmap = New System.Drawing.Bitmap(New System.Drawing.Bitmap(258 * MapSizeX.Text, 258 * MapSizeY.Text, System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+            AppGlobals.MinimapBitmap = CreateMinimap()
+            AppGlobals.ShadowBitmap1 = CreateShadowmapCH1()
+            AppGlobals.ShadowBitmap2 = CreateShadowmapCH2()
             ' CreateShadowmapCH1 also sets ShadowBitmap1, so after this line ShadowBitmap1 and
             ' ShadowDDSBitmap refer to the same new bitmap.
-            AppGlobals.ShadowDDSBitmap = (CreateShadowmapCH1())
+            AppGlobals.ShadowDDSBitmap = CreateShadowmapCH1()
             Dim TBXMainForm As MapConvForm = My.Forms.MapConvForm
             TBXMainForm.MapPictureBox.Image = TBXMainForm.GetImage(AppGlobals.MinimapBitmap, True)
             ' The preview is the image size times Skala, e.g. 2 tiles give 512 pixels times Skala.
@@ -70,7 +70,7 @@ Public Class NewMapForm
     ''' it.
     ''' </summary>
     Function CreateMinimap()
-        AppGlobals.MinimapBitmap = New Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+        AppGlobals.MinimapBitmap = New Bitmap(New System.Drawing.Bitmap(256 * MapSizeX.Text, 256 * MapSizeY.Text, System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
         Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.MinimapBitmap)
         For j As Integer = 0 To (MapSizeY.Text - 1)
             For i As Integer = 0 To (MapSizeX.Text - 1)
@@ -82,7 +82,7 @@ Public Class NewMapForm
     End Function
 
     Function CreateShadowmapCH1()
-        AppGlobals.ShadowBitmap1 = New Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+        AppGlobals.ShadowBitmap1 = New Bitmap(New System.Drawing.Bitmap(256 * MapSizeX.Text, 256 * MapSizeY.Text, System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
         Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.ShadowBitmap1)
         For j As Integer = 0 To (MapSizeY.Text - 1)
             For i As Integer = 0 To (MapSizeX.Text - 1)
@@ -94,7 +94,7 @@ Public Class NewMapForm
     End Function
 
     Function CreateShadowmapCH2()
-        AppGlobals.ShadowBitmap2 = New Bitmap(New System.Drawing.Bitmap(CDbl(256 * MapSizeX.Text), CDbl(256 * MapSizeY.Text), System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
+        AppGlobals.ShadowBitmap2 = New Bitmap(New System.Drawing.Bitmap(256 * MapSizeX.Text, 256 * MapSizeY.Text, System.Drawing.Imaging.PixelFormat.Format8bppIndexed))
         Dim grfx As Graphics = System.Drawing.Graphics.FromImage(AppGlobals.ShadowBitmap2)
         For j As Integer = 0 To (MapSizeY.Text - 1)
             For i As Integer = 0 To (MapSizeX.Text - 1)
