@@ -273,7 +273,7 @@ Partial Public Class MapConvForm
             Me.Enabled = True
         End If
     End Sub
-    Public Function DoColorAttribute(ByVal Image1 As System.Drawing.Bitmap, ByVal Whata As Boolean) As System.Drawing.Bitmap
+    Public Function DoColorAttribute(ByVal Image1 As System.Drawing.Bitmap, ByVal ToDisplayColors As Boolean) As System.Drawing.Bitmap
         ' Work is done on a copy, so the caller's bitmap is never altered. If an error occurs, the
         ' copy is returned converted only as far as the loop got.
         Dim ImageAttribute As System.Drawing.Bitmap = New System.Drawing.Bitmap(Image1)
@@ -281,7 +281,7 @@ Partial Public Class MapConvForm
             Dim ImageMap As New BitmapLocker(ImageAttribute)
             Dim Value As Integer
             ImageMap.LockBits()
-            If Whata Then
+            If ToDisplayColors Then
                 For Y As Integer = 0 To ImageAttribute.Height - 1
                     For X As Integer = 0 To ImageAttribute.Width - 1
                         ' Only the red channel is read. Codes 0..5 get a display colour and every

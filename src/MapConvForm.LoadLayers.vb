@@ -83,7 +83,7 @@ Partial Public Class MapConvForm
 
         Dim ChunkPixel As Integer = 0
 
-        Dim vdsdv As Integer = 0
+        Dim byteIndex As Integer = 0
         For coordChY As Integer = 0 To MapSizeY.Text - 1
             For coordChX As Integer = 0 To MapSizeX.Text - 1
 
@@ -91,18 +91,18 @@ Partial Public Class MapConvForm
                 espC2.LockBits()
 
                 Try
-                    Dim testihtmap() As Byte = File.ReadAllBytes(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709779))
+                    Dim heightBytes() As Byte = File.ReadAllBytes(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709779))
                     For j As Integer = 0 To 130
                         For i As Integer = 0 To 130
                             ' The first byte of each pair goes to HeightBitmap1 and the second to
                             ' HeightBitmap2.
-                            ChunkPixel = testihtmap(vdsdv)
+                            ChunkPixel = heightBytes(byteIndex)
                             espC.SetPixel(i + coordChX * 128, j + coordChY * 128, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
 
-                            ChunkPixel = testihtmap(vdsdv + 1)
+                            ChunkPixel = heightBytes(byteIndex + 1)
                             espC2.SetPixel(i + coordChX * 128, j + coordChY * 128, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
 
-                            vdsdv += 2
+                            byteIndex += 2
                         Next
                     Next
                 Catch ex As Exception
@@ -115,7 +115,7 @@ Partial Public Class MapConvForm
                 espC2.UnlockBits(True)
 
                 ' The offset must restart for every chunk file, including after a failed read.
-                vdsdv = 0
+                byteIndex = 0
 
                 ' Each pass reports one step per chunk. The bar maximum in SaveButtonClick assumes
                 ' seven such steps per chunk.
