@@ -262,6 +262,85 @@ Partial Public Class MapConvForm
     Friend WithEvents RadioButton8 As System.Windows.Forms.RadioButton
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
     Friend WithEvents ErrorLogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GetColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GridColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SetColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SetColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SetColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GridColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn22 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn23 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn24 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn25 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn27 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SetColumn28 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn29 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn30 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn31 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn32 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn33 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn34 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn35 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn36 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn37 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SetColumn38 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn39 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn41 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn42 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn43 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn44 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn45 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn46 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn47 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn48 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn49 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn50 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn51 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn52 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SetColumn53 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn54 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn55 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn56 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn57 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn58 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn59 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn60 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GridColumn61 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn62 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn63 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn64 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn65 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn66 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn67 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GridColumn68 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn69 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn70 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn71 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GetColumn72 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GridColumn73 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents GetGrid6 As System.Windows.Forms.DataGridView
+    Friend WithEvents GetMenuItem18 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GetMenuItem19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GetMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GetPicture3 As System.Windows.Forms.PictureBox
+    Friend WithEvents GetTabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents MainMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    ' The mouse handlers keep the cursor's map position here; the form creates them and does not show them.
+    Friend WithEvents TextBoxPosX As New System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPosY As New System.Windows.Forms.TextBox
 
 #Region "Function for errorlog"
     ''' <summary>
