@@ -78,8 +78,8 @@ Partial Public Class MapConvForm
         ' that in the minimap and shadow passes.
         AppGlobals.HeightBitmap2 = New Bitmap(New Bitmap(128 * MapSizeX.Text + 3, 128 * MapSizeY.Text + 3, Imaging.PixelFormat.Format8bppIndexed))
 
-        Dim espC As New BitmapLocker(AppGlobals.HeightBitmap1)
-        Dim espC2 As New BitmapLocker(AppGlobals.HeightBitmap2)
+        Dim mapstream As New BitmapLocker(AppGlobals.HeightBitmap1)
+        Dim mapstream2 As New BitmapLocker(AppGlobals.HeightBitmap2)
 
         Dim ChunkPixel As Integer = 0
 
@@ -87,8 +87,8 @@ Partial Public Class MapConvForm
         For coordChY As Integer = 0 To MapSizeY.Text - 1
             For coordChX As Integer = 0 To MapSizeX.Text - 1
 
-                espC.LockBits()
-                espC2.LockBits()
+                mapstream.LockBits()
+                mapstream2.LockBits()
 
                 Try
                     Dim heightBytes() As Byte = File.ReadAllBytes(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709779))
@@ -97,10 +97,10 @@ Partial Public Class MapConvForm
                             ' The first byte of each pair goes to HeightBitmap1 and the second to
                             ' HeightBitmap2.
                             ChunkPixel = heightBytes(byteIndex)
-                            espC.SetPixel(i + coordChX * 128, j + coordChY * 128, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
+                            mapstream.SetPixel(i + coordChX * 128, j + coordChY * 128, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
 
                             ChunkPixel = heightBytes(byteIndex + 1)
-                            espC2.SetPixel(i + coordChX * 128, j + coordChY * 128, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
+                            mapstream2.SetPixel(i + coordChX * 128, j + coordChY * 128, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
 
                             byteIndex += 2
                         Next
@@ -111,8 +111,8 @@ Partial Public Class MapConvForm
                     AddErrorLog(SharedState.GetText(20) & StringDecryptor.DecryptString(-596709547) & SharedState.GetText(19) & ex.Message)
                 End Try
 
-                espC.UnlockBits(True)
-                espC2.UnlockBits(True)
+                mapstream.UnlockBits(True)
+                mapstream2.UnlockBits(True)
 
                 ' The offset must restart for every chunk file, including after a failed read.
                 byteIndex = 0
@@ -132,29 +132,29 @@ Partial Public Class MapConvForm
     Public Sub LoadWater()
         'load water map
         Invoke(Sub() CreateWaterCol())
-        Dim espCwater As BitmapLocker
+        Dim mapstream As BitmapLocker
         Dim ChunkPixel As Integer
-        Dim heightMapAr() As Byte = New Byte() {}
+        Dim chunkBytes() As Byte = New Byte() {}
 
         AppGlobals.WaterBitmap = New Bitmap(New Bitmap(128 * MapSizeX.Text, 128 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
 
-        espCwater = New BitmapLocker(AppGlobals.WaterBitmap)
+        mapstream = New BitmapLocker(AppGlobals.WaterBitmap)
 
         Dim IterationY As Integer = 0
 
         For coordChY As Integer = 0 To MapSizeY.Text - 1
             For coordChX As Integer = 0 To MapSizeX.Text - 1
-                espCwater.LockBits()
+                mapstream.LockBits()
 
                 Try
                     ' A water file has a 7-byte header followed by 128 x 128 one-byte samples,
                     ' filling bytes 7 to 16390.
-                    heightMapAr = File.ReadAllBytes(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709761))
+                    chunkBytes = File.ReadAllBytes(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709761))
                     For j As Integer = 0 To 127
                         For i As Integer = 0 To 127
 
-                            ChunkPixel = heightMapAr(IterationY + 7)
-                            espCwater.SetPixel(i + coordChX * 128, j + coordChY * 128, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
+                            ChunkPixel = chunkBytes(IterationY + 7)
+                            mapstream.SetPixel(i + coordChX * 128, j + coordChY * 128, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
                             IterationY += 1
 
                         Next
@@ -163,8 +163,8 @@ Partial Public Class MapConvForm
                     ' Column 0 holds the row labels, so chunk X goes in column X + 1. Shorter files
                     ' get 0.
                     Dim column As Integer = coordChX + 1, row As Integer = coordChY
-                    If (heightMapAr.Length > 16392) Then
-                        Invoke(Sub() DataGridView1().Item(column, row).Value = heightMapAr(16392))
+                    If (chunkBytes.Length > 16392) Then
+                        Invoke(Sub() DataGridView1().Item(column, row).Value = chunkBytes(16392))
                     Else
                         Invoke(Sub() DataGridView1().Item(column, row).Value = 0)
                     End If
@@ -173,7 +173,7 @@ Partial Public Class MapConvForm
                     AddErrorLog(SharedState.GetText(20) & StringDecryptor.DecryptString(-596709547) & SharedState.GetText(19) & ex.Message)
                 End Try
 
-                espCwater.UnlockBits(True)
+                mapstream.UnlockBits(True)
                 ' The sample offset restarts for the next chunk file.
                 IterationY = 0
 
@@ -221,22 +221,22 @@ Partial Public Class MapConvForm
 
         AppGlobals.AttrBitmap = New Bitmap(New Bitmap(256 * MapSizeX.Text, 256 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
 
-        Dim espC As New BitmapLocker(AppGlobals.AttrBitmap)
+        Dim mapstream As New BitmapLocker(AppGlobals.AttrBitmap)
         Dim ChunkPixel As Integer = 0
         Dim ChunkPixel2 As Integer = 0
-        Dim heightMapAr() As Byte
+        Dim chunkBytes() As Byte
 
         For coordChY As Integer = 0 To MapSizeY.Text - 1
             For coordChX As Integer = 0 To MapSizeX.Text - 1
-                espC.LockBits()
+                mapstream.LockBits()
 
                 Try
-                    heightMapAr = File.ReadAllBytes(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709866))
+                    chunkBytes = File.ReadAllBytes(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709866))
                     For j As Integer = 0 To 255
                         For i As Integer = 0 To 255
 
-                            ChunkPixel = heightMapAr(ChunkPixel2 + 6)
-                            espC.SetPixel(i + coordChX * 256, j + coordChY * 256, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
+                            ChunkPixel = chunkBytes(ChunkPixel2 + 6)
+                            mapstream.SetPixel(i + coordChX * 256, j + coordChY * 256, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
                             ChunkPixel2 += 1
 
                         Next
@@ -246,7 +246,7 @@ Partial Public Class MapConvForm
                     AddErrorLog(SharedState.GetText(20) & StringDecryptor.DecryptString(-596709547) & SharedState.GetText(19) & ex.Message)
                 End Try
 
-                espC.UnlockBits(True)
+                mapstream.UnlockBits(True)
                 ChunkPixel2 = 0
 
                 GetBackgroundWorker1().ReportProgress(ProgressBar().Value + 1)
@@ -262,26 +262,26 @@ Partial Public Class MapConvForm
     Public Sub LoadTile()
         'Load tile
 
-        Dim espC As BitmapLocker
+        Dim mapstream As BitmapLocker
         Dim ChunkPixel As Integer
         Dim ChunkPixel2 As Integer = 0
-        Dim heightMapAr() As Byte = New Byte() {}
+        Dim chunkBytes() As Byte = New Byte() {}
 
         AppGlobals.TileBitmap = New Bitmap(New Bitmap(258 * MapSizeX.Text, 258 * MapSizeY.Text, Imaging.PixelFormat.Format8bppIndexed))
 
-        espC = New BitmapLocker(AppGlobals.TileBitmap)
+        mapstream = New BitmapLocker(AppGlobals.TileBitmap)
 
         For coordChY As Integer = 0 To MapSizeY.Text - 1
             For coordChX As Integer = 0 To MapSizeX.Text - 1
-                espC.LockBits()
+                mapstream.LockBits()
 
                 Try
-                    heightMapAr = File.ReadAllBytes(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709850))
+                    chunkBytes = File.ReadAllBytes(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709850))
                     For j As Integer = 0 To 257
                         For i As Integer = 0 To 257
 
-                            ChunkPixel = heightMapAr(ChunkPixel2)
-                            espC.SetPixel(i + coordChX * 258, j + coordChY * 258, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
+                            ChunkPixel = chunkBytes(ChunkPixel2)
+                            mapstream.SetPixel(i + coordChX * 258, j + coordChY * 258, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
 
                             ChunkPixel2 += 1
 
@@ -292,7 +292,7 @@ Partial Public Class MapConvForm
                     AddErrorLog(SharedState.GetText(20) & StringDecryptor.DecryptString(-596709547) & SharedState.GetText(19) & ex.Message)
                 End Try
 
-                espC.UnlockBits(True)
+                mapstream.UnlockBits(True)
                 ChunkPixel2 = 0
 
                 GetBackgroundWorker1().ReportProgress(ProgressBar().Value + 1)
@@ -350,29 +350,29 @@ Partial Public Class MapConvForm
         ' The copy is taken before either bitmap is locked, so both start the same size.
         AppGlobals.ShadowBitmap2 = New Bitmap(AppGlobals.ShadowBitmap1)
 
-        Dim espC As New BitmapLocker(AppGlobals.ShadowBitmap1)
-        Dim espC2 As New BitmapLocker(AppGlobals.ShadowBitmap2)
+        Dim mapstream As New BitmapLocker(AppGlobals.ShadowBitmap1)
+        Dim mapstream2 As New BitmapLocker(AppGlobals.ShadowBitmap2)
 
         Dim ChunkPixel As Integer = 0
         Dim ChunkPixel2 As Integer = 0
 
-        Dim heightMapAr() As Byte
+        Dim chunkBytes() As Byte
 
         For coordChY As Integer = 0 To MapSizeY.Text - 1
             For coordChX As Integer = 0 To MapSizeX.Text - 1
 
-                espC.LockBits()
-                espC2.LockBits()
+                mapstream.LockBits()
+                mapstream2.LockBits()
 
                 Try
-                    heightMapAr = File.ReadAllBytes(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709685))
+                    chunkBytes = File.ReadAllBytes(AppGlobals.CurrentFileName & StringDecryptor.DecryptString(-596709583) & GetFolder(coordChX, coordChY) & StringDecryptor.DecryptString(-596709685))
                     For j As Integer = 0 To 255
                         For i As Integer = 0 To 255
-                            ChunkPixel = heightMapAr(ChunkPixel2)
-                            espC.SetPixel(i + coordChX * 256, j + coordChY * 256, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
+                            ChunkPixel = chunkBytes(ChunkPixel2)
+                            mapstream.SetPixel(i + coordChX * 256, j + coordChY * 256, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
 
-                            ChunkPixel = heightMapAr(ChunkPixel2 + 1)
-                            espC2.SetPixel(i + coordChX * 256, j + coordChY * 256, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
+                            ChunkPixel = chunkBytes(ChunkPixel2 + 1)
+                            mapstream2.SetPixel(i + coordChX * 256, j + coordChY * 256, Color.FromArgb(ChunkPixel, ChunkPixel, ChunkPixel))
 
                             ChunkPixel2 += 2
                         Next
@@ -382,8 +382,8 @@ Partial Public Class MapConvForm
                     AddErrorLog(SharedState.GetText(18) & StringDecryptor.DecryptString(-596711247) & SharedState.GetText(19) & ex.Message)
                 End Try
 
-                espC.UnlockBits(True)
-                espC2.UnlockBits(True)
+                mapstream.UnlockBits(True)
+                mapstream2.UnlockBits(True)
                 ' The sample offset restarts for the next chunk file.
                 ChunkPixel2 = 0
 
