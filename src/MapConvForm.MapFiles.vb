@@ -30,7 +30,7 @@ Partial Public Class MapConvForm
                     MapPictureBox.Image = GetImage(ShadowDDSBitmap, True)
             End Select
             shown.Dispose()
-            Pic1Size()
+            SizeMapPictureBox()
         End If
     End Sub
 

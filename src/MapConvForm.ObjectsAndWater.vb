@@ -278,10 +278,10 @@ Partial Public Class MapConvForm
         Else
             SetTrackBar1.Enabled = True
         End If
-        Pic1Size()
+        SizeMapPictureBox()
     End Sub
 
-    Sub Pic1Size()
+    Sub SizeMapPictureBox()
         ' Fit mode fills the panel with a 10-pixel margin on tab 0 and every tab after 1. Tab 1
         ' always uses the slider scale.
         If CheckBox2.Checked And Not MainTabs.SelectedIndex = 1 Then
@@ -296,7 +296,7 @@ Partial Public Class MapConvForm
         End If
     End Sub
     Private Sub OnPicSizeChanged(sender As Object, e As EventArgs) Handles Me.Resize
-        If IsMapLoaded Then Pic1Size()
+        If IsMapLoaded Then SizeMapPictureBox()
     End Sub
 
     Private Sub SetBlackBrush(sender As Object, e As EventArgs) Handles RadioButton8.Click

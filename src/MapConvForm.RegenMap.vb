@@ -17,7 +17,7 @@ Partial Public Class MapConvForm
             MapPictureBox.Image.Dispose()
             MapPictureBox.Image = GetImage(AppGlobals.MinimapBitmap, True)
             CheckBox2.Checked = False
-            Pic1Size()
+            SizeMapPictureBox()
 
             ' Tabs 0 to 4 each draw one list in its own colour, and tab 5 draws all of them.
             Select Case GetTabControl1.SelectedIndex
